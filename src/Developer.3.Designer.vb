@@ -1,0 +1,4 @@
+Partial Class Developer
+    Inherits System.Windows.Forms.Form
+
+End Class
