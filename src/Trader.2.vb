@@ -898,11 +898,11 @@ elsetruebranch:
         ' stays unchanged. If two fields name the same row the later label wins: 154 and 155 both
         ' holding "3" leave row 3 marked "SG" and no row marked "PG". Rows not named keep the
         ' empty string.
-        Visitorteam(2, vraw(154)).Value = "PG"
-        Visitorteam(2, vraw(155)).Value = "SG"
-        Visitorteam(2, vraw(156)).Value = "SF"
-        Visitorteam(2, vraw(157)).Value = "PF"
-        Visitorteam(2, vraw(158)).Value = "C"
+        Visitorteam(2, CInt(vraw(154))).Value = "PG"
+        Visitorteam(2, CInt(vraw(155))).Value = "SG"
+        Visitorteam(2, CInt(vraw(156))).Value = "SF"
+        Visitorteam(2, CInt(vraw(157))).Value = "PF"
+        Visitorteam(2, CInt(vraw(158))).Value = "C"
 
         ' Set only after the grid is complete. If a step above throws, the label keeps whatever
         ' visibility it had before.

@@ -871,12 +871,12 @@ Partial Public Class Trader
                 ' 156 writes "SF" into column 2 of the fourth row. If two of these fields name the
                 ' same row, the later label wins: 154 and 155 both set to 3 leave that row showing
                 ' "SG" and no row showing "PG".
-                Hometeam(2, hraw(154)).Value = "PG"
-                Hometeam(2, hraw(155)).Value = "SG"
-                Hometeam(2, hraw(156)).Value = "SF"
-                Hometeam(2, hraw(157)).Value = "PF"
+                Hometeam(2, CInt(hraw(154))).Value = "PG"
+                Hometeam(2, CInt(hraw(155))).Value = "SG"
+                Hometeam(2, CInt(hraw(156))).Value = "SF"
+                Hometeam(2, CInt(hraw(157))).Value = "PF"
                 ' "C" is written last, so it replaces any earlier label that named the same row.
-                Hometeam(2, hraw(158)).Value = "C"
+                Hometeam(2, CInt(hraw(158))).Value = "C"
                 homename.Visible = True
                 ' Button6 is enabled only when every step above has finished. A file that throws
                 ' part way leaves Button6 in whatever state it had before.
