@@ -1,0 +1,105 @@
+Public Class TraderTests
+    Private ReadOnly Gulls As String = Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix")
+    Private ReadOnly Foxes As String = Path.Combine(Ui.TeamsFolder, "Foxes.pelnorix")
+
+    Private Shared Function Fields(file As String) As String()
+        Return String.Concat(IO.File.ReadAllLines(file)).Split(","c)
+    End Function
+
+    Private Shared Function TempTeam() As String
+        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".pelnorix")
+    End Function
+
+    ''' <summary>Loads team A and team B through the trader's load buttons.</summary>
+    Private Shared Function Load(a As String, b As String) As Trader
+        Dim t As New Trader()
+        t.Show()
+        Ui.ChooseFile(a)
+        t.Button1.PerformClick()
+        Ui.ChooseFile(b)
+        t.Button2.PerformClick()
+        Return t
+    End Function
+
+    ''' <summary>Picks a row as a user's double-click on its name does.</summary>
+    Private Shared Sub DoubleClick(grid As DataGridView, row As Integer)
+        grid.CurrentCell = grid(0, row)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row)})
+    End Sub
+
+    ''' <summary>Saves through a SAVE TEAM button into file and confirms the saved message.</summary>
+    Private Shared Sub Save(button As Button, file As String)
+        Ui.ChooseFile(file)
+        Ui.WhenDialog(Sub(d) Ui.Answer("OK"))
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>Copies player row i of one team's fields over row j of another's.</summary>
+    Private Shared Sub Put(src As String(), i As Integer, dst As String(), j As Integer)
+        Array.Copy(src, 22 + 11 * i, dst, 22 + 11 * j, 11)
+        Array.Copy(src, 160 + 3 * i, dst, 160 + 3 * j, 3)
+    End Sub
+
+    <Fact>
+    Sub TradeThenSaveBothTeamsWritesTheTradedPlayersAndKeepsTheRest()
+        Ui.Run(Sub()
+                   Dim t = Load(Gulls, Foxes)
+                   DoubleClick(t.Visitorteam, 1)
+                   DoubleClick(t.Hometeam, 6)
+                   Ui.Answer("Yes")
+                   t.TRADE.PerformClick()
+                   Dim fa = TempTeam(), fb = TempTeam()
+                   Save(t.Button5, fa)
+                   Save(t.Button6, fb)
+                   t.Close()
+                   Dim a = Fields(Gulls), b = Fields(Foxes)
+                   Put(Fields(Foxes), 6, a, 1)
+                   Put(Fields(Gulls), 1, b, 6)
+                   Assert.Equal(34, IO.File.ReadAllLines(fa).Length)
+                   Assert.Equal(Path.GetDirectoryName(fb), BrivoRix.My.Settings.TraderBInitialSave)
+                   Dim back = Load(fa, fb)
+                   Assert.Equal(a, BrivoRix.Module1.vraw)
+                   Assert.Equal(b, BrivoRix.Module1.hraw)
+                   Assert.Equal("Felix Ormond", back.Visitorteam(0, 1).Value)
+                   Assert.Equal("Andre Toll", back.Hometeam(0, 6).Value)
+                   back.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub PasteOverTeamAIsWhatTeamASaves()
+        Ui.Run(Sub()
+                   Dim t = Load(Gulls, Foxes)
+                   DoubleClick(t.Visitorteam, 3)
+                   DoubleClick(t.Hometeam, 0)
+                   Ui.Answer("OK")
+                   t.B_COPY.PerformClick()
+                   Ui.Answer("Yes")
+                   t.A_PASTE.PerformClick()
+                   Dim fa = TempTeam()
+                   Save(t.Button5, fa)
+                   t.Close()
+                   Dim a = Fields(Gulls)
+                   Put(Fields(Foxes), 0, a, 3)
+                   Assert.Equal(a, Fields(fa))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub BackAndExitAskAndNoKeepsTheScreen()
+        Ui.Run(Sub()
+                   Dim t As New Trader()
+                   t.Show()
+                   Ui.Answer("No")
+                   t.Button4.PerformClick()
+                   Ui.Answer("No")
+                   t.Button3.PerformClick()
+                   Assert.True(t.Visible)
+                   Ui.Answer("Yes")
+                   t.Button3.PerformClick()
+                   Assert.True(t.IsDisposed)
+                   Assert.True(BrivoRix.My.MyProject.Forms.Intro.Visible)
+                   BrivoRix.My.MyProject.Forms.Intro.Close()
+               End Sub)
+    End Sub
+End Class
