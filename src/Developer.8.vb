@@ -30,6 +30,8 @@ Partial Public Class Developer
             ' The folder is remembered before the file is written, so it changes even if the write
             ' then throws.
             My.Settings.InitialDevSave = InitialDirectory
+            ' A file of 196 or 197 fields loads, so the two last fields are added empty before writing.
+            If UBound(vraw) < 197 Then ReDim Preserve vraw(197)
             ' False overwrites any existing file at this path instead of appending.
             Using sw As New StreamWriter(savefile.FileName, False)
                 'Obtain vraw Values

@@ -212,8 +212,9 @@ Partial Public Class Developer
                 player10.Text = vraw(121)
                 player11.Text = vraw(132)
                 player12.Text = vraw(143)
-                ' The position boxes for players 2 to 12 take the second field of each player
+                ' The position boxes for players 1 to 12 take the second field of each player
                 ' block (22 + 11 * (n - 1) + 1).
+                P1POS.Text = vraw(23)
                 P2POS.Text = vraw(34)
                 P3POS.Text = vraw(45)
                 P4POS.Text = vraw(56)
@@ -663,6 +664,30 @@ Partial Public Class Developer
     ''' This box uses the same digit and Backspace rule as GP1.
     ''' </summary>
     Private Sub STEAL1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles STEAL1.KeyPress
+        If Asc(e.KeyChar) <> 8 Then
+            If Not (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Then
+                e.KeyChar = ChrW(0)
+                e.Handled = True
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The boxes with no filter of their own (BLOCK1, FOUL1, PPG1, GP12 and rows 2 to 11) use the
+    ''' same digit and Backspace rule as GP1.
+    ''' </summary>
+    Private Sub StatBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles BLOCK1.KeyPress, FOUL1.KeyPress, PPG1.KeyPress, _
+        GP2.KeyPress, MIN2.KeyPress, FGM2.KeyPress, FGA2.KeyPress, THREEM2.KeyPress, THREEA2.KeyPress, FTM2.KeyPress, FTA2.KeyPress, REB2.KeyPress, ASSIST2.KeyPress, STEAL2.KeyPress, BLOCK2.KeyPress, FOUL2.KeyPress, PPG2.KeyPress, _
+        GP3.KeyPress, MIN3.KeyPress, FGM3.KeyPress, FGA3.KeyPress, THREEM3.KeyPress, THREEA3.KeyPress, FTM3.KeyPress, FTA3.KeyPress, REB3.KeyPress, ASSIST3.KeyPress, STEAL3.KeyPress, BLOCK3.KeyPress, FOUL3.KeyPress, PPG3.KeyPress, _
+        GP4.KeyPress, MIN4.KeyPress, FGM4.KeyPress, FGA4.KeyPress, THREEM4.KeyPress, THREEA4.KeyPress, FTM4.KeyPress, FTA4.KeyPress, REB4.KeyPress, ASSIST4.KeyPress, STEAL4.KeyPress, BLOCK4.KeyPress, FOUL4.KeyPress, PPG4.KeyPress, _
+        GP5.KeyPress, MIN5.KeyPress, FGM5.KeyPress, FGA5.KeyPress, THREEM5.KeyPress, THREEA5.KeyPress, FTM5.KeyPress, FTA5.KeyPress, REB5.KeyPress, ASSIST5.KeyPress, STEAL5.KeyPress, BLOCK5.KeyPress, FOUL5.KeyPress, PPG5.KeyPress, _
+        GP6.KeyPress, MIN6.KeyPress, FGM6.KeyPress, FGA6.KeyPress, THREEM6.KeyPress, THREEA6.KeyPress, FTM6.KeyPress, FTA6.KeyPress, REB6.KeyPress, ASSIST6.KeyPress, STEAL6.KeyPress, BLOCK6.KeyPress, FOUL6.KeyPress, PPG6.KeyPress, _
+        GP7.KeyPress, MIN7.KeyPress, FGM7.KeyPress, FGA7.KeyPress, THREEM7.KeyPress, THREEA7.KeyPress, FTM7.KeyPress, FTA7.KeyPress, REB7.KeyPress, ASSIST7.KeyPress, STEAL7.KeyPress, BLOCK7.KeyPress, FOUL7.KeyPress, PPG7.KeyPress, _
+        GP8.KeyPress, MIN8.KeyPress, FGM8.KeyPress, FGA8.KeyPress, THREEM8.KeyPress, THREEA8.KeyPress, FTM8.KeyPress, FTA8.KeyPress, REB8.KeyPress, ASSIST8.KeyPress, STEAL8.KeyPress, BLOCK8.KeyPress, FOUL8.KeyPress, PPG8.KeyPress, _
+        GP9.KeyPress, MIN9.KeyPress, FGM9.KeyPress, FGA9.KeyPress, THREEM9.KeyPress, THREEA9.KeyPress, FTM9.KeyPress, FTA9.KeyPress, REB9.KeyPress, ASSIST9.KeyPress, STEAL9.KeyPress, BLOCK9.KeyPress, FOUL9.KeyPress, PPG9.KeyPress, _
+        GP10.KeyPress, MIN10.KeyPress, FGM10.KeyPress, FGA10.KeyPress, THREEM10.KeyPress, THREEA10.KeyPress, FTM10.KeyPress, FTA10.KeyPress, REB10.KeyPress, ASSIST10.KeyPress, STEAL10.KeyPress, BLOCK10.KeyPress, FOUL10.KeyPress, PPG10.KeyPress, _
+        GP11.KeyPress, MIN11.KeyPress, FGM11.KeyPress, FGA11.KeyPress, THREEM11.KeyPress, THREEA11.KeyPress, FTM11.KeyPress, FTA11.KeyPress, REB11.KeyPress, ASSIST11.KeyPress, STEAL11.KeyPress, BLOCK11.KeyPress, FOUL11.KeyPress, PPG11.KeyPress, _
+        GP12.KeyPress
         If Asc(e.KeyChar) <> 8 Then
             If Not (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Then
                 e.KeyChar = ChrW(0)
