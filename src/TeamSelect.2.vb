@@ -7,7 +7,7 @@ Partial Public Class TeamSelect
     ''' hraw(19-21) are RGB triples, hraw(22-153) are twelve 11-field player blocks, hraw(154-158)
     ''' are the starters' row indices and hraw(160-195) are twelve 3-field player extras.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
         Dim contents As String = ""
 
@@ -983,10 +983,10 @@ Partial Public Class TeamSelect
                     Advance.Visible = True
                 End If
 
-                ' x equals the field count here, so isHome3rd is True only for files of 199 or
-                ' more fields. Example: 200 fields give UBound 199 and x = 200, so True; a file of
-                ' 196 to 198 fields gives False.
-                If x > 198 Then
+                ' x equals the field count here, so isHome3rd is True only for files of 207 or
+                ' more fields, as the third jersey reads up to hraw(206). Example: 207 fields give
+                ' UBound 206 and x = 207, so True; a file of 196 to 206 fields gives False.
+                If x > 206 Then
                     isHome3rd = True
                 Else
                     isHome3rd = False

@@ -6,7 +6,7 @@ Partial Public Class TeamSelect
     ''' hsubB and swaps their column 2 entries. Double-clicking the same row twice cancels the
     ''' pending pick.
     ''' </summary>
-    Private Sub hometeam_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub hometeam_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Hometeam.CellDoubleClick
         ' The row comes from CurrentRow rather than e.RowIndex, so it is the row the grid treats
         ' as current.
         Dim rowA = Hometeam.CurrentRow.Index
@@ -194,10 +194,50 @@ Partial Public Class TeamSelect
     End Sub
 
     ''' <summary>
+    ''' The visiting mirror of hometeam_CellDoubleClick: the first pick is stored in vsubA, the
+    ''' second in vsubB, and their column 2 entries are swapped. The same row twice cancels.
+    ''' </summary>
+    Private Sub Visitorteam_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Visitorteam.CellDoubleClick
+        Dim rowA = Visitorteam.CurrentRow.Index
+        Dim cell As String = Visitorteam.Item(0, rowA).Value
+        If cell = " " Or cell = "" Then Exit Sub
+        Visitorteam.Item(0, rowA).Style.BackColor = visitorname.ForeColor
+        Visitorteam.Item(0, rowA).Style.ForeColor = visitorname.BackColor
+        Visitorteam.Item(0, rowA).Style.SelectionBackColor = visitorname.ForeColor
+        Visitorteam.Item(0, rowA).Style.SelectionForeColor = visitorname.BackColor
+        If vexecutesub = False Then
+            vsubA = rowA
+            vexecutesub = True
+            Exit Sub
+        End If
+        vsubB = rowA
+        If vsubA = vsubB Then
+            vsubA = 12
+            vsubB = 12
+        Else
+            Dim cellA As String = Visitorteam.Item(2, vsubA).Value
+            Dim cellB As String = Visitorteam.Item(2, vsubB).Value
+            If cellA <> "" Or cellB <> "" Then
+                Visitorteam.Item(2, vsubA).Value = cellB
+                Visitorteam.Item(2, vsubB).Value = cellA
+                vsubA = 12
+                vsubB = 12
+            End If
+        End If
+        vexecutesub = False
+        For i = 0 To 11
+            Visitorteam.Item(0, i).Style.BackColor = visitorname.BackColor
+            Visitorteam.Item(0, i).Style.ForeColor = visitorname.ForeColor
+            Visitorteam.Item(0, i).Style.SelectionBackColor = visitorname.BackColor
+            Visitorteam.Item(0, i).Style.SelectionForeColor = visitorname.ForeColor
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Toggles the scratch mark on visiting row vsubA, then clears every visiting highlight. vsubA
     ''' is set to 12 at the end, so a second click without a new pick changes no mark.
     ''' </summary>
-    Private Sub vScratch_Click(sender As Object, e As EventArgs)
+    Private Sub vScratch_Click(sender As Object, e As EventArgs) Handles vScratch.Click
 
 
         ' Only rows 0 to 11 can be toggled, so 12 and negative values mean there is no pick. The

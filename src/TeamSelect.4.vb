@@ -1,7 +1,7 @@
 Partial Public Class TeamSelect
     Inherits Form
 
-    Private Sub hscratch_Click(sender As Object, e As EventArgs)
+    Private Sub hscratch_Click(sender As Object, e As EventArgs) Handles hscratch.Click
         'Toggles player as scratch
         If hsubA > -1 And hsubA < 12 Then
             ' Rows whose name cell is empty or a single space are skipped, so they can never be
@@ -84,7 +84,7 @@ Partial Public Class TeamSelect
         hsubA = 12
     End Sub
 
-    Private Sub Speed_Sim_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Speed_Sim_CheckedChanged(sender As Object, e As EventArgs) Handles Speed_Sim.CheckedChanged
         ' Checking the box forces both coaches to CPU and sound off. Unchecking leaves those
         ' captions as they are.
         If Speed_Sim.Checked = True Then
@@ -100,7 +100,7 @@ Partial Public Class TeamSelect
         My.Settings.InitialAutosim = False
     End Sub
 
-    Private Sub HCAdv_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub HCAdv_CheckedChanged(sender As Object, e As EventArgs) Handles HCAdv.CheckedChanged
         ' The arena name and capacity boxes are visible only while neutral court is on.
         If HCAdv.Checked = True Then
             NCapacity.Visible = True
@@ -115,6 +115,35 @@ Partial Public Class TeamSelect
             Exit Sub
         End If
         My.Settings.InitialNeutral = False
+    End Sub
+
+    Private Sub soundbutton_Click(sender As Object, e As EventArgs) Handles soundbutton.Click
+        If soundbutton.Text = "SOUND ON" Then soundbutton.Text = "SOUND OFF" Else soundbutton.Text = "SOUND ON"
+        My.Settings.InititalSound = soundbutton.Text
+    End Sub
+
+    Private Sub vcoachbutton_Click(sender As Object, e As EventArgs) Handles vcoachbutton.Click
+        If vcoachbutton.Text = "HUMAN COACH" Then vcoachbutton.Text = "CPU COACH" Else vcoachbutton.Text = "HUMAN COACH"
+        My.Settings.InitialVCoach = vcoachbutton.Text
+    End Sub
+
+    Private Sub hcoachbutton_Click(sender As Object, e As EventArgs) Handles hcoachbutton.Click
+        If hcoachbutton.Text = "HUMAN COACH" Then hcoachbutton.Text = "CPU COACH" Else hcoachbutton.Text = "HUMAN COACH"
+        My.Settings.InitialHCoach = hcoachbutton.Text
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        If MsgBox("Are you sure you want to return to the main menu?", vbYesNo, "PELNORIX Pro Basketball") = MsgBoxResult.Yes Then
+            Intro.Show()
+            Dispose()
+        End If
+    End Sub
+
+    ' Application.Exit lets the program end through its start, which saves My.Settings.
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        If MsgBox("Are you sure you want to exit?", vbYesNo, "PELNORIX Pro Basketball") = MsgBoxResult.Yes Then
+            Application.Exit()
+        End If
     End Sub
 
     Private Sub NName_Click(sender As Object, e As EventArgs) Handles NName.Click
@@ -161,7 +190,7 @@ Partial Public Class TeamSelect
 
     End Sub
 
-    Private Sub Advance_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Advance_MouseDown(sender As Object, e As MouseEventArgs) Handles Advance.MouseDown
         ' MouseDown is raised before Click, so the caption changes as soon as the button is
         ' pressed.
         Advance.Text = "LOADING..."

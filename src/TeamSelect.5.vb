@@ -97,33 +97,59 @@ Partial Public Class TeamSelect
         Next
     End Sub
 
-    Private Sub formattype_SelectedIndexChanged(sender As Object, e As EventArgs)
+    ' Read before InitializeComponent, whose Text and Checked values run the TextChanged and
+    ' CheckedChanged handlers below and so overwrite these settings before Load.
+    Private ReadOnly savedNeuName As String = My.Settings.InitialNeuName, savedNewCap As String = My.Settings.InitialNewCap, savedInjuries As Boolean = My.Settings.InitialInjuries
+
+    ''' <summary>
+    ''' Puts back the choices saved by the handlers of this screen. A blank saved text keeps the
+    ''' designer's caption. Speed_Sim comes last, as its handler changes the coaches and sound.
+    ''' </summary>
+    Private Sub TeamSelect_Load(sender As Object, e As EventArgs) Handles Me.Load
+        formattype.SelectedIndex = My.Settings.InitialFormat
+        periodclocktype.SelectedIndex = My.Settings.InitialClock
+        shotclocktype.SelectedIndex = My.Settings.InitialShotClock
+        foulouttype.SelectedIndex = My.Settings.InitialFoulOut
+        technicalfoultype.SelectedIndex = My.Settings.InitialTechFoul
+        TimeoutSituation.SelectedIndex = My.Settings.InitialTimeouts
+        AllowInjuries.Checked = savedInjuries
+        HCAdv.Checked = My.Settings.InitialNeutral
+        PlayoffBox.Checked = My.Settings.InitialPlayoff
+        If savedNeuName <> "" Then NName.Text = savedNeuName
+        If savedNewCap <> "" Then NCapacity.Text = savedNewCap
+        If My.Settings.InititalSound <> "" Then soundbutton.Text = My.Settings.InititalSound
+        If My.Settings.InitialVCoach <> "" Then vcoachbutton.Text = My.Settings.InitialVCoach
+        If My.Settings.InitialHCoach <> "" Then hcoachbutton.Text = My.Settings.InitialHCoach
+        Speed_Sim.Checked = My.Settings.InitialAutosim
+    End Sub
+
+    Private Sub formattype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles formattype.SelectedIndexChanged
         ' This stores the index, not the item text, and it is -1 when nothing is selected.
         ' Reordering the combo items changes what saved values mean.
         My.Settings.InitialFormat = formattype.SelectedIndex
     End Sub
 
-    Private Sub periodclocktype_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub periodclocktype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles periodclocktype.SelectedIndexChanged
         My.Settings.InitialClock = periodclocktype.SelectedIndex
     End Sub
 
-    Private Sub shotclocktype_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub shotclocktype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles shotclocktype.SelectedIndexChanged
         My.Settings.InitialShotClock = shotclocktype.SelectedIndex
     End Sub
 
-    Private Sub foulouttype_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub foulouttype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles foulouttype.SelectedIndexChanged
         My.Settings.InitialFoulOut = foulouttype.SelectedIndex
     End Sub
 
-    Private Sub technicalfoultype_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub technicalfoultype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles technicalfoultype.SelectedIndexChanged
         My.Settings.InitialTechFoul = technicalfoultype.SelectedIndex
     End Sub
 
-    Private Sub TimeoutSituation_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TimeoutSituation_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TimeoutSituation.SelectedIndexChanged
         My.Settings.InitialTimeouts = TimeoutSituation.SelectedIndex
     End Sub
 
-    Private Sub AllowInjuries_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub AllowInjuries_CheckedChanged(sender As Object, e As EventArgs) Handles AllowInjuries.CheckedChanged
         If AllowInjuries.Checked Then
             My.Settings.InitialInjuries = True
         Else

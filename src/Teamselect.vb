@@ -9,7 +9,7 @@ Partial Public Class TeamSelect
     ''' colours or row numbers, or colours outside 0 to 255 throws part-way through, and whatever
     ''' was already changed on the form stays changed.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim vd As String = ""
         OpenFileDialog1.Title = "Please Select a Team"
         ' Clearing FileName before ShowDialog means a cancelled dialog leaves it "".
@@ -996,11 +996,11 @@ Partial Public Class TeamSelect
                 If visitorname.Visible = True And homename.Visible = True Then Advance.Visible = True
 
                 ' loopv holds the field count left by the empty loop above, so this is True only
-                ' when the file splits into 199 or more fields. For example, a file of 196 fields
-                ' (indices 0 to 195, the fewest this handler reads) gives loopv = 196 and False. A
-                ' file of 199 fields gives loopv = 199 and True. A trailing comma adds one empty
-                ' field and counts toward the total.
-                If loopv > 198 Then
+                ' when the file splits into 207 or more fields, as the third jersey reads up to
+                ' vraw(206). For example, a file of 196 fields (indices 0 to 195, the fewest this
+                ' handler reads) gives loopv = 196 and False. A file of 207 fields gives loopv =
+                ' 207 and True. A trailing comma adds one empty field and counts toward the total.
+                If loopv > 206 Then
                     isRoad3rd = True
                 Else
                     isRoad3rd = False
