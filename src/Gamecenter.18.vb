@@ -83,7 +83,7 @@ Partial Public Class Gamecenter
                 Case 1
                     shotresolutionpxp = "No good... but " & rebounder & " grabs the offensive rebound!"
                 Case 2
-                    shotresolutionpxp = "It rims out... " & rebounder & " fights for the offensive board!"
+                    shotresolutionpxp = "It rims out... " & rebounder & " fights for the offensive rebound!"
                 Case 3
                     shotresolutionpxp = "Missed... " & rebounder & " keeps it alive with the offensive rebound!"
             End Select
