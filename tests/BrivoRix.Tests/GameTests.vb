@@ -140,8 +140,11 @@ Public Class GameTests
                           Assert.Equal(before(8) + 1, after(8))
                           Assert.Equal(before(6) + If(gc.pxp.Text.Contains("makes"), 1, 0), after(6))
                           Assert.True(after(5) > 0)
-                          RollTo(gc, "free throw number 2")
-                          Assert.Equal(before(8) + 2, Box(gc)(8))
+                          ' An and-one is a single shot; the other fouls give two or three.
+                          Dim and1 = lines(lines.Length - 2).Contains("-point play")
+                          gc.ROLLBUTTON.PerformClick()
+                          Assert.Equal(Not and1, gc.pxp.Text.Contains("free throw number 2"))
+                          Assert.Equal(before(8) + If(and1, 1, 2), Box(gc)(8))
                       End Sub)
     End Sub
 
