@@ -1,16 +1,15 @@
 Public Class GameTests
     ''' <summary>
-    ''' Loads the sample teams on TeamSelect (the load handlers are not joined to SELECT VISITOR and
-    ''' SELECT HOME in this branch, so they are called by name, with the file dialog answered),
-    ''' picks the rules, turns sound off and presses ADVANCE.
+    ''' Loads the sample teams on TeamSelect through SELECT VISITOR and SELECT HOME, picks the
+    ''' rules, turns sound off and presses ADVANCE.
     ''' </summary>
     Private Function StartGame(clock As String) As Gamecenter
         Dim ts As New TeamSelect()
         ts.Show()
-        For Each pick In {({"Button1_Click", "Gulls.pelnorix"}), ({"Button2_Click", "Foxes.pelnorix"})}
-            Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, pick(1)))
-            GetType(TeamSelect).GetMethod(pick(0), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ts, {ts, EventArgs.Empty})
-        Next
+        Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix"))
+        ts.Button1.PerformClick()
+        Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Foxes.pelnorix"))
+        ts.Button2.PerformClick()
         ts.formattype.SelectedIndex = 0
         ts.periodclocktype.SelectedItem = clock
         ts.shotclocktype.SelectedIndex = 1
