@@ -2839,10 +2839,7 @@ Partial Public Class Gamecenter
                     Visitorstats(1, guy).Value = vFGM(guy) & "-" & vFGA(guy)
 
 
-                    ' On the visitor side the assist also needs shotpointresults to be non-zero;
-                    ' the home side below does not test it. shotpointresults is reset only after
-                    ' this point.
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim RY As Integer
                         Dim IP As String
                         RY = 0

@@ -521,7 +521,7 @@ Partial Public Class Gamecenter
                         Visitorstats(10, p).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats(1, p).Value = vFGM(p) & "-" & vFGA(p)
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim e As Integer = 0
                         Dim f As String = ""
                         e = 0
@@ -776,7 +776,7 @@ Partial Public Class Gamecenter
                         Visitorstats(10, p).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats(1, p).Value = vFGM(p) & "-" & vFGA(p)
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim e As Integer = 0
                         Dim f As String = ""
                         e = 0

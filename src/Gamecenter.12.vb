@@ -2516,9 +2516,7 @@ Partial Public Class Gamecenter
                         Visitorstats(10, vtempscore).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats(1, vtempscore).Value = vFGM(vtempscore) & "-" & vFGA(vtempscore)
-                    ' On the visitor side the assist also requires shotpointresults to be
-                    ' non-zero. The home side tests only that the ballhandler passed.
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim vtemph As Integer = 0
                         Dim temphblock As String = ""
                         vtemph = 0

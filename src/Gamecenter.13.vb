@@ -498,10 +498,8 @@ Partial Public Class Gamecenter
                         Visitorstats(10, v).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats(1, v).Value = vFGM(v) & "-" & vFGA(v)
-                    ' An assist goes to the ballhandler's row only when someone else finished. On
-                    ' this side, shotpointresults must also be nonzero at this point, and this
-                    ' case only resets it to 0 after this check.
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    ' An assist goes to the ballhandler's row only when someone else finished.
+                    If ballhandler <> shooter Then
                         Dim alltherise As Integer = 0
                         Dim passerfound As String = ""
                         alltherise = 0
@@ -707,7 +705,7 @@ Partial Public Class Gamecenter
                         Visitorstats(10, v).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats(1, v).Value = vFGM(v) & "-" & vFGA(v)
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim alltherise As Integer = 0
                         Dim passerfound As String = ""
                         alltherise = 0

@@ -393,6 +393,7 @@ Partial Public Class Gamecenter
         ' Only the 20-second count drops here. The board still shows full plus 20-second, so 2
         ' full and 0 twenty-second left shows 2.
         v20TOs = v20TOs - 1
+        vtol = vfullTOs + v20TOs
 
         vtolboard.Text = vfullTOs + v20TOs
         vtolboard.Refresh()
@@ -443,6 +444,7 @@ Partial Public Class Gamecenter
         play_sound()
 
         h20TOs = h20TOs - 1
+        htol = hfullTOs + h20TOs
 
         htolboard.Text = hfullTOs + h20TOs
         htolboard.Refresh()

@@ -2658,7 +2658,7 @@ Partial Public Class Gamecenter
                     Visitorstats(1, Q2).Value = vFGM(Q2) & "-" & vFGA(Q2)
 
 
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim cvh As Integer = 0
                         Dim sid As String = ""
                         cvh = 0

@@ -2580,7 +2580,7 @@ Partial Public Class Gamecenter
                         Visitorstats(10, e).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats(1, e).Value = vFGM(e) & "-" & vFGA(e)
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim r As Integer = 0
                         Dim resultis As String = ""
                         r = 0

@@ -2631,9 +2631,7 @@ Partial Public Class Gamecenter
                         Visitorstats(10, counter).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats(1, counter).Value = vFGM(counter) & "-" & vFGA(counter)
-                    ' Unlike the home branch below, the visitor side also requires
-                    ' shotpointresults to be non-zero before it credits the assist.
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim findplayer2 As Integer = 0
                         Dim findplayer22 As String = ""
                         findplayer2 = 0

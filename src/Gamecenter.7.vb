@@ -788,11 +788,10 @@ Partial Public Class Gamecenter
                     ' This shows made-attempted, for example "3-5".
                     Visitorstats.Item(1, z).Value = CStr(vFGM(z)) & "-" & CStr(vFGA(z))
 
-                    ' The assist goes to the ballhandler's row only when he is not the shooter,
-                    ' and on the visitor side shotpointresults must also be nonzero at this point.
+                    ' The assist goes to the ballhandler's row only when he is not the shooter.
                     ' The lookup has no row limit, so ballhandler must be in column 1 of
                     ' Visitorteam.
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim assister As Integer = 0
                         Dim passgetter As String = ""
                         assister = 0
@@ -1042,9 +1041,8 @@ Partial Public Class Gamecenter
 
                     Visitorstats.Item(1, z).Value = CStr(vFGM(z)) & "-" & CStr(vFGA(z))
 
-                    ' The visitor assist again needs shotpointresults to be nonzero and the
-                    ' ballhandler to differ from the shooter.
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    ' The visitor assist again needs the ballhandler to differ from the shooter.
+                    If ballhandler <> shooter Then
                         Dim assister As Integer = 0
                         Dim passgetter As String = ""
                         assister = 0

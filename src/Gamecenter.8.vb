@@ -492,7 +492,7 @@ Partial Public Class Gamecenter
                     End If
                     ' Shown as made-attempted, for example 5-9.
                     Visitorstats.Rows(FOUNDITCOUNT).Cells(1).Value = vFGM(FOUNDITCOUNT) & "-" & vFGA(FOUNDITCOUNT)
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim FOUNDITBALLHANDLER As Integer = 0
                         FOUNDITBALLHANDLER = 0
                         Dim FOUNDIT2 As String = ""
@@ -703,7 +703,7 @@ Partial Public Class Gamecenter
                         Visitorstats.Rows(FOUNDITCOUNT).Cells(10).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats.Rows(FOUNDITCOUNT).Cells(1).Value = vFGM(FOUNDITCOUNT) & "-" & vFGA(FOUNDITCOUNT)
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         Dim FOUNDITBALLHANDLER As Integer = 0
                         FOUNDITBALLHANDLER = 0
                         Dim FOUNDIT2 As String = ""

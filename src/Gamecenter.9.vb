@@ -496,7 +496,7 @@ Partial Public Class Gamecenter
                     Visitorstats.Item(1, nobodyaskinghere).Value = vFGM(nobodyaskinghere) & "-" & vFGA(nobodyaskinghere)
                     ' The assist goes to the ballhandler's row in column 5. This relies on
                     ' ballhandler still holding the passer at this point.
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         passraconteur = 0
                         numberahere = ""
                         passraconteur = 0
@@ -711,7 +711,7 @@ Partial Public Class Gamecenter
                         Visitorstats.Item(10, nobodyaskinghere).Style.ForeColor = Color.Aqua
                     End If
                     Visitorstats.Item(1, nobodyaskinghere).Value = vFGM(nobodyaskinghere) & "-" & vFGA(nobodyaskinghere)
-                    If ballhandler <> shooter And shotpointresults <> 0 Then
+                    If ballhandler <> shooter Then
                         passraconteur = 0
                         numberahere = ""
                         passraconteur = 0
