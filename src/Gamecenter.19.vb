@@ -2,9 +2,8 @@ Partial Public Class Gamecenter
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Sets the options panel, the sound caption and the coach captions when the game opens. The
-    ''' stop boxes and the slider come back from their settings, and the sound and coaches from
-    ''' the choices made on TeamSelect.
+    ''' Sets the options panel and the coach captions when the game opens. The stop boxes and the
+    ''' slider come back from their settings, and the coaches from the choices made on TeamSelect.
     ''' </summary>
     Private Sub Gamecenter_LoadOptions(sender As Object, e As EventArgs) Handles MyBase.Load
         CheckDead.Checked = My.Settings.Initial_Check_Dead
@@ -17,7 +16,6 @@ Partial Public Class Gamecenter
         AutoplaySlider.Value = My.Settings.InitialSlider
         remember_slider = AutoplaySlider.Value
         speeed = remember_slider
-        If Sound = True Then gamesoundbutton.Text = "SOUND ON" Else gamesoundbutton.Text = "SOUND OFF"
         If vCPUcoach = True Then vchangecoach.Text = "CPU" Else vchangecoach.Text = "HUMAN"
         If hCPUcoach = True Then hchangecoach.Text = "CPU" Else hchangecoach.Text = "HUMAN"
         timeoutbuttons()
@@ -31,20 +29,22 @@ Partial Public Class Gamecenter
     ''' ROLL is disabled while they run.
     ''' </summary>
     Sub gamestep()
-        ROLLBUTTON_Coach(Nothing, Nothing)
         ROLLBUTTON_Click(Nothing, Nothing)
         ROLLBUTTON_Coach(Nothing, Nothing)
     End Sub
 
     ''' <summary>
-    ''' Runs beside ROLL's own Click handler: the CPU coaches set their calls and subs, the
-    ''' largest leads are kept and the timeout buttons follow the counts.
+    ''' Runs after ROLL's own Click handler: the CPU coaches set their calls and subs for the next
+    ''' possession, SUB NOW shows at the break after a period, and the timeout buttons follow the
+    ''' counts.
     ''' </summary>
     Private Sub ROLLBUTTON_Coach(sender As Object, e As EventArgs) Handles ROLLBUTTON.Click
         If vCPUcoach = True Then cpucoach(voffense, Vdefense, vscore - hscore, Visitorteam, vPF, vplayed, vraw)
         If hCPUcoach = True Then cpucoach(hoffense, hdefense, hscore - vscore, Hometeam, hPF, hplayed, hraw)
-        If vscore - hscore > vlargestlead Then vlargestlead = vscore - hscore
-        If hscore - vscore > hlargestlead Then hlargestlead = hscore - vscore
+        If startnewperiod = True Then
+            Label1.Visible = True
+            Label4.Visible = True
+        End If
         timeoutbuttons()
     End Sub
 
@@ -184,7 +184,6 @@ Partial Public Class Gamecenter
         Timer1.Enabled = False
         OptionsPanel.Visible = False
         Timer2.Enabled = False
-        ROLLBUTTON_Coach(Nothing, Nothing)
         statbox.Text = linescore()
         statpanel.Location = New Point(0, 130)
         statpanel.BringToFront()
@@ -203,8 +202,13 @@ Partial Public Class Gamecenter
     ''' team totals and the largest leads, as text for statbox.
     ''' </summary>
     Function linescore() As String
-        Dim s As String = "Arena: " & Arena_name & "    Attendance: " & finalattendance & vbCrLf & vbCrLf
-        s = s & "".PadRight(12) & "   1   2   3   4  OT   T" & vbCrLf
+        Dim s As String = "Arena: " & Arena_name
+        If Arena_capacity > 0 Then s = s & "    Attendance: " & Arena_capacity
+        s = s & vbCrLf & vbCrLf & "".PadRight(12)
+        For p = 1 To periods()
+            s = s & p.ToString.PadLeft(4)
+        Next
+        s = s & "  OT   T" & vbCrLf
         s = s & teamline(vraw(1), {vQ1score, vQ2score, vQ3score, vQ4score, vQOTscore}, vscore)
         s = s & teamline(hraw(1), {hQ1score, hQ2score, hQ3score, hQ4score, hQOTscore}, hscore) & vbCrLf
         s = s & "".PadRight(12) & "  FGM-A  3PM-A  FTM-A  REB  AST  STL  BLK   TO   PF" & vbCrLf
@@ -217,17 +221,32 @@ Partial Public Class Gamecenter
     Function teamline(name As String, q() As Integer, score As Integer) As String
         Dim s As String = Microsoft.VisualBasic.Left(name, 12).PadRight(12)
         Dim earlier As Integer = 0
-        For p = 1 To 5
-            If p < quarter And p < 5 Then
+        For p = 1 To periods() + 1
+            If p < quarter And p <= periods() Then
                 s = s & q(p - 1).ToString.PadLeft(4)
                 earlier = earlier + q(p - 1)
-            ElseIf p = quarter Or (p = 5 And quarter > 5) Then
+            ElseIf p = quarter Or (p > periods() And quarter > periods()) Then
                 s = s & (score - earlier).ToString.PadLeft(4)
             Else
                 s = s & "".PadLeft(4)
             End If
         Next
         Return s & score.ToString.PadLeft(4) & vbCrLf
+    End Function
+
+    ''' <summary>
+    ''' The regular periods: 2 when Format_Is is "Two halves", else 4. Later periods are overtime.
+    ''' </summary>
+    Function periods() As Integer
+        If Format_Is = "Two halves" Then Return 2
+        Return 4
+    End Function
+
+    ''' <summary>
+    ''' The game is over once the buzzer has filled the FINAL values (Load clears them).
+    ''' </summary>
+    Function gameisover() As Boolean
+        Return vTOTALscoreFINAL <> ""
     End Function
 
     Function totalsline(name As String, fgm() As Integer, fga() As Integer, tpm() As Integer, tpa() As Integer, ftm() As Integer, _
