@@ -114,25 +114,12 @@ Partial Public Class Gamecenter
         Next
     End Sub
 
-    Private Sub Checks_CheckedChanged(sender As Object, e As EventArgs) Handles CheckDead.CheckedChanged, CheckQuarter.CheckedChanged, _
-        Check_Sub.CheckedChanged, Check_Gold.CheckedChanged, Check_Aqua.CheckedChanged, Check_Foul.CheckedChanged, Check_Time.CheckedChanged
-        My.Settings.Initial_Check_Dead = CheckDead.Checked
-        My.Settings.Initial_Check_Quarter = CheckQuarter.Checked
-        My.Settings.Initial_Check_Sub = Check_Sub.Checked
-        My.Settings.Initial_Check_Gold = Check_Gold.Checked
-        My.Settings.Initial_Check_Aqua = Check_Aqua.Checked
-        My.Settings.Initial_Check_Foul = Check_Foul.Checked
-        My.Settings.Initial_Check_Time = Check_Time.Checked
-    End Sub
-
     ''' <summary>
     ''' The slider is the delay between autoplay steps, in hundredths of a second.
     ''' </summary>
     Private Sub AutoplaySlider_ValueChanged(sender As Object, e As EventArgs) Handles AutoplaySlider.ValueChanged
         remember_slider = AutoplaySlider.Value
         speeed = remember_slider
-        My.Settings.InitialSlider = remember_slider
-        My.Settings.InitialSpeeed = speeed
         Timer1.Interval = speeed * 10
         Timer2.Interval = speeed * 10
     End Sub
@@ -150,7 +137,9 @@ Partial Public Class Gamecenter
 #Region "options and stats"
 
     ''' <summary>
-    ''' Opens the options panel over the team panels and pauses autoplay; a second click closes it.
+    ''' Opens the options panel over the team panels and pauses autoplay; a second click closes it
+    ''' and keeps the stop boxes and the slider in their settings. (The designer sets the boxes
+    ''' before Load restores them, so they are saved here rather than as they change.)
     ''' </summary>
     Private Sub OptionsButton_Click(sender As Object, e As EventArgs) Handles OptionsButton.Click
         If OptionsPanel.Visible = False Then
@@ -163,6 +152,15 @@ Partial Public Class Gamecenter
         Else
             OptionsPanel.Visible = False
             Timer2.Enabled = False
+            My.Settings.Initial_Check_Dead = CheckDead.Checked
+            My.Settings.Initial_Check_Quarter = CheckQuarter.Checked
+            My.Settings.Initial_Check_Sub = Check_Sub.Checked
+            My.Settings.Initial_Check_Gold = Check_Gold.Checked
+            My.Settings.Initial_Check_Aqua = Check_Aqua.Checked
+            My.Settings.Initial_Check_Foul = Check_Foul.Checked
+            My.Settings.Initial_Check_Time = Check_Time.Checked
+            My.Settings.InitialSlider = remember_slider
+            My.Settings.InitialSpeeed = speeed
         End If
     End Sub
 

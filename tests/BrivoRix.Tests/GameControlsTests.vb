@@ -3,7 +3,7 @@ Public Class GameControlsTests
     ''' Starts a game as GameTests does: the sample teams loaded on TeamSelect (their load handlers
     ''' called by name, with the file dialog answered), 5-minute quarters, sound off, ADVANCE.
     ''' </summary>
-    Private Function Started() As Gamecenter
+    Private Function Started(Optional clear As Boolean = True) As Gamecenter
         Dim t As New TeamSelect()
         t.Show()
         For Each pick In {({"Button1_Click", "Gulls.pelnorix"}), ({"Button2_Click", "Foxes.pelnorix"})}
@@ -19,6 +19,7 @@ Public Class GameControlsTests
         t.hcoachbutton.Text = "HUMAN COACH"
         t.Advance.PerformClick()
         Dim g = BrivoRix.My.MyProject.Forms.Gamecenter
+        If Not clear Then Return g
         g.CheckStraightSim.Checked = False
         For Each box In {g.CheckDead, g.CheckQuarter, g.Check_Sub, g.Check_Gold, g.Check_Aqua, g.Check_Foul, g.Check_Time}
             box.Checked = False
@@ -80,9 +81,13 @@ Public Class GameControlsTests
                    g.CheckStraightSim.Checked = False
                    Assert.True(g.CheckDead.Enabled)
                    g.AutoplaySlider.Value = 50
-                   Assert.Equal({50, 50}, {BrivoRix.My.MySettings.Default.InitialSlider, BrivoRix.Module1.remember_slider})
+                   g.CheckQuarter.Checked = True
                    g.OptionsButton.PerformClick()
                    Assert.False(g.OptionsPanel.Visible)
+                   Assert.Equal({50, 50}, {BrivoRix.My.MySettings.Default.InitialSlider, BrivoRix.Module1.remember_slider})
+                   g.Dispose()
+                   g = Started(False)
+                   Assert.Equal({False, True, 50}, {g.CheckDead.Checked, g.CheckQuarter.Checked, g.AutoplaySlider.Value})
                    g.Dispose()
                End Sub)
     End Sub
@@ -131,9 +136,9 @@ Public Class GameControlsTests
                    Dim grid = g.Visitorteam
                    Dim bench = Enumerable.Range(0, 12).First(Function(r) CStr(grid(3, r).Value) = "" And Len(CStr(grid(1, r).Value)) >= 3)
                    RollUntil(g, Function() Not g.Label1.Visible)
-                   Ui.Answer("OK")
-                   DoubleClick(grid, bench)
-                   Assert.Equal("", "" & grid(3, bench).Value)
+                   Ui.Answer("OK") : DoubleClick(grid, bench)
+                   Ui.Answer("OK") : DoubleClick(grid, 0)
+                   Assert.Equal({"", "PG"}, {"" & grid(3, bench).Value, "" & grid(3, 0).Value})
                    RollUntil(g, Function() g.Label1.Visible)
                    DoubleClick(grid, bench)
                    DoubleClick(grid, 0)
