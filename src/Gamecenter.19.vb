@@ -335,7 +335,7 @@ Partial Public Class Gamecenter
         play_sound()
         pxp.Refresh()
         If pxp.Text <> dupepxp Then pxpbox.AppendText(Environment.NewLine & "(" & quarter & ") " & _
-            Clock.Text & "   " & vscore & "-" & hscore & "   " & pxp.Text) : pxpbox.Refresh()
+            Clock.Text & "   " & vscore & "-" & hscore & pxpbox_spacer & pxp.Text) : pxpbox.Refresh()
         dupepxp = pxp.Text
     End Sub
 
