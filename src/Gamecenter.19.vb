@@ -180,8 +180,7 @@ Partial Public Class Gamecenter
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Autoplay.Checked = False
         Timer1.Enabled = False
-        OptionsPanel.Visible = False
-        Timer2.Enabled = False
+        If OptionsPanel.Visible = True Then OptionsButton_Click(Nothing, Nothing)
         statbox.Text = linescore()
         statpanel.Location = New Point(0, 130)
         statpanel.BringToFront()
