@@ -1,15 +1,15 @@
 Public Class GameControlsTests
     ''' <summary>
-    ''' Starts a game as GameTests does: the sample teams loaded on TeamSelect (their load handlers
-    ''' called by name, with the file dialog answered), 5-minute quarters, sound off, ADVANCE.
+    ''' Starts a game as GameTests does: the sample teams loaded through SELECT VISITOR and SELECT
+    ''' HOME, 5-minute quarters, sound off, ADVANCE.
     ''' </summary>
     Private Function Started(Optional clear As Boolean = True) As Gamecenter
         Dim t As New TeamSelect()
         t.Show()
-        For Each pick In {({"Button1_Click", "Gulls.pelnorix"}), ({"Button2_Click", "Foxes.pelnorix"})}
-            Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, pick(1)))
-            GetType(TeamSelect).GetMethod(pick(0), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {t, EventArgs.Empty})
-        Next
+        Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix"))
+        t.Button1.PerformClick()
+        Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Foxes.pelnorix"))
+        t.Button2.PerformClick()
         t.formattype.SelectedIndex = 0
         t.periodclocktype.SelectedItem = "05:00"
         t.foulouttype.SelectedIndex = 1
