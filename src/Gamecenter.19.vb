@@ -24,21 +24,11 @@ Partial Public Class Gamecenter
 #Region "autoplay"
 
     ''' <summary>
-    ''' One step of the game as ROLL plays it, with the CPU coaches' calls and the book-keeping
-    ''' that a click on ROLL gets from ROLLBUTTON_Coach. Autoplay and quick sim use this, since
-    ''' ROLL is disabled while they run.
-    ''' </summary>
-    Sub gamestep()
-        ROLLBUTTON_Click(Nothing, Nothing)
-        ROLLBUTTON_Coach(Nothing, Nothing)
-    End Sub
-
-    ''' <summary>
-    ''' Runs after ROLL's own Click handler: the CPU coaches set their calls and subs for the next
+    ''' Ends each ROLL step: the CPU coaches set their calls and subs for the next
     ''' possession, SUB NOW shows at the break after a period, and the timeout buttons follow the
     ''' counts.
     ''' </summary>
-    Private Sub ROLLBUTTON_Coach(sender As Object, e As EventArgs) Handles ROLLBUTTON.Click
+    Private Sub coachstep()
         If vCPUcoach = True Then cpucoach(voffense, Vdefense, vscore - hscore, Visitorteam, vPF, vplayed, vraw)
         If hCPUcoach = True Then cpucoach(hoffense, hdefense, hscore - vscore, Hometeam, hPF, hplayed, hraw)
         If startnewperiod = True Then
@@ -77,7 +67,7 @@ Partial Public Class Gamecenter
         Dim wasgold As Integer = colourcount(Color.Gold)
         Dim wasaqua As Integer = colourcount(Color.Aqua)
         Dim wasout As Integer = fouledout()
-        gamestep()
+        ROLLBUTTON_Click(Nothing, Nothing)
         If gameisover() Or (CheckDead.Checked And Label1.Visible) Or (CheckQuarter.Checked And quarter <> wasquarter) _
             Or (Check_Gold.Checked And colourcount(Color.Gold) > wasgold) Or (Check_Aqua.Checked And colourcount(Color.Aqua) > wasaqua) _
             Or (Check_Foul.Checked And fouledout() > wasout) Or (Check_Time.Checked And time <= 60) Then
@@ -128,7 +118,7 @@ Partial Public Class Gamecenter
         If OptionsPanel.Visible = True Then OptionsButton_Click(Nothing, Nothing)
         Autoplay.Checked = False
         While Not gameisover()
-            gamestep()
+            ROLLBUTTON_Click(Nothing, Nothing)
         End While
     End Sub
 
