@@ -2,10 +2,10 @@ Partial Public Class Gamecenter
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Sets the options panel and the coach captions when the game opens. The stop boxes and the
+    ''' Ends the game's Load: the options panel and the coach captions. The stop boxes and the
     ''' slider come back from their settings, and the coaches from the choices made on TeamSelect.
     ''' </summary>
-    Private Sub Gamecenter_LoadOptions(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub loadoptions()
         CheckDead.Checked = My.Settings.Initial_Check_Dead
         CheckQuarter.Checked = My.Settings.Initial_Check_Quarter
         Check_Sub.Checked = My.Settings.Initial_Check_Sub
