@@ -195,10 +195,6 @@ Partial Public Class Developer
     ''' </summary>
     Private Sub GP1_TextChanged(sender As Object, e As EventArgs) Handles GP1.TextChanged
 
-        ' tryDevelop runs on every change to GP1, including when the box is empty. It runs before
-        ' the row's visibility is updated, so it sees the visibility state from before this edit.
-        tryDevelop()
-
         ' The game count is compared as text, not as a number. Only the exact strings "", "0",
         ' "1", "2" and "3" are turned away here, and MIN1 must be neither empty nor "0". This
         ' keeps an empty GP1 or MIN1 from reaching CInt below.
@@ -301,6 +297,8 @@ Partial Public Class Developer
             End If
 
         End If
+        ' Called last, once the row's boxes are shown or hidden, so it sees this edit.
+        tryDevelop()
 
     End Sub
 
@@ -309,8 +307,6 @@ Partial Public Class Developer
     ''' is past "3" and MIN2 is neither empty nor "0".
     ''' </summary>
     Private Sub GP2_TextChanged(sender As Object, e As EventArgs) Handles GP2.TextChanged
-
-        tryDevelop()
 
         If Not (GP2.Text = "") And
             Not (GP2.Text = "0") And
@@ -399,6 +395,7 @@ Partial Public Class Developer
             End If
 
         End If
+        tryDevelop()
 
     End Sub
 
@@ -406,8 +403,6 @@ Partial Public Class Developer
     ''' Same rule as GP1_TextChanged, applied to row 3 and bound to GP3 only.
     ''' </summary>
     Private Sub GP3_TextChanged(sender As Object, e As EventArgs) Handles GP3.TextChanged
-
-        tryDevelop()
 
         If Not (GP3.Text = "") And
             Not (GP3.Text = "0") And
@@ -496,6 +491,7 @@ Partial Public Class Developer
             End If
 
         End If
+        tryDevelop()
 
     End Sub
 
@@ -503,8 +499,6 @@ Partial Public Class Developer
     ''' Same rule as GP1_TextChanged, applied to row 4 and bound to GP4 only.
     ''' </summary>
     Private Sub GP4_TextChanged(sender As Object, e As EventArgs) Handles GP4.TextChanged
-
-        tryDevelop()
 
         If Not (GP4.Text = "") And
             Not (GP4.Text = "0") And
@@ -593,6 +587,7 @@ Partial Public Class Developer
             End If
 
         End If
+        tryDevelop()
 
     End Sub
 
@@ -600,8 +595,6 @@ Partial Public Class Developer
     ''' Same rule as GP1_TextChanged, applied to row 5 and bound to GP5 only.
     ''' </summary>
     Private Sub GP5_TextChanged(sender As Object, e As EventArgs) Handles GP5.TextChanged
-
-        tryDevelop()
 
         If Not (GP5.Text = "") And
             Not (GP5.Text = "0") And
@@ -690,6 +683,7 @@ Partial Public Class Developer
             End If
 
         End If
+        tryDevelop()
 
     End Sub
 
@@ -697,8 +691,6 @@ Partial Public Class Developer
     ''' Same rule as GP1_TextChanged, applied to row 6 and bound to GP6 only.
     ''' </summary>
     Private Sub GP6_TextChanged(sender As Object, e As EventArgs) Handles GP6.TextChanged
-
-        tryDevelop()
 
         If Not (GP6.Text = "") And
             Not (GP6.Text = "0") And
@@ -788,6 +780,7 @@ Partial Public Class Developer
             End If
 
         End If
+        tryDevelop()
 
     End Sub
 
@@ -795,8 +788,6 @@ Partial Public Class Developer
     ''' Same rule as GP1_TextChanged, applied to row 7 and bound to GP7 only.
     ''' </summary>
     Private Sub GP7_TextChanged(sender As Object, e As EventArgs) Handles GP7.TextChanged
-
-        tryDevelop()
 
         If Not (GP7.Text = "") And
             Not (GP7.Text = "0") And
@@ -885,6 +876,7 @@ Partial Public Class Developer
             End If
 
         End If
+        tryDevelop()
 
     End Sub
 
@@ -892,8 +884,6 @@ Partial Public Class Developer
     ''' Same rule as GP1_TextChanged, applied to row 8 and bound to GP8 only.
     ''' </summary>
     Private Sub GP8_TextChanged(sender As Object, e As EventArgs) Handles GP8.TextChanged
-
-        tryDevelop()
 
         If Not (GP8.Text = "") And
             Not (GP8.Text = "0") And
@@ -982,6 +972,7 @@ Partial Public Class Developer
             End If
 
         End If
+        tryDevelop()
 
     End Sub
 

@@ -6,9 +6,6 @@ Partial Public Class Developer
     ''' whatever visibility their own handlers last set.
     ''' </summary>
     Private Sub GP9_TextChanged(sender As Object, e As EventArgs) Handles GP9.TextChanged
-        ' Called before the guard, so it runs on every edit, including empty or refused text, and
-        ' sees the new GP9 value.
-        tryDevelop()
         ' Row 9 needs a games-played text other than "", "0", "1", "2" or "3", and a minutes text
         ' other than "" or "0". These are exact string matches on the text as typed, not on its
         ' numeric value. VB's And evaluates every comparison, and none of them can throw.
@@ -75,6 +72,8 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        ' Called last, once the row's boxes are shown or hidden, so it sees this edit.
+        tryDevelop()
     End Sub
 
     ''' <summary>
@@ -82,8 +81,6 @@ Partial Public Class Developer
     ''' edits.
     ''' </summary>
     Private Sub GP10_TextChanged(sender As Object, e As EventArgs) Handles GP10.TextChanged
-        ' Runs before the visibility update, whatever the text holds.
-        tryDevelop()
         If GP10.Text <> "" And GP10.Text <> "0" And GP10.Text <> "1" And GP10.Text <> "2" And GP10.Text <> "3" And MIN10.Text <> "" And MIN10.Text <> "0" Then
             ' With GP10 "4" and MIN10 "63.6", CInt turns the minutes into 64, so the ratio is 16.0
             ' and the row shows.
@@ -137,13 +134,14 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        ' Called last, once the row's boxes are shown or hidden, so it sees this edit.
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Applies the same rule to row 11, firing on GP11 edits and reading MIN11.
     ''' </summary>
     Private Sub GP11_TextChanged(sender As Object, e As EventArgs) Handles GP11.TextChanged
-        tryDevelop()
         ' "4" is the smallest single-digit games text accepted. Multi-digit texts such as "10"
         ' pass because only the listed exact texts are refused.
         If GP11.Text <> "" And GP11.Text <> "0" And GP11.Text <> "1" And GP11.Text <> "2" And GP11.Text <> "3" And MIN11.Text <> "" And MIN11.Text <> "0" Then
@@ -200,13 +198,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Applies the same rule to row 12, firing on GP12 edits and reading MIN12.
     ''' </summary>
     Private Sub GP12_TextChanged(sender As Object, e As EventArgs) Handles GP12.TextChanged
-        tryDevelop()
         ' Both boxes are checked even though only GP12 changed, because the ratio needs both
         ' values.
         If GP12.Text <> "" And GP12.Text <> "0" And GP12.Text <> "1" And GP12.Text <> "2" And GP12.Text <> "3" And MIN12.Text <> "" And MIN12.Text <> "0" Then
@@ -263,6 +261,7 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
@@ -270,8 +269,6 @@ Partial Public Class Developer
     ''' MIN1 edits.
     ''' </summary>
     Private Sub MIN1_TextChanged(sender As Object, e As EventArgs) Handles MIN1.TextChanged
-        ' Called first, even for empty or partial minutes text.
-        tryDevelop()
         ' A minutes text of "0" would give a ratio of 0 anyway. The guard sends it to the hide
         ' branch without dividing.
         If GP1.Text <> "" And GP1.Text <> "0" And GP1.Text <> "1" And GP1.Text <> "2" And GP1.Text <> "3" And MIN1.Text <> "" And MIN1.Text <> "0" Then
@@ -327,13 +324,14 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        ' Called last, once the row's boxes are shown or hidden, so it sees this edit.
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Applies the same rule to row 2, firing on MIN2 edits and reading GP2.
     ''' </summary>
     Private Sub MIN2_TextChanged(sender As Object, e As EventArgs) Handles MIN2.TextChanged
-        tryDevelop()
         ' GP2 below "4" as exact text keeps the row hidden however many minutes are entered.
         If GP2.Text <> "" And GP2.Text <> "0" And GP2.Text <> "1" And GP2.Text <> "2" And GP2.Text <> "3" And MIN2.Text <> "" And MIN2.Text <> "0" Then
             ' With GP2 "8", 128 minutes gives 16.0 and shows, while 127 gives 15.875 and stays
@@ -387,13 +385,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Applies the same rule to row 3, firing on MIN3 edits and reading GP3.
     ''' </summary>
     Private Sub MIN3_TextChanged(sender As Object, e As EventArgs) Handles MIN3.TextChanged
-        tryDevelop()
         ' Text is compared before any conversion, so a non-numeric entry that passes these checks
         ' reaches CInt.
         If GP3.Text <> "" And GP3.Text <> "0" And GP3.Text <> "1" And GP3.Text <> "2" And GP3.Text <> "3" And MIN3.Text <> "" And MIN3.Text <> "0" Then
@@ -449,13 +447,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Applies the same rule to row 4, firing on MIN4 edits and reading GP4.
     ''' </summary>
     Private Sub MIN4_TextChanged(sender As Object, e As EventArgs) Handles MIN4.TextChanged
-        tryDevelop()
         If GP4.Text <> "" And GP4.Text <> "0" And GP4.Text <> "1" And GP4.Text <> "2" And GP4.Text <> "3" And MIN4.Text <> "" And MIN4.Text <> "0" Then
             ' With GP4 "6", 96 minutes gives 16.0 and shows, while 95 gives about 15.83 and stays
             ' hidden.
@@ -508,13 +506,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Applies the same rule to row 5, firing on MIN5 edits and reading GP5.
     ''' </summary>
     Private Sub MIN5_TextChanged(sender As Object, e As EventArgs) Handles MIN5.TextChanged
-        tryDevelop()
         If GP5.Text <> "" And GP5.Text <> "0" And GP5.Text <> "1" And GP5.Text <> "2" And GP5.Text <> "3" And MIN5.Text <> "" And MIN5.Text <> "0" Then
             ' CInt rounds "79.5" to 80, so 80 over 5 games gives 16.0 and shows.
             If (CInt(MIN5.Text) / CInt(GP5.Text)) > 15.9 Then
@@ -566,13 +564,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Applies the same rule to row 6, firing on MIN6 edits and reading GP6.
     ''' </summary>
     Private Sub MIN6_TextChanged(sender As Object, e As EventArgs) Handles MIN6.TextChanged
-        tryDevelop()
         If GP6.Text <> "" And GP6.Text <> "0" And GP6.Text <> "1" And GP6.Text <> "2" And GP6.Text <> "3" And MIN6.Text <> "" And MIN6.Text <> "0" Then
             ' With GP6 "7", 112 minutes gives 16.0 and shows, while 111 gives about 15.86 and
             ' stays hidden.
@@ -626,6 +624,7 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
 End Class

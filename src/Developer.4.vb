@@ -6,7 +6,6 @@ Partial Public Class Developer
     ''' so the row updates on the next minutes change. tryDevelop runs before any visibility is set.
     ''' </summary>
     Private Sub MIN7_TextChanged(sender As Object, e As EventArgs) Handles MIN7.TextChanged
-        tryDevelop()
         ' Games must be more than three and minutes nonzero. The tests compare exact text, so only
         ' plainly written counts like "3" are caught; empty or "0" games is rejected here, so the
         ' division below never divides by zero.
@@ -74,13 +73,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Same rule as MIN7_TextChanged, applied to row 8 (GP8, MIN8 and its stat boxes).
     ''' </summary>
     Private Sub MIN8_TextChanged(sender As Object, e As EventArgs) Handles MIN8.TextChanged
-        tryDevelop()
         If GP8.Text <> "" And GP8.Text <> "0" And GP8.Text <> "1" And GP8.Text <> "2" And GP8.Text <> "3" And MIN8.Text <> "" And MIN8.Text <> "0" Then
             ' Double division with a strict test against 15.9; for example, 48 minutes over 3
             ' games never gets here because three games is rejected above.
@@ -136,13 +135,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Same rule as MIN7_TextChanged, applied to row 9.
     ''' </summary>
     Private Sub MIN9_TextChanged(sender As Object, e As EventArgs) Handles MIN9.TextChanged
-        tryDevelop()
         If GP9.Text <> "" And GP9.Text <> "0" And GP9.Text <> "1" And GP9.Text <> "2" And GP9.Text <> "3" And MIN9.Text <> "" And MIN9.Text <> "0" Then
             If CInt(MIN9.Text) / CInt(GP9.Text) > 15.9 Then
                 FGM9.Visible = True
@@ -195,13 +194,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Same rule as MIN7_TextChanged, applied to row 10.
     ''' </summary>
     Private Sub MIN10_TextChanged(sender As Object, e As EventArgs) Handles MIN10.TextChanged
-        tryDevelop()
         If GP10.Text <> "" And GP10.Text <> "0" And GP10.Text <> "1" And GP10.Text <> "2" And GP10.Text <> "3" And MIN10.Text <> "" And MIN10.Text <> "0" Then
             If CInt(MIN10.Text) / CInt(GP10.Text) > 15.9 Then
                 FGM10.Visible = True
@@ -254,13 +253,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Same rule as MIN7_TextChanged, applied to row 11.
     ''' </summary>
     Private Sub MIN11_TextChanged(sender As Object, e As EventArgs) Handles MIN11.TextChanged
-        tryDevelop()
         If GP11.Text <> "" And GP11.Text <> "0" And GP11.Text <> "1" And GP11.Text <> "2" And GP11.Text <> "3" And MIN11.Text <> "" And MIN11.Text <> "0" Then
             If CInt(MIN11.Text) / CInt(GP11.Text) > 15.9 Then
                 FGM11.Visible = True
@@ -313,13 +312,13 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
     ''' <summary>
     ''' Same rule as MIN7_TextChanged, applied to row 12.
     ''' </summary>
     Private Sub MIN12_TextChanged(sender As Object, e As EventArgs) Handles MIN12.TextChanged
-        tryDevelop()
         If GP12.Text <> "" And GP12.Text <> "0" And GP12.Text <> "1" And GP12.Text <> "2" And GP12.Text <> "3" And MIN12.Text <> "" And MIN12.Text <> "0" Then
             If CInt(MIN12.Text) / CInt(GP12.Text) > 15.9 Then
                 FGM12.Visible = True
@@ -372,6 +371,7 @@ Partial Public Class Developer
                 Disclaimer.Visible = True
             End If
         End If
+        tryDevelop()
     End Sub
 
 End Class

@@ -71,9 +71,9 @@ Partial Public Class Developer
                 sw.WriteLine(vraw(187) & "," & vraw(188) & "," & vraw(189) & ",")
                 sw.WriteLine(vraw(190) & "," & vraw(191) & "," & vraw(192) & ",")
                 sw.WriteLine(vraw(193) & "," & vraw(194) & "," & vraw(195) & ",")
-                ' This is the only line without a trailing comma and holds just 2 values, so the
-                ' file stores 198 values in all (indices 0–197).
-                sw.WriteLine(vraw(196) & "," & vraw(197))
+                ' This is the only line without a trailing comma. It holds 196 and 197 and the fields
+                ' after them as they were loaded (a third jersey is 198–206).
+                sw.WriteLine(String.Join(",", vraw, 196, UBound(vraw) - 195))
             End Using
             MessageBox.Show("Your team has been saved successfully.")
         End If

@@ -29,8 +29,8 @@ Partial Public Class Gamecenter
     ''' counts.
     ''' </summary>
     Private Sub coachstep()
-        If vCPUcoach = True Then cpucoach(voffense, Vdefense, vscore - hscore, Visitorteam, vPF, vplayed, vraw)
-        If hCPUcoach = True Then cpucoach(hoffense, hdefense, hscore - vscore, Hometeam, hPF, hplayed, hraw)
+        If vCPUcoach = True Then cpucoach(voffense, Vdefense, vscore - hscore, Visitorteam, vPF)
+        If hCPUcoach = True Then cpucoach(hoffense, hdefense, hscore - vscore, Hometeam, hPF)
         If startnewperiod = True Then
             Label1.Visible = True
             Label4.Visible = True
@@ -248,11 +248,11 @@ Partial Public Class Gamecenter
 #Region "subs and coaches"
 
     Private Sub Visitorteam_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Visitorteam.CellDoubleClick
-        makesub(Visitorteam, Label1, visitorname, vPF, vplayed, vsubA, vsubB, vexecutesub, e.RowIndex)
+        makesub(Visitorteam, Label1, visitorname, vPF, vsubA, vsubB, vexecutesub, e.RowIndex)
     End Sub
 
     Private Sub Hometeam_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Hometeam.CellDoubleClick
-        makesub(Hometeam, Label4, homename, hPF, hplayed, hsubA, hsubB, hexecutesub, e.RowIndex)
+        makesub(Hometeam, Label4, homename, hPF, hsubA, hsubB, hexecutesub, e.RowIndex)
     End Sub
 
     ''' <summary>
@@ -261,7 +261,7 @@ Partial Public Class Gamecenter
     ''' again cancels. Subs need a dead ball (SUB NOW showing), and a fouled-out player cannot come
     ''' back in.
     ''' </summary>
-    Sub makesub(grid As DataGridView, subnow As Label, teamname As Label, pf() As Integer, played() As Integer, _
+    Sub makesub(grid As DataGridView, subnow As Label, teamname As Label, pf() As Integer, _
         ByRef subA As Integer, ByRef subB As Integer, ByRef executesub As Boolean, row As Integer)
         If row < 0 Then Exit Sub
         Dim cell As String = grid.Item(1, row).Value
@@ -290,7 +290,7 @@ Partial Public Class Gamecenter
         ElseIf (slotA = "" And pf(subA) >= Foul_Out) Or (slotB = "" And pf(subB) >= Foul_Out) Then
             MsgBox("A player who has fouled out cannot come back in.")
         Else
-            swapslots(grid, pf, played, subA, subB)
+            swapslots(grid, subA, subB)
         End If
 
         subA = 12
@@ -306,16 +306,14 @@ Partial Public Class Gamecenter
     ''' <summary>
     ''' Swaps two players' on-court slots, logs it and sounds the sub horn.
     ''' </summary>
-    Sub swapslots(grid As DataGridView, pf() As Integer, played() As Integer, a As Integer, b As Integer)
+    Sub swapslots(grid As DataGridView, a As Integer, b As Integer)
         Dim slotA As String = grid.Item(3, a).Value
         Dim slotB As String = grid.Item(3, b).Value
         grid.Item(3, a).Value = slotB
         grid.Item(3, b).Value = slotA
         If slotA = "" Then
-            played(a) = 1
             pxp.Text = grid.Item(1, a).Value & " checks in for " & grid.Item(1, b).Value & "."
         ElseIf slotB = "" Then
-            played(b) = 1
             pxp.Text = grid.Item(1, b).Value & " checks in for " & grid.Item(1, a).Value & "."
         Else
             pxp.Text = grid.Item(1, a).Value & " and " & grid.Item(1, b).Value & " swap positions."
@@ -343,8 +341,8 @@ Partial Public Class Gamecenter
     ''' clock, and a bench player at the same position (any bench player if none) for a player who
     ''' has fouled out.
     ''' </summary>
-    Sub cpucoach(offense As ComboBox, defense As ComboBox, lead As Integer, grid As DataGridView, pf() As Integer, played() As Integer, raw() As String)
-        Dim late As Boolean = quarter >= 4 And time <= 180
+    Sub cpucoach(offense As ComboBox, defense As ComboBox, lead As Integer, grid As DataGridView, pf() As Integer)
+        Dim late As Boolean = quarter >= periods() And time <= 180
         Dim playcall As String = "Normal Offense"
         If time <= 24 And offense.FindString("Last Shot 2") >= 0 Then
             If lead = -3 Then playcall = "Last Shot 3" Else playcall = "Last Shot 2"
@@ -371,7 +369,7 @@ Partial Public Class Gamecenter
                         If b = -1 Then b = k
                     End If
                 Next
-                If b >= 0 Then swapslots(grid, pf, played, r, b)
+                If b >= 0 Then swapslots(grid, r, b)
             End If
         Next
     End Sub

@@ -103,7 +103,7 @@ Partial Public Class TeamSelect
 
     ''' <summary>
     ''' Puts back the choices saved by the handlers of this screen. A blank saved text keeps the
-    ''' designer's caption. Speed_Sim comes last, as its handler changes the coaches and sound.
+    ''' designer's caption. Speed_Sim comes before the captions, as its handler changes the coaches and sound.
     ''' </summary>
     Private Sub TeamSelect_Load(sender As Object, e As EventArgs) Handles Me.Load
         formattype.SelectedIndex = My.Settings.InitialFormat
@@ -117,10 +117,10 @@ Partial Public Class TeamSelect
         PlayoffBox.Checked = My.Settings.InitialPlayoff
         If savedNeuName <> "" Then NName.Text = savedNeuName
         If savedNewCap <> "" Then NCapacity.Text = savedNewCap
+        Speed_Sim.Checked = My.Settings.InitialAutosim
         If My.Settings.InititalSound <> "" Then soundbutton.Text = My.Settings.InititalSound
         If My.Settings.InitialVCoach <> "" Then vcoachbutton.Text = My.Settings.InitialVCoach
         If My.Settings.InitialHCoach <> "" Then hcoachbutton.Text = My.Settings.InitialHCoach
-        Speed_Sim.Checked = My.Settings.InitialAutosim
     End Sub
 
     Private Sub formattype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles formattype.SelectedIndexChanged

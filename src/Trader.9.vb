@@ -27,9 +27,10 @@ Partial Public Class Trader
     ''' <summary>
     ''' Writes one team in the layout the developer saves. The player fields (22-153 and 160-195)
     ''' are taken from the grid as trades and pastes left it; grid column 2 holds no field. Every
-    ''' other field is written as loaded. The chosen folder is kept in the setting passed in.
+    ''' other field, a third jersey after 197 included, is written as loaded; a file of 196 or
+    ''' 197 fields gets the last two empty, as in the developer. The chosen folder is kept in the setting passed in.
     ''' </summary>
-    Private Sub SaveTeam(raw() As String, grid As DataGridView, ByRef InitialSave As String)
+    Private Sub SaveTeam(ByRef raw() As String, grid As DataGridView, ByRef InitialSave As String)
         Dim savefile As New SaveFileDialog()
         savefile.FileName = raw(0)
         savefile.InitialDirectory = InitialSave
@@ -37,6 +38,7 @@ Partial Public Class Trader
         savefile.RestoreDirectory = True
         If savefile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             InitialSave = Path.GetDirectoryName(savefile.FileName)
+            If UBound(raw) < 197 Then ReDim Preserve raw(197)
             For k = 0 To 11
                 For j = 0 To 10
                     raw(22 + 11 * k + j) = grid(If(j < 2, j, j + 1), k).Value
@@ -58,7 +60,7 @@ Partial Public Class Trader
                 For n = 160 To 193 Step 3
                     sw.WriteLine(String.Join(",", raw, n, 3) & ",")
                 Next
-                sw.WriteLine(raw(196) & "," & raw(197))
+                sw.WriteLine(String.Join(",", raw, 196, UBound(raw) - 195))
             End Using
             MessageBox.Show("Your team has been saved successfully.")
         End If

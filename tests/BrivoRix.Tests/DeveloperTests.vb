@@ -2,7 +2,7 @@ Imports System.Reflection
 
 Public Class DeveloperTests
     ''' <summary>Opens a developer screen and loads a team file through LOAD and its file dialog.</summary>
-    Private Shared Function Loaded(file As String) As Developer
+    Friend Shared Function Loaded(file As String) As Developer
         Dim d As New Developer()
         d.Show()
         Ui.ChooseFile(file)
@@ -17,7 +17,7 @@ Public Class DeveloperTests
     ''' <summary>
     ''' Row 5 plays a full season (GP 20, MIN 600), row 7 too few games (3), the rest none; then DEVELOP.
     ''' </summary>
-    Private Shared Sub Develop(d As Developer)
+    Friend Shared Sub Develop(d As Developer)
         For r = 1 To 12
             Box(d, "GP" & r).Text = If(r = 5, "20", If(r = 7, "3", "0"))
             Box(d, "MIN" & r).Text = If(r = 5, "600", If(r = 7, "90", "0"))
@@ -29,7 +29,7 @@ Public Class DeveloperTests
     End Sub
 
     ''' <summary>Saves through SAVE into a new temp file, answering the dialog and the notice.</summary>
-    Private Shared Function Saved(d As Developer) As String
+    Friend Shared Function Saved(d As Developer) As String
         Dim f = Path.Combine(Path.GetTempPath(), "dev" & Guid.NewGuid().ToString("N") & ".pelnorix")
         Ui.ChooseFile(f)
         Ui.WhenDialog(Sub(dlg) Ui.Answer("OK"))
@@ -120,6 +120,28 @@ Public Class DeveloperTests
                    d2.Close()
                    File.Delete(f)
                    File.Delete(src)
+               End Sub)
+    End Sub
+
+    ''' <summary>A row that qualifies shows its twelve boxes empty; DEVELOP waits until they are filled.</summary>
+    <Fact>
+    Sub DevelopStaysDisabledUntilEveryShownBoxIsFilled()
+        Ui.Run(Sub()
+                   Dim d = Loaded(Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix"))
+                   For r = 1 To 12
+                       Box(d, "GP" & r).Text = "0"
+                       Box(d, "MIN" & r).Text = "0"
+                   Next
+                   Assert.True(d.DevelopButton.Enabled)
+                   d.GP3.Text = "20"
+                   d.MIN3.Text = "500"
+                   Assert.True(d.PPG3.Visible)
+                   Assert.False(d.DevelopButton.Enabled)
+                   For Each s In {"FGM", "FGA", "THREEM", "THREEA", "FTM", "FTA", "REB", "ASSIST", "STEAL", "BLOCK", "FOUL", "PPG"}
+                       Box(d, s & "3").Text = "1"
+                   Next
+                   Assert.True(d.DevelopButton.Enabled)
+                   d.Close()
                End Sub)
     End Sub
 

@@ -46,6 +46,12 @@ Public Class GameControlsTests
         Return line.Substring(12).Split(" ".ToCharArray, StringSplitOptions.RemoveEmptyEntries).Select(Function(x) CInt(x)).ToArray()
     End Function
 
+    ''' <summary>The visitors' (side 1) or the home team's (side 2) score logged at each buzzer.</summary>
+    Private Function Buzzers(g As Gamecenter, side As Integer) As Integer()
+        Return g.pxpbox.Lines.Select(Function(l) System.Text.RegularExpressions.Regex.Match(l, "^\(\d+\) \S+ +(\d+)-(\d+) +(That's the end|End of|FINAL)")) _
+            .Where(Function(m) m.Success).Select(Function(m) CInt(m.Groups(side).Value)).ToArray()
+    End Function
+
     <Fact>
     Sub AutoplayStopsAtATickedStopAndGoesOnWhenTickedAgain()
         Ui.Run(Sub()
@@ -116,10 +122,14 @@ Public Class GameControlsTests
                    For Each final In {False, True}
                        g.Button4.PerformClick()
                        Assert.True(g.statpanel.Visible And g.returnbutton.Visible And g.savestatsbutton.Visible And g.exportButton.Visible And Not g.ROLLBUTTON.Visible)
-                       For Each t As String() In {New String() {BrivoRix.Module1.vraw(1), g.vscoreboard.Text}, New String() {BrivoRix.Module1.hraw(1), g.hscoreboard.Text}}
+                       For Each t As String() In {New String() {BrivoRix.Module1.vraw(1), g.vscoreboard.Text, "1"}, New String() {BrivoRix.Module1.hraw(1), g.hscoreboard.Text, "2"}}
                            Dim q = LineScore(g, t(0))
                            Assert.Equal(CInt(t(1)), q.Last)
-                           Assert.Equal(q.Last, q.Take(q.Length - 1).Sum)
+                           Dim b = Buzzers(g, CInt(t(2)))
+                           Assert.NotEmpty(b)
+                           For p = 1 To Math.Min(b.Length, 4)
+                               Assert.Equal(b(p - 1) - If(p > 1, b(p - 2), 0), q(p - 1))
+                           Next
                        Next
                        g.returnbutton.PerformClick()
                        Assert.True(g.ROLLBUTTON.Visible And g.Button4.Visible And Not g.statpanel.Visible)

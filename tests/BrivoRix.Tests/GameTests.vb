@@ -172,6 +172,30 @@ Public Class GameTests
                       End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Every possession starts at 0:01, as after an intentional foul at 0:03: the hurried plays that
+    ''' leave 2 or 3 seconds must not wind the clock back up, and each period still ends at 0:00.
+    ''' </summary>
+    <Fact>
+    Sub APlayNeverLeavesMoreTimeThanThePossessionStartedWith()
+        Play("05:00", Sub(gc)
+                          Dim q = 0, t = 0
+                          RollUntil(gc, Function()
+                                            If BrivoRix.Module1.quarter = q Then Assert.True(BrivoRix.Module1.time <= t, "the clock rose from " & t & " to " & BrivoRix.Module1.time)
+                                            If Not (BrivoRix.Module1.Tipstart Or BrivoRix.Module1.shotresult Or BrivoRix.Module1.startnewperiod Or BrivoRix.Module1.firstof2FT Or BrivoRix.Module1.secondof2FT Or BrivoRix.Module1.firstof3FT Or BrivoRix.Module1.secondof3FT Or BrivoRix.Module1.and1shot) _
+                                                And BrivoRix.Module1.time > 1 Then BrivoRix.Module1.time = 1
+                                            q = BrivoRix.Module1.quarter
+                                            t = BrivoRix.Module1.time
+                                            Return False
+                                        End Function)
+                          Dim buzzers = gc.pxpbox.Lines.Where(Function(l) l.Contains("end of period") Or l.Contains("FINAL")).ToArray()
+                          Assert.True(buzzers.Length >= 4)
+                          For Each l In buzzers
+                              Assert.True(l.Contains(") 00:00 "), l)
+                          Next
+                      End Sub)
+    End Sub
+
     <Fact>
     Sub ATieAfterRegulationGoesToOvertimeWithANewTip()
         Play("05:00", Sub(gc)

@@ -83,15 +83,16 @@ Public Class TeamSelectTests
                        b.PerformClick()
                    Next
                    a.Close()
-                   Dim n = Shown()
+                   Dim n = Shown(Gulls)
                    Assert.Equal({1, 4, 0, 0, 1, 3}, {n.formattype.SelectedIndex, n.periodclocktype.SelectedIndex, n.shotclocktype.SelectedIndex, n.foulouttype.SelectedIndex, n.technicalfoultype.SelectedIndex, n.TimeoutSituation.SelectedIndex})
                    Assert.Equal({False, True, True, False}, {n.AllowInjuries.Checked, n.HCAdv.Checked, n.PlayoffBox.Checked, n.Speed_Sim.Checked})
                    Assert.Equal({"Pier Dome", "9000", "SOUND OFF", "CPU COACH", "HUMAN COACH"}, {n.NName.Text, n.NCapacity.Text, n.soundbutton.Text, n.vcoachbutton.Text, n.hcoachbutton.Text})
-                   ' Fast Autosim is put back last, so it still makes both coaches CPU.
+                   ' Fast Autosim comes back before the captions, so a choice made after ticking it stays.
                    n.Speed_Sim.Checked = True
+                   n.soundbutton.PerformClick() : n.vcoachbutton.PerformClick()
                    n.Close()
                    Dim s = Shown()
-                   Assert.Equal({"True", "CPU COACH"}, {CStr(s.Speed_Sim.Checked), s.hcoachbutton.Text})
+                   Assert.Equal({"True", "SOUND ON", "HUMAN COACH"}, {CStr(s.Speed_Sim.Checked), s.soundbutton.Text, s.vcoachbutton.Text})
                    s.Close()
                End Sub)
     End Sub

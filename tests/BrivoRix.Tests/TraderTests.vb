@@ -85,6 +85,42 @@ Public Class TraderTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A team with a third jersey (207 fields) traded with a team of 196 fields: both save, the
+    ''' jersey survives the trader's and then the developer's SAVE, and team select offers it.
+    ''' </summary>
+    <Fact>
+    Sub SavesKeepTheThirdJerseyAndPadAShortTeam()
+        Ui.Run(Sub()
+                   Dim third = TempTeam(), shortTeam = TempTeam()
+                   IO.File.WriteAllText(third, IO.File.ReadAllText(Gulls).TrimEnd() & ",1,2,3,4,5,6,7,8,9")
+                   IO.File.WriteAllText(shortTeam, String.Join(",", Fields(Foxes).Take(196)))
+                   Dim t = Load(third, shortTeam)
+                   DoubleClick(t.Visitorteam, 1)
+                   DoubleClick(t.Hometeam, 6)
+                   Ui.Answer("Yes")
+                   t.TRADE.PerformClick()
+                   Dim fa = TempTeam(), fb = TempTeam()
+                   Save(t.Button5, fa)
+                   Save(t.Button6, fb)
+                   t.Close()
+                   Assert.Equal({207, 198}, {Fields(fa).Length, Fields(fb).Length})
+                   Dim d = DeveloperTests.Loaded(fa)
+                   DeveloperTests.Develop(d)
+                   Dim fd = DeveloperTests.Saved(d)
+                   d.Close()
+                   Assert.Equal(Fields(fa).Skip(196), Fields(fd).Skip(196))
+                   Dim ts As New TeamSelect()
+                   ts.Show()
+                   Ui.ChooseFile(fd)
+                   ts.Button1.PerformClick()
+                   ts.vjerseysel.PerformClick()
+                   ts.vjerseysel.PerformClick()
+                   Assert.Equal("THIRD JERSEY", ts.vjerseysel.Text)
+                   ts.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Sub BackAndExitAskAndNoKeepsTheScreen()
         Ui.Run(Sub()
