@@ -103,7 +103,8 @@ Partial Public Class TeamSelect
 
     ''' <summary>
     ''' Puts back the choices saved by the handlers of this screen. A blank saved text keeps the
-    ''' designer's caption. Speed_Sim comes before the captions, as its handler changes the coaches and sound.
+    ''' designer's caption. Speed_Sim comes before the captions, as its handler changes the coaches
+    ''' and sound.
     ''' </summary>
     Private Sub TeamSelect_Load(sender As Object, e As EventArgs) Handles Me.Load
         formattype.SelectedIndex = My.Settings.InitialFormat

@@ -28,7 +28,8 @@ Partial Public Class Trader
     ''' Writes one team in the layout the developer saves. The player fields (22-153 and 160-195)
     ''' are taken from the grid as trades and pastes left it; grid column 2 holds no field. Every
     ''' other field, a third jersey after 197 included, is written as loaded; a file of 196 or
-    ''' 197 fields gets the last two empty, as in the developer. The chosen folder is kept in the setting passed in.
+    ''' 197 fields gets the last two empty, as in the developer. The chosen folder is kept in the
+    ''' setting passed in.
     ''' </summary>
     Private Sub SaveTeam(ByRef raw() As String, grid As DataGridView, ByRef InitialSave As String)
         Dim savefile As New SaveFileDialog()
