@@ -196,8 +196,8 @@ Partial Public Class Developer
     Private Sub GP1_TextChanged(sender As Object, e As EventArgs) Handles GP1.TextChanged
 
         ' The game count is compared as text, not as a number. Only the exact strings "", "0",
-        ' "1", "2" and "3" are turned away here, and MIN1 must be neither empty nor "0". This
-        ' keeps an empty GP1 or MIN1 from reaching CInt below.
+        ' "1", "2" and "3" are turned away here, and MIN1 must be neither empty nor "0". Text
+        ' that still is not a number, or zero games such as "00", counts as 0 minutes per game.
         If Not (GP1.Text = "") And
             Not (GP1.Text = "0") And
             Not (GP1.Text = "1") And
@@ -209,7 +209,7 @@ Partial Public Class Developer
             ' 64 minutes over 4 games is 16.0 and qualifies, while 63 over 4 is 15.75 and does
             ' not. The test is strict, so 159 minutes over 10 games (exactly 15.9) fails and 160
             ' over 10 passes.
-            If (CInt(MIN1.Text) / CInt(GP1.Text) > 15.9) Then
+            If MinutesPerGame(MIN1.Text, GP1.Text) > 15.9 Then
                 FGM1.Visible = True
                 FGA1.Visible = True
                 THREEM1.Visible = True
@@ -316,7 +316,7 @@ Partial Public Class Developer
             Not (MIN2.Text = "") And
             Not (MIN2.Text = "0") Then
             ' Double division, so for example 80 minutes over 5 games is 16.0 and passes.
-            If (CInt(MIN2.Text) / CInt(GP2.Text) > 15.9) Then
+            If MinutesPerGame(MIN2.Text, GP2.Text) > 15.9 Then
                 FGM2.Visible = True
                 FGA2.Visible = True
                 THREEM2.Visible = True
@@ -412,7 +412,7 @@ Partial Public Class Developer
             Not (MIN3.Text = "") And
             Not (MIN3.Text = "0") Then
             ' Double division, so for example 70 minutes over 4 games is 17.5 and passes.
-            If (CInt(MIN3.Text) / CInt(GP3.Text) > 15.9) Then
+            If MinutesPerGame(MIN3.Text, GP3.Text) > 15.9 Then
                 FGM3.Visible = True
                 FGA3.Visible = True
                 THREEM3.Visible = True
@@ -508,7 +508,7 @@ Partial Public Class Developer
             Not (MIN4.Text = "") And
             Not (MIN4.Text = "0") Then
             ' Double division, so for example 95 minutes over 6 games is about 15.83 and fails.
-            If (CInt(MIN4.Text) / CInt(GP4.Text) > 15.9) Then
+            If MinutesPerGame(MIN4.Text, GP4.Text) > 15.9 Then
                 FGM4.Visible = True
                 FGA4.Visible = True
                 THREEM4.Visible = True
@@ -604,7 +604,7 @@ Partial Public Class Developer
             Not (MIN5.Text = "") And
             Not (MIN5.Text = "0") Then
             ' Double division, so for example 96 minutes over 6 games is 16.0 and passes.
-            If (CInt(MIN5.Text) / CInt(GP5.Text) > 15.9) Then
+            If MinutesPerGame(MIN5.Text, GP5.Text) > 15.9 Then
                 FGM5.Visible = True
                 FGA5.Visible = True
                 THREEM5.Visible = True
@@ -701,7 +701,7 @@ Partial Public Class Developer
             Not (MIN6.Text = "0") Then
             ' Double division. The comparison is strict, so an average of exactly 15.9 leaves the
             ' row hidden.
-            If (CInt(MIN6.Text) / CInt(GP6.Text) > 15.9) Then
+            If MinutesPerGame(MIN6.Text, GP6.Text) > 15.9 Then
                 FGM6.Visible = True
                 FGA6.Visible = True
                 THREEM6.Visible = True
@@ -797,7 +797,7 @@ Partial Public Class Developer
             Not (MIN7.Text = "") And
             Not (MIN7.Text = "0") Then
             ' Double division, so for example 112 minutes over 7 games is 16.0 and passes.
-            If (CInt(MIN7.Text) / CInt(GP7.Text) > 15.9) Then
+            If MinutesPerGame(MIN7.Text, GP7.Text) > 15.9 Then
                 FGM7.Visible = True
                 FGA7.Visible = True
                 THREEM7.Visible = True
@@ -893,7 +893,7 @@ Partial Public Class Developer
             Not (MIN8.Text = "") And
             Not (MIN8.Text = "0") Then
             ' Double division, so for example 127 minutes over 8 games is 15.875 and fails.
-            If (CInt(MIN8.Text) / CInt(GP8.Text) > 15.9) Then
+            If MinutesPerGame(MIN8.Text, GP8.Text) > 15.9 Then
                 FGM8.Visible = True
                 FGA8.Visible = True
                 THREEM8.Visible = True

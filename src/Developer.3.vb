@@ -10,12 +10,12 @@ Partial Public Class Developer
         ' other than "" or "0". These are exact string matches on the text as typed, not on its
         ' numeric value. VB's And evaluates every comparison, and none of them can throw.
         If GP9.Text <> "" And GP9.Text <> "0" And GP9.Text <> "1" And GP9.Text <> "2" And GP9.Text <> "3" And MIN9.Text <> "" And MIN9.Text <> "0" Then
-            ' CInt throws InvalidCastException for text that is not a number, and it rounds
+            ' Text that is not a number, or zero games, counts as 0 minutes per game. CInt rounds
             ' decimal text to the nearest even integer. The / operator divides as Double, so 63
             ' minutes over 4 games is 15.75 and stays hidden, while 64 over 4 is 16.0 and shows.
             ' At 10 games, 159 minutes gives exactly 15.9, which is not greater, so 160 is the
             ' least that shows.
-            If (CInt(MIN9.Text) / CInt(GP9.Text)) > 15.9 Then
+            If MinutesPerGame(MIN9.Text, GP9.Text) > 15.9 Then
                 ' A row's twelve stat fields are always shown or hidden together. That lets FGM
                 ' stand for the whole row in the notice checks below.
                 FGM9.Visible = True
@@ -84,7 +84,7 @@ Partial Public Class Developer
         If GP10.Text <> "" And GP10.Text <> "0" And GP10.Text <> "1" And GP10.Text <> "2" And GP10.Text <> "3" And MIN10.Text <> "" And MIN10.Text <> "0" Then
             ' With GP10 "4" and MIN10 "63.6", CInt turns the minutes into 64, so the ratio is 16.0
             ' and the row shows.
-            If (CInt(MIN10.Text) / CInt(GP10.Text)) > 15.9 Then
+            If MinutesPerGame(MIN10.Text, GP10.Text) > 15.9 Then
                 FGM10.Visible = True
                 FGA10.Visible = True
                 THREEM10.Visible = True
@@ -147,7 +147,7 @@ Partial Public Class Developer
         If GP11.Text <> "" And GP11.Text <> "0" And GP11.Text <> "1" And GP11.Text <> "2" And GP11.Text <> "3" And MIN11.Text <> "" And MIN11.Text <> "0" Then
             ' At 12 games, 191 minutes gives about 15.92 and shows, while 190 gives about 15.83
             ' and stays hidden.
-            If (CInt(MIN11.Text) / CInt(GP11.Text)) > 15.9 Then
+            If MinutesPerGame(MIN11.Text, GP11.Text) > 15.9 Then
                 FGM11.Visible = True
                 FGA11.Visible = True
                 THREEM11.Visible = True
@@ -210,7 +210,7 @@ Partial Public Class Developer
         If GP12.Text <> "" And GP12.Text <> "0" And GP12.Text <> "1" And GP12.Text <> "2" And GP12.Text <> "3" And MIN12.Text <> "" And MIN12.Text <> "0" Then
             ' At 20 games the cut-off falls exactly on 15.9. 318 minutes is 15.9 and stays hidden,
             ' while 319 is 15.95 and shows.
-            If (CInt(MIN12.Text) / CInt(GP12.Text)) > 15.9 Then
+            If MinutesPerGame(MIN12.Text, GP12.Text) > 15.9 Then
                 FGM12.Visible = True
                 FGA12.Visible = True
                 THREEM12.Visible = True
@@ -274,7 +274,7 @@ Partial Public Class Developer
         If GP1.Text <> "" And GP1.Text <> "0" And GP1.Text <> "1" And GP1.Text <> "2" And GP1.Text <> "3" And MIN1.Text <> "" And MIN1.Text <> "0" Then
             ' Example: GP1 "5" with MIN1 "80" gives 16.0 and shows, while "79" gives 15.8 and
             ' stays hidden.
-            If (CInt(MIN1.Text) / CInt(GP1.Text)) > 15.9 Then
+            If MinutesPerGame(MIN1.Text, GP1.Text) > 15.9 Then
                 FGM1.Visible = True
                 FGA1.Visible = True
                 THREEM1.Visible = True
@@ -336,7 +336,7 @@ Partial Public Class Developer
         If GP2.Text <> "" And GP2.Text <> "0" And GP2.Text <> "1" And GP2.Text <> "2" And GP2.Text <> "3" And MIN2.Text <> "" And MIN2.Text <> "0" Then
             ' With GP2 "8", 128 minutes gives 16.0 and shows, while 127 gives 15.875 and stays
             ' hidden.
-            If (CInt(MIN2.Text) / CInt(GP2.Text)) > 15.9 Then
+            If MinutesPerGame(MIN2.Text, GP2.Text) > 15.9 Then
                 FGM2.Visible = True
                 FGA2.Visible = True
                 THREEM2.Visible = True
@@ -398,7 +398,7 @@ Partial Public Class Developer
             ' Division is floating-point, so uneven totals are not truncated. 47 minutes over 3
             ' games is never reached here because "3" is refused, but 65 over 4 is 16.25 and
             ' shows.
-            If (CInt(MIN3.Text) / CInt(GP3.Text)) > 15.9 Then
+            If MinutesPerGame(MIN3.Text, GP3.Text) > 15.9 Then
                 FGM3.Visible = True
                 FGA3.Visible = True
                 THREEM3.Visible = True
@@ -457,7 +457,7 @@ Partial Public Class Developer
         If GP4.Text <> "" And GP4.Text <> "0" And GP4.Text <> "1" And GP4.Text <> "2" And GP4.Text <> "3" And MIN4.Text <> "" And MIN4.Text <> "0" Then
             ' With GP4 "6", 96 minutes gives 16.0 and shows, while 95 gives about 15.83 and stays
             ' hidden.
-            If (CInt(MIN4.Text) / CInt(GP4.Text)) > 15.9 Then
+            If MinutesPerGame(MIN4.Text, GP4.Text) > 15.9 Then
                 FGM4.Visible = True
                 FGA4.Visible = True
                 THREEM4.Visible = True
@@ -515,7 +515,7 @@ Partial Public Class Developer
     Private Sub MIN5_TextChanged(sender As Object, e As EventArgs) Handles MIN5.TextChanged
         If GP5.Text <> "" And GP5.Text <> "0" And GP5.Text <> "1" And GP5.Text <> "2" And GP5.Text <> "3" And MIN5.Text <> "" And MIN5.Text <> "0" Then
             ' CInt rounds "79.5" to 80, so 80 over 5 games gives 16.0 and shows.
-            If (CInt(MIN5.Text) / CInt(GP5.Text)) > 15.9 Then
+            If MinutesPerGame(MIN5.Text, GP5.Text) > 15.9 Then
                 FGM5.Visible = True
                 FGA5.Visible = True
                 THREEM5.Visible = True
@@ -574,7 +574,7 @@ Partial Public Class Developer
         If GP6.Text <> "" And GP6.Text <> "0" And GP6.Text <> "1" And GP6.Text <> "2" And GP6.Text <> "3" And MIN6.Text <> "" And MIN6.Text <> "0" Then
             ' With GP6 "7", 112 minutes gives 16.0 and shows, while 111 gives about 15.86 and
             ' stays hidden.
-            If (CInt(MIN6.Text) / CInt(GP6.Text)) > 15.9 Then
+            If MinutesPerGame(MIN6.Text, GP6.Text) > 15.9 Then
                 FGM6.Visible = True
                 FGA6.Visible = True
                 THREEM6.Visible = True
@@ -626,5 +626,21 @@ Partial Public Class Developer
         End If
         tryDevelop()
     End Sub
+
+    ''' <summary>
+    ''' Returns minutes per game from the two texts, or 0 when either text is not a number or the
+    ''' games count is zero.
+    ''' </summary>
+    Private Function MinutesPerGame(minutesText As String, gamesText As String) As Double
+        Try
+            Dim games As Integer = CInt(gamesText)
+            If games = 0 Then
+                Return 0
+            End If
+            Return CInt(minutesText) / games
+        Catch ex As InvalidCastException
+            Return 0
+        End Try
+    End Function
 
 End Class

@@ -7,15 +7,14 @@ Partial Public Class Developer
     ''' </summary>
     Private Sub MIN7_TextChanged(sender As Object, e As EventArgs) Handles MIN7.TextChanged
         ' Games must be more than three and minutes nonzero. The tests compare exact text, so only
-        ' plainly written counts like "3" are caught; empty or "0" games is rejected here, so the
-        ' division below never divides by zero.
+        ' plainly written counts like "3" are caught; empty or "0" games is rejected here, and any
+        ' other zero or non-numeric text counts as 0 minutes per game below.
         If GP7.Text <> "" And GP7.Text <> "0" And GP7.Text <> "1" And GP7.Text <> "2" And GP7.Text <> "3" And MIN7.Text <> "" And MIN7.Text <> "0" Then
-            ' Both boxes must hold numeric text by this point, since CInt raises an exception
-            ' otherwise and rounds fractional text to a whole number. The "/" gives a Double, so
+            ' CInt rounds fractional text to a whole number. The "/" gives a Double, so
             ' the average is not truncated. For example, 64 minutes over 4 games is 16.0 and shows
             ' the line, while 63 over 4 is 15.75 and hides it. The test is strictly greater, so
             ' 159 over 10, exactly 15.9, stays hidden.
-            If CInt(MIN7.Text) / CInt(GP7.Text) > 15.9 Then
+            If MinutesPerGame(MIN7.Text, GP7.Text) > 15.9 Then
                 FGM7.Visible = True
                 FGA7.Visible = True
                 THREEM7.Visible = True
@@ -83,7 +82,7 @@ Partial Public Class Developer
         If GP8.Text <> "" And GP8.Text <> "0" And GP8.Text <> "1" And GP8.Text <> "2" And GP8.Text <> "3" And MIN8.Text <> "" And MIN8.Text <> "0" Then
             ' Double division with a strict test against 15.9; for example, 48 minutes over 3
             ' games never gets here because three games is rejected above.
-            If CInt(MIN8.Text) / CInt(GP8.Text) > 15.9 Then
+            If MinutesPerGame(MIN8.Text, GP8.Text) > 15.9 Then
                 FGM8.Visible = True
                 FGA8.Visible = True
                 THREEM8.Visible = True
@@ -143,7 +142,7 @@ Partial Public Class Developer
     ''' </summary>
     Private Sub MIN9_TextChanged(sender As Object, e As EventArgs) Handles MIN9.TextChanged
         If GP9.Text <> "" And GP9.Text <> "0" And GP9.Text <> "1" And GP9.Text <> "2" And GP9.Text <> "3" And MIN9.Text <> "" And MIN9.Text <> "0" Then
-            If CInt(MIN9.Text) / CInt(GP9.Text) > 15.9 Then
+            If MinutesPerGame(MIN9.Text, GP9.Text) > 15.9 Then
                 FGM9.Visible = True
                 FGA9.Visible = True
                 THREEM9.Visible = True
@@ -202,7 +201,7 @@ Partial Public Class Developer
     ''' </summary>
     Private Sub MIN10_TextChanged(sender As Object, e As EventArgs) Handles MIN10.TextChanged
         If GP10.Text <> "" And GP10.Text <> "0" And GP10.Text <> "1" And GP10.Text <> "2" And GP10.Text <> "3" And MIN10.Text <> "" And MIN10.Text <> "0" Then
-            If CInt(MIN10.Text) / CInt(GP10.Text) > 15.9 Then
+            If MinutesPerGame(MIN10.Text, GP10.Text) > 15.9 Then
                 FGM10.Visible = True
                 FGA10.Visible = True
                 THREEM10.Visible = True
@@ -261,7 +260,7 @@ Partial Public Class Developer
     ''' </summary>
     Private Sub MIN11_TextChanged(sender As Object, e As EventArgs) Handles MIN11.TextChanged
         If GP11.Text <> "" And GP11.Text <> "0" And GP11.Text <> "1" And GP11.Text <> "2" And GP11.Text <> "3" And MIN11.Text <> "" And MIN11.Text <> "0" Then
-            If CInt(MIN11.Text) / CInt(GP11.Text) > 15.9 Then
+            If MinutesPerGame(MIN11.Text, GP11.Text) > 15.9 Then
                 FGM11.Visible = True
                 FGA11.Visible = True
                 THREEM11.Visible = True
@@ -320,7 +319,7 @@ Partial Public Class Developer
     ''' </summary>
     Private Sub MIN12_TextChanged(sender As Object, e As EventArgs) Handles MIN12.TextChanged
         If GP12.Text <> "" And GP12.Text <> "0" And GP12.Text <> "1" And GP12.Text <> "2" And GP12.Text <> "3" And MIN12.Text <> "" And MIN12.Text <> "0" Then
-            If CInt(MIN12.Text) / CInt(GP12.Text) > 15.9 Then
+            If MinutesPerGame(MIN12.Text, GP12.Text) > 15.9 Then
                 FGM12.Visible = True
                 FGA12.Visible = True
                 THREEM12.Visible = True

@@ -123,7 +123,10 @@ Public Class DeveloperTests
                End Sub)
     End Sub
 
-    ''' <summary>A row that qualifies shows its twelve boxes empty; DEVELOP waits until they are filled.</summary>
+    ''' <summary>
+    ''' A row that qualifies shows its twelve boxes empty; DEVELOP waits until they are filled. Games
+    ''' pasted as text that is not a number hide the row again.
+    ''' </summary>
     <Fact>
     Sub DevelopStaysDisabledUntilEveryShownBoxIsFilled()
         Ui.Run(Sub()
@@ -141,6 +144,9 @@ Public Class DeveloperTests
                        Box(d, s & "3").Text = "1"
                    Next
                    Assert.True(d.DevelopButton.Enabled)
+                   d.GP3.SelectAll()
+                   d.GP3.Paste("20 g")
+                   Assert.False(d.PPG3.Visible)
                    d.Close()
                End Sub)
     End Sub
