@@ -2154,7 +2154,7 @@ Partial Public Class Gamecenter
                         Homestats(0, i).Value = hminutes(i)
                     End If
                 Next
-                time = 3
+                time = 2
                 clockadjust()
                 FCSBid = "steal"
                 FCSB3()
