@@ -143,11 +143,12 @@ Partial Public Class Gamecenter
         ' Cancelling the dialog returns before any file is opened, so nothing on disk changes.
         If saveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-        ' Any exception in this block is swallowed without a message. Because AutoFlush is on,
+        ' Any exception in this block is reported in a message box. Because AutoFlush is on,
         ' whatever was written before the failure is already in the file.
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
             ' Opening the writer on an existing file replaces its contents.
-            Dim objWriter As New System.IO.StreamWriter(saveFileDialog1.FileName)
+            objWriter = New System.IO.StreamWriter(saveFileDialog1.FileName)
             objWriter.AutoFlush = True
             ' Notes that are empty or a single space are saved as "None". Other whitespace-only
             ' notes are written as they are.
@@ -375,6 +376,11 @@ Partial Public Class Gamecenter
             My.Settings.InitialSaveStats = j
             objWriter.Close()
         Catch myError As Exception
+            MessageBox.Show("The stats could not be saved: " & myError.Message, "Save Game Stats", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If objWriter IsNot Nothing Then
+                objWriter.Close()
+            End If
         End Try
 
     End Sub
