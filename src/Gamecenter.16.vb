@@ -46,9 +46,10 @@ Partial Public Class Gamecenter
                 hstarted(i) = 0
             End If
         Next
+        Dim writer As StreamWriter = Nothing
         Try
             ' This constructor replaces any existing file at the chosen path and writes UTF-8.
-            Dim writer As New StreamWriter(sfd.FileName)
+            writer = New StreamWriter(sfd.FileName)
             ' Each line reaches the file as soon as it is written, so if an exception stops the
             ' export partway, the rows already written are on disk.
             writer.AutoFlush = True
@@ -97,6 +98,11 @@ Partial Public Class Gamecenter
 
             writer.Close()
         Catch ex As Exception
+            MessageBox.Show("Export did not complete: " & ex.Message, "Export Player Stats", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If writer IsNot Nothing Then
+                writer.Close()
+            End If
         End Try
     End Sub
 End Class
