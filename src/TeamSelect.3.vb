@@ -7,8 +7,9 @@ Partial Public Class TeamSelect
     ''' pending pick.
     ''' </summary>
     Private Sub hometeam_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Hometeam.CellDoubleClick
-        ' The row comes from CurrentRow rather than e.RowIndex, so it is the row the grid treats
-        ' as current.
+        ' A double-click on a column header has no row and is ignored. Otherwise the row comes
+        ' from CurrentRow, which the double-click's first click has made the clicked row.
+        If e.RowIndex < 0 Then Exit Sub
         Dim rowA = Hometeam.CurrentRow.Index
         Dim cell As String = Hometeam.Item(0, rowA).Value
 
@@ -198,6 +199,7 @@ Partial Public Class TeamSelect
     ''' second in vsubB, and their column 2 entries are swapped. The same row twice cancels.
     ''' </summary>
     Private Sub Visitorteam_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Visitorteam.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim rowA = Visitorteam.CurrentRow.Index
         Dim cell As String = Visitorteam.Item(0, rowA).Value
         If cell = " " Or cell = "" Then Exit Sub
