@@ -50,6 +50,8 @@ Partial Public Class Developer
                 End If
 
                 Dim vpos As Integer = 0
+                ' A short or malformed file leaves the team on screen as it is.
+                If Not TeamFieldsValid(vread.Split(","), 4) Then Exit Sub
                 ' The old rows are cleared before adding, so reloading replaces the roster instead
                 ' of appending. The styling loops below depend on there being exactly rows 0 to
                 ' 11.
@@ -57,8 +59,7 @@ Partial Public Class Developer
                 vsubA = 12
                 ' The file is one comma-separated record with fixed field positions, and nothing
                 ' handles quoting. A comma inside a name shifts every later index. The record must
-                ' have at least 196 fields (indexes 0 to 195), or the reads below throw
-                ' IndexOutOfRangeException.
+                ' have at least 196 fields (indexes 0 to 195).
                 vraw = vread.Split(",")
                 vpos = 0
                 For vpos = 0 To UBound(vraw)
@@ -527,8 +528,7 @@ Partial Public Class Developer
                     MIN12.Visible = False
                     GP12.Visible = False
                 End If
-                ' The panel is only revealed at the end of a load. If any earlier step throws, it
-                ' keeps its previous visibility.
+                ' The panel is only revealed at the end of a load.
                 Panel1.Visible = True
                 RoadAccent.Visible = True
 

@@ -440,4 +440,32 @@ Module Module1
     ''' </summary>
     Friend isPlayoff As Boolean = False
 
+    ''' <summary>
+    ''' True when a team file's fields can be loaded without an error: at least 196 fields, the
+    ''' nine colour fields from firstColour (4 on the visiting side, 13 on the home side) whole
+    ''' numbers from 0 to 255, the capped ratings 31 to 152 (step 11) numbers, and the starters'
+    ''' rows 154 to 158 from 0 to 11. Each screen checks this before it clears the team it shows.
+    ''' </summary>
+    Friend Function TeamFieldsValid(fields As String(), firstColour As Integer) As Boolean
+        If fields.Length < 196 Then Return False
+        Try
+            For i As Integer = firstColour To firstColour + 8
+                Dim c As Integer = CInt(fields(i))
+                If c < 0 OrElse c > 255 Then Return False
+            Next
+            For zz As Integer = 31 To 152 Step 11
+                Dim d As Double = CDbl(fields(zz))
+            Next
+            For i As Integer = 154 To 158
+                Dim r As Integer = CInt(fields(i))
+                If r < 0 OrElse r > 11 Then Return False
+            Next
+        Catch ex As InvalidCastException
+            Return False
+        Catch ex As OverflowException
+            Return False
+        End Try
+        Return True
+    End Function
+
 End Module

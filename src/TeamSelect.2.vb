@@ -53,6 +53,8 @@ Partial Public Class TeamSelect
                     MsgBox("File Does Not Exist") 'in case the file really does not exist
                 End If
                 Dim x As Integer = 0
+                ' A short or malformed file leaves the team on screen as it is.
+                If Not TeamFieldsValid(contents.Split(","c), 13) Then Exit Sub
                 ' Clearing first makes a second load replace the grid instead of appending to it;
                 ' the cell styling below assumes this file's players are exactly rows 0-11.
                 Hometeam.Rows.Clear()

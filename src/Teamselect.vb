@@ -6,8 +6,7 @@ Partial Public Class TeamSelect
     ''' around it. It sets the team name and colours, twelve player rows, the empty-slot flags in
     ''' v_SCRATCH, the starting position labels and isRoad3rd. Nothing is loaded when the dialog is
     ''' cancelled or the extension does not match exactly. A file with too few fields, non-numeric
-    ''' colours or row numbers, or colours outside 0 to 255 throws part-way through, and whatever
-    ''' was already changed on the form stays changed.
+    ''' colours or row numbers, or colours outside 0 to 255 is not loaded either.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim vd As String = ""
@@ -35,8 +34,7 @@ Partial Public Class TeamSelect
                 Dim objReader As New System.IO.StreamReader(filename)
                 If IO.File.Exists(filename) Then
                     ' Peek returns -1 at the end of the stream. An empty file therefore leaves vd
-                    ' as "", and Split then yields a single field, so the first colour read below
-                    ' throws.
+                    ' as "", and Split then yields a single field, which the check below turns away.
                     Do While objReader.Peek() <> -1
                         ' ReadLine drops the line break and nothing is added back, so each line is
                         ' joined directly onto the next. A file that breaks lines between fields
@@ -60,13 +58,14 @@ Partial Public Class TeamSelect
 
                 Dim loopv As Integer = 0
 
+                ' A short or malformed file leaves the team on screen as it is.
+                If Not TeamFieldsValid(vd.Split(","c), 4) Then Exit Sub
                 ' Clearing first lets the user load a different visitor file over an earlier one.
                 ' Without it the twelve new rows would be appended after the old rows. The
                 ' colouring and position labels use row indices 0 to 11, so they would then land
                 ' on the previous team's rows.
                 Visitorteam.Rows.Clear()
-                ' These controls are shown before any field is parsed. If a later line throws on a
-                ' malformed file, they stay visible next to a partly filled or empty grid.
+                ' These controls are shown before any field is parsed.
                 Visitorteam.Visible = True
                 vcoachbutton.Visible = True
                 Button2.Visible = True

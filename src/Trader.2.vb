@@ -75,9 +75,14 @@ elsetruebranch:
 
         Dim xx As Integer = 0
 
+        ' The fields are checked before anything on screen changes. A file with too few fields or
+        ' a value that cannot be used goes to the end, leaving the current team in place.
+        If Not TeamFieldsValid(Split(oread, ","), 4) Then
+            GoTo elsefalsebranch
+        End If
+
         ' Clearing comes first so a second load replaces the team instead of appending more rows.
-        ' From here on the old rows are gone. If a later step throws, the grid stays visible with
-        ' only the rows added so far, and Button5 keeps whatever state it had.
+        ' From here on the old rows are gone.
         Visitorteam.Rows.Clear()
         ' Grid and Button2 are shown as soon as loading starts, before any field is parsed.
         Visitorteam.Visible = True
@@ -98,9 +103,9 @@ elsetruebranch:
         ' Field 0 goes into the label as is, with no trimming.
         visitorname.Text = vraw(0)
         ' Each colour takes three fields converted from text to Integer, in red, green, blue
-        ' order. Each must convert to a number from 0 to 255. A value outside that range raises
-        ' ArgumentException and non-numeric text raises InvalidCastException, both after the grid
-        ' has already been cleared. Example: fields 4 to 6 holding "255", "255", "0" give yellow
+        ' order. Each must convert to a number from 0 to 255. A file with a value outside that
+        ' range or with non-numeric text is turned away before the grid is cleared. Example:
+        ' fields 4 to 6 holding "255", "255", "0" give yellow
         ' text.
         visitorname.ForeColor = Color.FromArgb(vraw(4), vraw(5), vraw(6))
         ' These two colours are read back from visitorname to paint every grid cell below, so they
@@ -159,7 +164,7 @@ elsetruebranch:
         row = New String() {vraw(132), vraw(133), "", vraw(134), vraw(135), vraw(136), vraw(137), vraw(138), vraw(139), vraw(140), vraw(141), vraw(142), vraw(190), vraw(191), vraw(192)}
         Visitorteam.Rows.Add(row)
         ' Last row: block 143 to 153 and tail 193 to 195. 195 is the highest index read, so the
-        ' file must hold at least 196 fields, or IndexOutOfRangeException stops the load part way.
+        ' file must hold at least 196 fields, or the load ends before the grid is cleared.
         row = New String() {vraw(143), vraw(144), "", vraw(145), vraw(146), vraw(147), vraw(148), vraw(149), vraw(150), vraw(151), vraw(152), vraw(153), vraw(193), vraw(194), vraw(195)}
         Visitorteam.Rows.Add(row)
 
@@ -893,9 +898,8 @@ elsetruebranch:
         Visitorteam(14, 10).Style.SelectionForeColor = visitorname.ForeColor
         Visitorteam(14, 11).Style.SelectionForeColor = visitorname.ForeColor
         ' Fields 154 to 158 are row indexes of the starters, converted from text. Each writes its
-        ' label into the empty column 2 of that row. A value outside 0 to 11 raises
-        ' ArgumentOutOfRangeException after the rest of the grid is already filled, and Button5
-        ' stays unchanged. If two fields name the same row the later label wins: 154 and 155 both
+        ' label into the empty column 2 of that row. A file with a value outside 0 to 11 is turned
+        ' away before the grid is cleared. If two fields name the same row the later label wins: 154 and 155 both
         ' holding "3" leave row 3 marked "SG" and no row marked "PG". Rows not named keep the
         ' empty string.
         Visitorteam(2, CInt(vraw(154))).Value = "PG"
@@ -904,8 +908,7 @@ elsetruebranch:
         Visitorteam(2, CInt(vraw(157))).Value = "PF"
         Visitorteam(2, CInt(vraw(158))).Value = "C"
 
-        ' Set only after the grid is complete. If a step above throws, the label keeps whatever
-        ' visibility it had before.
+        ' Set only after the grid is complete.
         visitorname.Visible = True
 
         ' Enabled only on this path, so the next step opens up only after a load reaches here. A

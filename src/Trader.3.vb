@@ -5,8 +5,7 @@ Partial Public Class Trader
     ''' Loads a team file picked by the user into the home-team display. This means the name label
     ''' and accent panel in the team colours, plus a twelve-row grid of player data with one rating
     ''' per player capped at 20 and the five starting positions marked. Nothing changes if the
-    ''' dialog is cancelled or the path does not exist. A short or malformed file throws out of this
-    ''' handler, since nothing here catches the exception.
+    ''' dialog is cancelled, the path does not exist, or the file is short or malformed.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
@@ -55,16 +54,14 @@ Partial Public Class Trader
 
                 ' home team  ---------------------------------------------------------------------------------------------------------------
                 Dim countn As Integer = 0
-                ' The grid is cleared and shown before the file contents are parsed. If a later
-                ' step throws, the grid stays visible with no rows or with only the rows added
-                ' before the failure.
+                ' A short or malformed file leaves the team on screen as it is.
+                If Not TeamFieldsValid(AllText.Split(","), 13) Then Exit Sub
+                ' The grid is cleared and shown before the file contents are parsed.
                 Hometeam.Rows.Clear()
                 Hometeam.Visible = True
                 ' The whole file is one record addressed by fixed positions: 0 is the name, 13–21
                 ' are three RGB colours, 22–153 are twelve 11-field player blocks, 154–158 are
-                ' starter rows, and 160–195 are three extra columns per player. An empty file
-                ' splits into a single empty field, so the colour step below throws before any row
-                ' is added.
+                ' starter rows, and 160–195 are three extra columns per player.
                 hraw = AllText.Split(",")
                 countn = 0
                 For countn = 0 To UBound(hraw)
@@ -110,8 +107,7 @@ Partial Public Class Trader
                 ' columns 0, 1 and 3 to 11, and column 2 is left blank for the position label set
                 ' at the end. Columns 12 to 14 come from a separate three-field block at 160 + 3 ×
                 ' row. Row 0 uses fields 22–32 and 160–162, and row 11 uses 143–153 and 193–195.
-                ' The file therefore needs at least 196 fields or an IndexOutOfRangeException is
-                ' thrown, and any fields past 195 are ignored.
+                ' The file therefore needs at least 196 fields, and any fields past 195 are ignored.
                 Dim row As String() = New String() {hraw(22), hraw(23), "", hraw(24), hraw(25), hraw(26), hraw(27), hraw(28), hraw(29), hraw(30), hraw(31), hraw(32), hraw(160), hraw(161), hraw(162)}
                 Hometeam.Rows.Add(row)
                 row = New String() {hraw(33), hraw(34), "", hraw(35), hraw(36), hraw(37), hraw(38), hraw(39), hraw(40), hraw(41), hraw(42), hraw(43), hraw(163), hraw(164), hraw(165)}
@@ -878,8 +874,7 @@ Partial Public Class Trader
                 ' "C" is written last, so it replaces any earlier label that named the same row.
                 Hometeam(2, CInt(hraw(158))).Value = "C"
                 homename.Visible = True
-                ' Button6 is enabled only when every step above has finished. A file that throws
-                ' part way leaves Button6 in whatever state it had before.
+                ' Button6 is enabled only when every step above has finished.
                 Button6.Enabled = True
             End If
         End If

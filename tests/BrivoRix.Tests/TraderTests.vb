@@ -121,6 +121,26 @@ Public Class TraderTests
                End Sub)
     End Sub
 
+    ''' <summary>A short file on side A and a colour past 255 on side B leave both teams as they were.</summary>
+    <Fact>
+    Sub AFileThatCannotBeLoadedKeepsTheTeamShown()
+        Ui.Run(Sub()
+                   Dim t = Load(Gulls, Foxes)
+                   Dim shortTeam = TempTeam(), badColour = TempTeam()
+                   IO.File.WriteAllText(shortTeam, String.Join(",", Fields(Foxes).Take(150)))
+                   Dim b = Fields(Foxes)
+                   b(13) = "300"
+                   IO.File.WriteAllText(badColour, String.Join(",", b))
+                   Ui.ChooseFile(shortTeam)
+                   t.Button1.PerformClick()
+                   Ui.ChooseFile(badColour)
+                   t.Button2.PerformClick()
+                   Assert.Equal({12, 12}, {t.Visitorteam.Rows.Count, t.Hometeam.Rows.Count})
+                   Assert.Equal({Fields(Gulls)(22), Fields(Foxes)(22)}, {t.Visitorteam(0, 0).Value, t.Hometeam(0, 0).Value})
+                   t.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Sub BackAndExitAskAndNoKeepsTheScreen()
         Ui.Run(Sub()
