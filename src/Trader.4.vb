@@ -6,9 +6,10 @@ Partial Class Trader
     ''' the same row clears it.
     ''' </summary>
     Private Sub visitorteam_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Visitorteam.CellDoubleClick
-        ' The row comes from CurrentRow, not e.RowIndex. A double-click on a header cell still
-        ' acts on whichever row is current.
-        Dim num = Visitorteam.CurrentRow.Index
+        ' The row comes from e, so the toggle and stat reads act on the row that was
+        ' double-clicked. A header double-click has no row and is ignored.
+        Dim num = e.RowIndex
+        If num < 0 Then Exit Sub
         ' Any earlier copy of this side is invalidated on every double-click, whether it selects
         ' or deselects.
         A_CopyACTIVE = False

@@ -6,9 +6,10 @@ Partial Public Class Trader
 
         Dim A As Integer
 
-        ' The row comes from the grid's current row, not from e, so the toggle and stat reads act
-        ' on whichever row is current when the double-click fires.
-        A = Hometeam.CurrentRow.Index   'identify row for cell doubleclick to reverse highlight affect
+        ' The row comes from e, so the toggle and stat reads act on the row that was
+        ' double-clicked. A header double-click has no row and is ignored.
+        A = e.RowIndex   'identify row for cell doubleclick to reverse highlight affect
+        If A < 0 Then Exit Sub
         ' Any double-click, whether selecting or clearing, drops an earlier copy from this side,
         ' so a paste never uses data captured before the selection changed.
         B_CopyACTIVE = False
