@@ -1,4 +1,0 @@
-Partial Class Developer
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class TeamSelect
-    Inherits System.Windows.Forms.Form
-
-End Class
