@@ -5,18 +5,18 @@ Partial Public Class Gamecenter
     ''' Runs one intentional foul by the team without the ball. When vballboard shows, the visitors
     ''' have the ball, so a visitor is fouled and a home player commits the foul. Otherwise the
     ''' roles swap. shooter ends as the fouled player's name and rebounder as the fouler's name.
-    ''' Module1.T ends on the fouler's grid row, because the foul bookkeeping after the Select
+    ''' GameState.T ends on the fouler's grid row, because the foul bookkeeping after the Select
     ''' indexes hPF, vPF and the stats grids with it.
     ''' </summary>
     Public Sub Intentional()
-        Module1.Dice.Next(1, 101)
+        GameState.Dice.Next(1, 101)
         ' Random.Next leaves out its upper bound, so percent runs from 1 to 99. The bands below
         ' pick the fouled player by on-court position: 1–18 PG, 19–37 SG, 38–56 SF, 57–77 PF,
         ' 78–95 C, and 96–99 the offensive player with the largest column 2 value. That gives
         ' weights of 18, 19, 19, 21, 18 and 4 out of 99. Inside each position band, six sub-bands
         ' pick the fouler: the defender at PG, SG, SF, PF or C, or the defender with the largest
         ' column 7 history value.
-        Dim percent As Integer = Module1.Dice.Next(1, 100)
+        Dim percent As Integer = GameState.Dice.Next(1, 100)
         Dim shooter As String = ""
         Dim rebounder As String = ""
         Dim pos As Integer = 0
@@ -25,9 +25,9 @@ Partial Public Class Gamecenter
         pos = 0
         ' T is shared module state. Every fouler search below sets it back to 0 before scanning,
         ' and the value it holds after the Select names the fouler's row.
-        Module1.T = 0
+        GameState.T = 0
         ' Next(1, 3) yields only 1 or 2.
-        Module1.pxprandom = Module1.Dice.Next(1, 3)
+        GameState.pxprandom = GameState.Dice.Next(1, 3)
         ' The bands run without gaps from 1 to 99, so every roll falls into exactly one Case. A
         ' value outside all bands would skip the searches and leave shooter empty and T at 0, and
         ' the foul would still be charged to row 0 below. Any change to a band edge must keep the
@@ -74,20 +74,20 @@ Partial Public Class Gamecenter
                     End While
                     ' T, not pos, holds the fouler's row, because T is what the foul bookkeeping
                     ' reads after the Select.
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     ' Takes the first home row with PG in column 3 as the fouler. The same stop
                     ' rule applies as for the shooter: a named home PG must be on the floor, or
                     ' the indexer throws.
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PG"
+                        Select Case Hometeam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
                                 ' The defensive value comes from column 6 of the fouler's history
                                 ' row.
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -112,17 +112,17 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     ' The first visitor row at PG commits the foul, and T keeps that row for the
                     ' bookkeeping below.
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PG"
+                        Select Case Visitorteam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -146,17 +146,17 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler search here looks for SG in column 3, and the first such row
                         ' wins.
-                        Select Case Hometeam(3, Module1.T).Value = "SG"
+                        Select Case Hometeam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -177,17 +177,17 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' This is the visitor-side SG fouler search. A named SG must be on the
                         ' floor, or the indexer throws.
-                        Select Case Visitorteam(3, Module1.T).Value = "SG"
+                        Select Case Visitorteam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -212,16 +212,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first home row at SF.
-                        Select Case Hometeam(3, Module1.T).Value = "SF"
+                        Select Case Hometeam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -242,16 +242,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first visitor row at SF.
-                        Select Case Visitorteam(3, Module1.T).Value = "SF"
+                        Select Case Visitorteam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -277,16 +277,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first home row at PF.
-                        Select Case Hometeam(3, Module1.T).Value = "PF"
+                        Select Case Hometeam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -307,16 +307,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first visitor row at PF.
-                        Select Case Visitorteam(3, Module1.T).Value = "PF"
+                        Select Case Visitorteam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -341,16 +341,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first home row at C.
-                        Select Case Hometeam(3, Module1.T).Value = "C"
+                        Select Case Hometeam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -371,16 +371,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first visitor row at C.
-                        Select Case Visitorteam(3, Module1.T).Value = "C"
+                        Select Case Visitorteam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -407,7 +407,7 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     ' pos2 is declared inside this branch. The Else branch declares its own, which
                     ' is allowed because each If block has its own scope.
@@ -421,10 +421,10 @@ Partial Public Class Gamecenter
                         ' And does not short-circuit, so CDec runs on bench rows too. Column 7
                         ' must therefore convert to Decimal on all 12 rows.
                         If Hometeam(3, pos2).Value <> "" And CDec(hhistory(7, pos2).Value) > tcomp Then
-                            Module1.T = pos2
-                            rebounder = Hometeam(1, Module1.T).Value
+                            GameState.T = pos2
+                            rebounder = Hometeam(1, GameState.T).Value
                             ' tcomp now holds the best value so far, and later rows must beat it.
-                            tcomp = hhistory(7, Module1.T).Value
+                            tcomp = hhistory(7, GameState.T).Value
                         End If
                         pos2 = pos2 + 1
                     End While
@@ -450,7 +450,7 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     Dim pos2 As Integer = 0
                     Dim tcomp As Decimal = 0
@@ -458,9 +458,9 @@ Partial Public Class Gamecenter
                         ' This is the visitor-side top column 7 scan. The same tie and bench rules
                         ' apply, and it also needs column 7 to convert on all 12 rows.
                         If Visitorteam(3, pos2).Value <> "" And CDec(vhistory(7, pos2).Value) > tcomp Then
-                            Module1.T = pos2
-                            rebounder = Visitorteam(1, Module1.T).Value
-                            tcomp = vhistory(7, Module1.T).Value
+                            GameState.T = pos2
+                            rebounder = Visitorteam(1, GameState.T).Value
+                            tcomp = vhistory(7, GameState.T).Value
                         End If
                         pos2 = pos2 + 1
                     End While
@@ -493,15 +493,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PG"
+                        Select Case Hometeam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -523,15 +523,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PG"
+                        Select Case Visitorteam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -555,16 +555,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first home row at SG.
-                        Select Case Hometeam(3, Module1.T).Value = "SG"
+                        Select Case Hometeam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -585,15 +585,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SG"
+                        Select Case Visitorteam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -617,16 +617,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first home row at SF.
-                        Select Case Hometeam(3, Module1.T).Value = "SF"
+                        Select Case Hometeam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -647,15 +647,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SF"
+                        Select Case Visitorteam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -681,16 +681,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first home row at PF.
-                        Select Case Hometeam(3, Module1.T).Value = "PF"
+                        Select Case Hometeam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -711,15 +711,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PF"
+                        Select Case Visitorteam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -746,16 +746,16 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
                         ' The fouler is the first home row at C.
-                        Select Case Hometeam(3, Module1.T).Value = "C"
+                        Select Case Hometeam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -776,15 +776,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "C"
+                        Select Case Visitorteam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -808,7 +808,7 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     ' pos is reused as the scan index. The shooter's row is not read again after
                     ' this point, so overwriting it changes nothing below.
@@ -820,9 +820,9 @@ Partial Public Class Gamecenter
                         ' And evaluates both sides, so CDec also reads column 7 on bench rows, and
                         ' every row's value must convert.
                         If Hometeam(3, pos).Value <> "" And CDec(hhistory(7, pos).Value) > tcomp Then
-                            Module1.T = pos
-                            rebounder = Hometeam(1, Module1.T).Value
-                            tcomp = hhistory(7, Module1.T).Value
+                            GameState.T = pos
+                            rebounder = Hometeam(1, GameState.T).Value
+                            tcomp = hhistory(7, GameState.T).Value
                         End If
                         pos = pos + 1
                     End While
@@ -846,7 +846,7 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     ' The same reuse of pos applies on the home-ball side, and the scan here runs
                     ' over visitor rows.
@@ -854,9 +854,9 @@ Partial Public Class Gamecenter
                     Dim tcomp As Decimal = 0
                     While pos <> 12
                         If Visitorteam(3, pos).Value <> "" And CDec(vhistory(7, pos).Value) > tcomp Then
-                            Module1.T = pos
-                            rebounder = Visitorteam(1, Module1.T).Value
-                            tcomp = vhistory(7, Module1.T).Value
+                            GameState.T = pos
+                            rebounder = Visitorteam(1, GameState.T).Value
+                            tcomp = vhistory(7, GameState.T).Value
                         End If
                         pos = pos + 1
                     End While
@@ -886,15 +886,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PG"
+                        Select Case Hometeam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -915,15 +915,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PG"
+                        Select Case Visitorteam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -948,15 +948,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "SG"
+                        Select Case Hometeam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -976,15 +976,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SG"
+                        Select Case Visitorteam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1008,15 +1008,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "SF"
+                        Select Case Hometeam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1036,15 +1036,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SF"
+                        Select Case Visitorteam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1067,15 +1067,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PF"
+                        Select Case Hometeam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1095,15 +1095,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PF"
+                        Select Case Visitorteam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1127,15 +1127,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "C"
+                        Select Case Hometeam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1155,15 +1155,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "C"
+                        Select Case Visitorteam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1188,7 +1188,7 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     Dim pos2 As Integer = 0
                     Dim tcomp As Decimal = 0
@@ -1196,9 +1196,9 @@ Partial Public Class Gamecenter
                         ' Only on-court rows with a strictly larger column 7 value replace the
                         ' pick. Ties keep the lower row.
                         If Hometeam(3, pos2).Value <> "" And CDec(hhistory(7, pos2).Value) > tcomp Then
-                            Module1.T = pos2
-                            rebounder = Hometeam(1, Module1.T).Value
-                            tcomp = hhistory(7, Module1.T).Value
+                            GameState.T = pos2
+                            rebounder = Hometeam(1, GameState.T).Value
+                            tcomp = hhistory(7, GameState.T).Value
                         End If
                         pos2 = pos2 + 1
                     End While
@@ -1221,7 +1221,7 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     Dim pos2 As Integer = 0
                     Dim tcomp As Decimal = 0
@@ -1229,9 +1229,9 @@ Partial Public Class Gamecenter
                         ' This is the visitor-side version of the same scan, and column 7 must
                         ' convert on all 12 rows.
                         If Visitorteam(3, pos2).Value <> "" And CDec(vhistory(7, pos2).Value) > tcomp Then
-                            Module1.T = pos2
-                            rebounder = Visitorteam(1, Module1.T).Value
-                            tcomp = vhistory(7, Module1.T).Value
+                            GameState.T = pos2
+                            rebounder = Visitorteam(1, GameState.T).Value
+                            tcomp = vhistory(7, GameState.T).Value
                         End If
                         pos2 = pos2 + 1
                     End While
@@ -1263,15 +1263,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PG"
+                        Select Case Hometeam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1294,15 +1294,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PG"
+                        Select Case Visitorteam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1326,15 +1326,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "SG"
+                        Select Case Hometeam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1355,15 +1355,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SG"
+                        Select Case Visitorteam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1389,15 +1389,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "SF"
+                        Select Case Hometeam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1418,15 +1418,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SF"
+                        Select Case Visitorteam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1450,15 +1450,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PF"
+                        Select Case Hometeam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1479,15 +1479,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PF"
+                        Select Case Visitorteam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1513,15 +1513,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "C"
+                        Select Case Hometeam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1542,15 +1542,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "C"
+                        Select Case Visitorteam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1574,7 +1574,7 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     ' pos is reused as the scan index, which is fine because shooter and
                     ' twopercentage are already fixed.
@@ -1582,9 +1582,9 @@ Partial Public Class Gamecenter
                     Dim tcomp As Decimal = 0
                     While pos <> 12
                         If Hometeam(3, pos).Value <> "" And CDec(hhistory(7, pos).Value) > tcomp Then
-                            Module1.T = pos
-                            rebounder = Hometeam(1, Module1.T).Value
-                            tcomp = hhistory(7, Module1.T).Value
+                            GameState.T = pos
+                            rebounder = Hometeam(1, GameState.T).Value
+                            tcomp = hhistory(7, GameState.T).Value
                         End If
                         pos = pos + 1
                     End While
@@ -1608,15 +1608,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     pos = 0
                     Dim tcomp As Decimal = 0
                     While pos <> 12
                         If Visitorteam(3, pos).Value <> "" And CDec(vhistory(7, pos).Value) > tcomp Then
-                            Module1.T = pos
-                            rebounder = Visitorteam(1, Module1.T).Value
-                            tcomp = vhistory(7, Module1.T).Value
+                            GameState.T = pos
+                            rebounder = Visitorteam(1, GameState.T).Value
+                            tcomp = vhistory(7, GameState.T).Value
                         End If
                         pos = pos + 1
                     End While
@@ -1647,15 +1647,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PG"
+                        Select Case Hometeam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1677,15 +1677,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PG"
+                        Select Case Visitorteam(3, GameState.T).Value = "PG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1709,15 +1709,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "SG"
+                        Select Case Hometeam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1738,15 +1738,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SG"
+                        Select Case Visitorteam(3, GameState.T).Value = "SG"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1771,15 +1771,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "SF"
+                        Select Case Hometeam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1800,15 +1800,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "SF"
+                        Select Case Visitorteam(3, GameState.T).Value = "SF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1833,15 +1833,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "PF"
+                        Select Case Hometeam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1862,15 +1862,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "PF"
+                        Select Case Visitorteam(3, GameState.T).Value = "PF"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1895,15 +1895,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Hometeam(3, Module1.T).Value = "C"
+                        Select Case Hometeam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Hometeam(1, Module1.T).Value
-                                Dpercentage = hhistory(6, Module1.T).Value
+                                rebounder = Hometeam(1, GameState.T).Value
+                                Dpercentage = hhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 Else
@@ -1924,15 +1924,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     While rebounder = ""
-                        Select Case Visitorteam(3, Module1.T).Value = "C"
+                        Select Case Visitorteam(3, GameState.T).Value = "C"
                             Case True
-                                rebounder = Visitorteam(1, Module1.T).Value
-                                Dpercentage = vhistory(6, Module1.T).Value
+                                rebounder = Visitorteam(1, GameState.T).Value
+                                Dpercentage = vhistory(6, GameState.T).Value
                             Case False
-                                Module1.T = Module1.T + 1
+                                GameState.T = GameState.T + 1
                         End Select
                     End While
                 End If
@@ -1957,15 +1957,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     Dim pos2 As Integer = 0
                     Dim tcomp As Decimal = 0
                     While pos2 <> 12
                         If Hometeam(3, pos2).Value <> "" And CDec(hhistory(7, pos2).Value) > tcomp Then
-                            Module1.T = pos2
-                            rebounder = Hometeam(1, Module1.T).Value
-                            tcomp = hhistory(7, Module1.T).Value
+                            GameState.T = pos2
+                            rebounder = Hometeam(1, GameState.T).Value
+                            tcomp = hhistory(7, GameState.T).Value
                         End If
                         pos2 = pos2 + 1
                     End While
@@ -1989,15 +1989,15 @@ Partial Public Class Gamecenter
                                 pos = pos + 1
                         End Select
                     End While
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     Dim pos2 As Integer = 0
                     Dim tcomp As Decimal = 0
                     While pos2 <> 12
                         If Visitorteam(3, pos2).Value <> "" And CDec(vhistory(7, pos2).Value) > tcomp Then
-                            Module1.T = pos2
-                            rebounder = Visitorteam(1, Module1.T).Value
-                            tcomp = vhistory(7, Module1.T).Value
+                            GameState.T = pos2
+                            rebounder = Visitorteam(1, GameState.T).Value
+                            tcomp = vhistory(7, GameState.T).Value
                         End If
                         pos2 = pos2 + 1
                     End While
@@ -2047,7 +2047,7 @@ Partial Public Class Gamecenter
                     ' This reset is needed before the fouler scan, or column 7 values would be
                     ' compared against the shooter's column 2 value.
                     tcomp = 0
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     pos = 0
                     tcomp = 0
@@ -2055,9 +2055,9 @@ Partial Public Class Gamecenter
                         ' The fouler is the defender with the largest column 7 value, with ties
                         ' going to the lower row, exactly as in the other top-value bands.
                         If Hometeam(3, pos).Value <> "" And CDec(hhistory(7, pos).Value) > tcomp Then
-                            Module1.T = pos
-                            rebounder = Hometeam(1, Module1.T).Value
-                            tcomp = hhistory(7, Module1.T).Value
+                            GameState.T = pos
+                            rebounder = Hometeam(1, GameState.T).Value
+                            tcomp = hhistory(7, GameState.T).Value
                         End If
                         pos = pos + 1
                     End While
@@ -2088,15 +2088,15 @@ Partial Public Class Gamecenter
                     pos = 0
                     ' This reset is needed before the visitor fouler scan.
                     tcomp = 0
-                    Module1.T = 0
+                    GameState.T = 0
                     rebounder = ""
                     pos = 0
                     tcomp = 0
                     While pos <> 12
                         If Visitorteam(3, pos).Value <> "" And CDec(vhistory(7, pos).Value) > tcomp Then
-                            Module1.T = pos
-                            rebounder = Visitorteam(1, Module1.T).Value
-                            tcomp = vhistory(7, Module1.T).Value
+                            GameState.T = pos
+                            rebounder = Visitorteam(1, GameState.T).Value
+                            tcomp = vhistory(7, GameState.T).Value
                         End If
                         pos = pos + 1
                     End While
@@ -2112,7 +2112,7 @@ Partial Public Class Gamecenter
 
         ' The foul takes 2 seconds off the clock. This happens before the last-two-minute test
         ' below, so a foul at 121 counts as 119 and falls inside the window.
-        Module1.time = Module1.time - 2
+        GameState.time = GameState.time - 2
 
         pos = 0
         ' Only rows with a position in column 3 are credited, and both teams gain the same 2
@@ -2145,12 +2145,12 @@ Partial Public Class Gamecenter
             pxp.Text = hraw(2) & " will quickly foul here... " & shooter & " is hacked by " & rebounder & "..."
             ' T still holds the fouler's row from the search. Anything that moves T between the
             ' search and this point would charge a different player.
-            hPF(Module1.T) = hPF(Module1.T) + 1
-            Homestats(9, Module1.T).Value = hPF(Module1.T)
+            hPF(GameState.T) = hPF(GameState.T) + 1
+            Homestats(9, GameState.T).Value = hPF(GameState.T)
             Homestats.Refresh()
             ' Counts above 6 add no text. At 5 the player fouls out only when Foul_Out is 5, and
             ' at 6 he always does. Each foul-out lowers havailable by one.
-            Select Case hPF(Module1.T)
+            Select Case hPF(GameState.T)
                 Case 1
                     pxp.Text = pxp.Text & " That's his first personal foul."
                 Case 2
@@ -2160,7 +2160,7 @@ Partial Public Class Gamecenter
                 Case 4
                     pxp.Text = pxp.Text & " That's his fourth personal foul."
                 Case 5
-                    If Module1.Foul_Out = 5 Then
+                    If GameState.Foul_Out = 5 Then
                         pxp.Text = pxp.Text & " That's it. He has fouled out of the game."
                         havailable = havailable - 1
                     Else
@@ -2178,7 +2178,7 @@ Partial Public Class Gamecenter
             hfoulsboard.Refresh()
             ' Fouls inside the last 120 seconds are also counted separately, and the second such
             ' foul alone puts the visitors in the bonus.
-            If Module1.time <= 120 Then hQ2minfouls = hQ2minfouls + 1
+            If GameState.time <= 120 Then hQ2minfouls = hQ2minfouls + 1
             ' vbonusboard marks the visitors' bonus, which is earned by home fouls. If it is
             ' already set, this foul goes straight to free throws. If it is empty, the bonus
             ' starts on this foul only when one of these holds: period 5 or later with at least 4
@@ -2187,7 +2187,7 @@ Partial Public Class Gamecenter
             ' sends shooter to the line. Otherwise the method ends without setting either
             ' free-throw shooter.
             If vbonusboard.Text = "" Then
-                If (Module1.quarter > 4 And hQfouls > 3) Or (Module1.quarter < 5 And hQfouls > 4) Or hQ2minfouls > 1 Then
+                If (GameState.quarter > 4 And hQfouls > 3) Or (GameState.quarter < 5 And hQfouls > 4) Or hQ2minfouls > 1 Then
                     vbonusboard.Text = "BONUS"
                     ' The fouled visitor is queued to shoot, and the home slot is cleared so the
                     ' free throws go to one side only.
@@ -2214,12 +2214,12 @@ Partial Public Class Gamecenter
             ' visitors take the team foul.
             pxp.Text = vraw(2) & " will quickly foul here... " & shooter & " is hacked by " & rebounder & "..."
             ' T must still be the row left by the visitor fouler search.
-            vPF(Module1.T) = vPF(Module1.T) + 1
-            Visitorstats(9, Module1.T).Value = vPF(Module1.T)
+            vPF(GameState.T) = vPF(GameState.T) + 1
+            Visitorstats(9, GameState.T).Value = vPF(GameState.T)
             Visitorstats.Refresh()
             ' The same rules apply as on the home side. Counts above 6 add no text, 5 fouls out
             ' only when Foul_Out is 5, 6 always fouls out, and each foul-out lowers vavailable.
-            Select Case vPF(Module1.T)
+            Select Case vPF(GameState.T)
                 Case 1
                     pxp.Text = pxp.Text & " That's his first personal foul."
                 Case 2
@@ -2229,7 +2229,7 @@ Partial Public Class Gamecenter
                 Case 4
                     pxp.Text = pxp.Text & " That's his fourth personal foul."
                 Case 5
-                    If Module1.Foul_Out = 5 Then
+                    If GameState.Foul_Out = 5 Then
                         pxp.Text = pxp.Text & " That's it. He has fouled out of the game."
                         vavailable = vavailable - 1
                     Else
@@ -2245,12 +2245,12 @@ Partial Public Class Gamecenter
             vfoulsboard.Text = vQfouls
             vfoulsboard.Refresh()
             ' The time was already reduced by 2 above, so this test sees the time after the foul.
-            If Module1.time <= 120 Then vQ2minfouls = vQ2minfouls + 1
+            If GameState.time <= 120 Then vQ2minfouls = vQ2minfouls + 1
             ' hbonusboard marks the home team's bonus, earned by visitor fouls. The thresholds
             ' match the home side: at least 4 fouls from period 5 on, at least 5 in periods 1–4,
             ' or a second foul in the last two minutes.
             If hbonusboard.Text = "" Then
-                If (Module1.quarter > 4 And vQfouls > 3) Or (Module1.quarter < 5 And vQfouls > 4) Or vQ2minfouls > 1 Then
+                If (GameState.quarter > 4 And vQfouls > 3) Or (GameState.quarter < 5 And vQfouls > 4) Or vQ2minfouls > 1 Then
                     hbonusboard.Text = "BONUS"
                     ' The fouled home player is queued to shoot, and the visitor slot is cleared.
                     hFTshooter = shooter

@@ -350,7 +350,7 @@ Partial Public Class Gamecenter
             Case 4
                 pxp.Text = pxp.Text & " That's his fourth personal foul."
             Case 5
-                If Module1.Foul_Out = 5 Then
+                If GameState.Foul_Out = 5 Then
                     pxp.Text = pxp.Text & " That's it. He has fouled out of the game."
                     If isvis = True Then vavailable = vavailable - 1 Else havailable = havailable - 1
                 Else
@@ -366,15 +366,15 @@ Partial Public Class Gamecenter
             vQfouls = vQfouls + teamf
             vfoulsboard.Text = vQfouls
             vfoulsboard.Refresh()
-            If Module1.time <= 120 Then vQ2minfouls = vQ2minfouls + teamf
-            If (Module1.quarter > 4 And vQfouls > 3) Or (Module1.quarter < 5 And vQfouls > 4) Or vQ2minfouls > 1 Then hbonusboard.Text = "BONUS"
+            If GameState.time <= 120 Then vQ2minfouls = vQ2minfouls + teamf
+            If (GameState.quarter > 4 And vQfouls > 3) Or (GameState.quarter < 5 And vQfouls > 4) Or vQ2minfouls > 1 Then hbonusboard.Text = "BONUS"
             Return hbonusboard.Text = "BONUS"
         Else
             hQfouls = hQfouls + teamf
             hfoulsboard.Text = hQfouls
             hfoulsboard.Refresh()
-            If Module1.time <= 120 Then hQ2minfouls = hQ2minfouls + teamf
-            If (Module1.quarter > 4 And hQfouls > 3) Or (Module1.quarter < 5 And hQfouls > 4) Or hQ2minfouls > 1 Then vbonusboard.Text = "BONUS"
+            If GameState.time <= 120 Then hQ2minfouls = hQ2minfouls + teamf
+            If (GameState.quarter > 4 And hQfouls > 3) Or (GameState.quarter < 5 And hQfouls > 4) Or hQ2minfouls > 1 Then vbonusboard.Text = "BONUS"
             Return vbonusboard.Text = "BONUS"
         End If
     End Function

@@ -2,7 +2,7 @@ Partial Public Class TeamSelect
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Sets the game's rules in Module1 from this screen's controls, the jersey colours shown and
+    ''' Sets the game's rules in GameState from this screen's controls, the jersey colours shown and
     ''' the starters as last arranged (column 2), then opens Gamecenter and closes this screen.
     ''' </summary>
     Private Sub Advance_Click(sender As Object, e As EventArgs) Handles Advance.Click

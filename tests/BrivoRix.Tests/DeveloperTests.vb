@@ -74,7 +74,7 @@ Public Class DeveloperTests
                    Dim d = Loaded(Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix"))
                    Develop(d)
                    Assert.Equal({"15.5", "54.8", "22.8", "75.8", "7.6", "1.2", "0.6", "18", "2.4", "3.2"},
-                                {68, 69, 70, 71, 72, 73, 74, 75, 76, 172}.Select(Function(i) BrivoRix.Module1.vraw(i)).ToArray())
+                                {68, 69, 70, 71, 72, 73, 74, 75, 76, 172}.Select(Function(i) BrivoRix.GameState.vraw(i)).ToArray())
                    Assert.Equal("-1.8", CStr(d.Visitorteam.Item(4, 4).Value))
                    Assert.Equal(System.Drawing.Color.Red, d.Visitorteam.Item(4, 4).Style.ForeColor)
                    Assert.Equal("+7", d.Visitorteam.Item(18, 4).Value)
@@ -82,7 +82,7 @@ Public Class DeveloperTests
                    Assert.Equal(System.Drawing.Color.Red, d.Visitorteam.Item(20, 4).Style.ForeColor)
                    ' Row 7 has too few games: its stats stay hidden and its ratings are kept.
                    Assert.False(d.FGM7.Visible)
-                   Assert.Equal("4.1", BrivoRix.Module1.vraw(90))
+                   Assert.Equal("4.1", BrivoRix.GameState.vraw(90))
                    Assert.Equal("--", d.Visitorteam.Item(4, 6).Value)
                    d.Close()
                End Sub)
@@ -110,7 +110,7 @@ Public Class DeveloperTests
                    Dim src = Path.Combine(Path.GetTempPath(), "short" & Guid.NewGuid().ToString("N") & ".pelnorix")
                    File.WriteAllText(src, String.Join(",", File.ReadAllText(Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix")).Split(","c).Take(196)))
                    Dim d = Loaded(src)
-                   Assert.Equal(195, UBound(BrivoRix.Module1.vraw))
+                   Assert.Equal(195, UBound(BrivoRix.GameState.vraw))
                    Develop(d)
                    Dim f = Saved(d)
                    d.Close()

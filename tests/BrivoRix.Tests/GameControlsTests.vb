@@ -90,7 +90,7 @@ Public Class GameControlsTests
                    g.CheckQuarter.Checked = True
                    g.OptionsButton.PerformClick()
                    Assert.False(g.OptionsPanel.Visible)
-                   Assert.Equal({50, 50}, {BrivoRix.My.MySettings.Default.InitialSlider, BrivoRix.Module1.remember_slider})
+                   Assert.Equal({50, 50}, {BrivoRix.My.MySettings.Default.InitialSlider, BrivoRix.GameState.remember_slider})
                    g.Dispose()
                    g = Started(False)
                    Assert.Equal({False, True, 50}, {g.CheckDead.Checked, g.CheckQuarter.Checked, g.AutoplaySlider.Value})
@@ -107,9 +107,9 @@ Public Class GameControlsTests
                    If g.hchangecoach.Text = "HUMAN" Then g.hchangecoach.PerformClick()
                    g.Quicksimmer.PerformClick()
                    Assert.False(g.ROLLBUTTON.Enabled)
-                   Assert.NotEqual(BrivoRix.Module1.vscore, BrivoRix.Module1.hscore)
-                   Assert.Equal(BrivoRix.Module1.vscore, BrivoRix.Module1.vpoints.Sum)
-                   Assert.Equal(BrivoRix.Module1.hscore, BrivoRix.Module1.hpoints.Sum)
+                   Assert.NotEqual(BrivoRix.GameState.vscore, BrivoRix.GameState.hscore)
+                   Assert.Equal(BrivoRix.GameState.vscore, BrivoRix.GameState.vpoints.Sum)
+                   Assert.Equal(BrivoRix.GameState.hscore, BrivoRix.GameState.hpoints.Sum)
                    g.Dispose()
                End Sub)
     End Sub
@@ -118,11 +118,11 @@ Public Class GameControlsTests
     Sub MoreStatsLineScoreAgreesWithTheScoreboardMidGameAndAtTheEnd()
         Ui.Run(Sub()
                    Dim g = Started()
-                   RollUntil(g, Function() BrivoRix.Module1.quarter = 2 And BrivoRix.Module1.vscore > 0)
+                   RollUntil(g, Function() BrivoRix.GameState.quarter = 2 And BrivoRix.GameState.vscore > 0)
                    For Each final In {False, True}
                        g.Button4.PerformClick()
                        Assert.True(g.statpanel.Visible And g.returnbutton.Visible And g.savestatsbutton.Visible And g.exportButton.Visible And Not g.ROLLBUTTON.Visible)
-                       For Each t As String() In {New String() {BrivoRix.Module1.vraw(1), g.vscoreboard.Text, "1"}, New String() {BrivoRix.Module1.hraw(1), g.hscoreboard.Text, "2"}}
+                       For Each t As String() In {New String() {BrivoRix.GameState.vraw(1), g.vscoreboard.Text, "1"}, New String() {BrivoRix.GameState.hraw(1), g.hscoreboard.Text, "2"}}
                            Dim q = LineScore(g, t(0))
                            Assert.Equal(CInt(t(1)), q.Last)
                            Dim b = Buzzers(g, CInt(t(2)))
@@ -166,11 +166,11 @@ Public Class GameControlsTests
                    For Each b In {g.vfullTO, g.v20TO}
                        While b.Enabled
                            b.PerformClick()
-                           Assert.Equal(CStr(BrivoRix.Module1.vtol), g.vtolboard.Text)
+                           Assert.Equal(CStr(BrivoRix.GameState.vtol), g.vtolboard.Text)
                            g.ROLLBUTTON.PerformClick()
                        End While
                    Next
-                   Assert.Equal({0, 0, 0}, {BrivoRix.Module1.vfullTOs, BrivoRix.Module1.v20TOs, BrivoRix.Module1.vtol})
+                   Assert.Equal({0, 0, 0}, {BrivoRix.GameState.vfullTOs, BrivoRix.GameState.v20TOs, BrivoRix.GameState.vtol})
                    Assert.False(g.vfullTO.Visible Or g.v20TO.Visible)
                    g.Dispose()
                End Sub)
@@ -180,13 +180,13 @@ Public Class GameControlsTests
     Sub CoachSwitchesBetweenHumanAndCpu()
         Ui.Run(Sub()
                    Dim g = Started()
-                   Dim was = BrivoRix.Module1.vCPUcoach
+                   Dim was = BrivoRix.GameState.vCPUcoach
                    g.OptionsButton.PerformClick()
                    g.vchangecoach.PerformClick()
-                   Assert.Equal(Not was, BrivoRix.Module1.vCPUcoach)
+                   Assert.Equal(Not was, BrivoRix.GameState.vCPUcoach)
                    Assert.Equal(If(was, "HUMAN", "CPU"), g.vchangecoach.Text)
                    g.vchangecoach.PerformClick()
-                   Assert.Equal(was, BrivoRix.Module1.vCPUcoach)
+                   Assert.Equal(was, BrivoRix.GameState.vCPUcoach)
                    g.Dispose()
                End Sub)
     End Sub

@@ -42,8 +42,8 @@ Public Class GameTests
     ''' </summary>
     Private Function Box(gc As Gamecenter) As Integer()
         Dim m = Enumerable.Range(4, 7).Select(Function(c) Sum(gc.Visitorstats, c) + Sum(gc.Homestats, c)).ToList()
-        m.Add(BrivoRix.Module1.vFGA.Sum() + BrivoRix.Module1.hFGA.Sum())
-        m.Add(BrivoRix.Module1.vFTA.Sum() + BrivoRix.Module1.hFTA.Sum())
+        m.Add(BrivoRix.GameState.vFGA.Sum() + BrivoRix.GameState.hFGA.Sum())
+        m.Add(BrivoRix.GameState.vFTA.Sum() + BrivoRix.GameState.hFTA.Sum())
         Return m.ToArray()
     End Function
 
@@ -79,28 +79,28 @@ Public Class GameTests
     <Fact>
     Sub RollPlaysAWholeGameAndTheBoxScoresAddUp()
         Play("12:00", Sub(gc)
-                          Assert.Equal(720, BrivoRix.Module1.time)
+                          Assert.Equal(720, BrivoRix.GameState.time)
                           RollUntil(gc, Function() False)
                           Assert.False(gc.ROLLBUTTON.Enabled)
-                          Assert.True(BrivoRix.Module1.quarter >= 4)
-                          Assert.NotEqual(BrivoRix.Module1.vscore, BrivoRix.Module1.hscore)
-                          Assert.Equal(BrivoRix.Module1.vscore, BrivoRix.Module1.vpoints.Sum())
-                          Assert.Equal(BrivoRix.Module1.hscore, BrivoRix.Module1.hpoints.Sum())
-                          Assert.Equal(BrivoRix.Module1.vscore, Sum(gc.Visitorstats, 10))
-                          Assert.Equal(CStr(BrivoRix.Module1.hscore), gc.hscoreboard.Text)
+                          Assert.True(BrivoRix.GameState.quarter >= 4)
+                          Assert.NotEqual(BrivoRix.GameState.vscore, BrivoRix.GameState.hscore)
+                          Assert.Equal(BrivoRix.GameState.vscore, BrivoRix.GameState.vpoints.Sum())
+                          Assert.Equal(BrivoRix.GameState.hscore, BrivoRix.GameState.hpoints.Sum())
+                          Assert.Equal(BrivoRix.GameState.vscore, Sum(gc.Visitorstats, 10))
+                          Assert.Equal(CStr(BrivoRix.GameState.hscore), gc.hscoreboard.Text)
                           For r = 0 To 11
-                              Assert.True(BrivoRix.Module1.vFGM(r) <= BrivoRix.Module1.vFGA(r) And BrivoRix.Module1.hFGM(r) <= BrivoRix.Module1.hFGA(r))
+                              Assert.True(BrivoRix.GameState.vFGM(r) <= BrivoRix.GameState.vFGA(r) And BrivoRix.GameState.hFGM(r) <= BrivoRix.GameState.hFGA(r))
                           Next
                           Assert.True(gc.pxpbox.Lines.Last().Contains("FINAL: The "))
-                          Assert.Equal(CStr(BrivoRix.Module1.vscore), BrivoRix.Module1.vTOTALscoreFINAL)
+                          Assert.Equal(CStr(BrivoRix.GameState.vscore), BrivoRix.GameState.vTOTALscoreFINAL)
                           For Each t As String In {"tip", "rebound", "GOOD", "end of period 3", "Period 4 begins"}
                               Assert.True(gc.pxpbox.Text.Contains(t), t)
                           Next
                           gc.Close()
                           gc = StartGame("05:00")
-                          Assert.Equal(0, BrivoRix.Module1.vscore + BrivoRix.Module1.hscore + Box(gc).Sum() + BrivoRix.Module1.vQ1score)
+                          Assert.Equal(0, BrivoRix.GameState.vscore + BrivoRix.GameState.hscore + Box(gc).Sum() + BrivoRix.GameState.vQ1score)
                           Assert.True(gc.ROLLBUTTON.Enabled)
-                          Assert.Equal(1, BrivoRix.Module1.quarter)
+                          Assert.Equal(1, BrivoRix.GameState.quarter)
                           Assert.Equal("", gc.pxpbox.Text)
                       End Sub)
     End Sub
@@ -113,7 +113,7 @@ Public Class GameTests
                           Dim after = Box(gc)
                           Assert.Equal({before(2) + 1, before(4) + 1}, {after(2), after(4)})
                           Assert.NotEqual(visball, gc.vballboard.Visible)
-                          Assert.StartsWith(BrivoRix.Module1.ballhandler & " steals", gc.pxp.Text)
+                          Assert.StartsWith(BrivoRix.GameState.ballhandler & " steals", gc.pxp.Text)
                       End Sub)
     End Sub
 
@@ -153,8 +153,8 @@ Public Class GameTests
                           RollTo(gc, "rebound")
                           Dim team = If(gc.vballboard.Visible, gc.Visitorteam, gc.Hometeam)
                           Dim stats = If(gc.vballboard.Visible, gc.Visitorstats, gc.Homestats)
-                          Dim r = Enumerable.Range(0, 12).Single(Function(i) CStr(team(1, i).Value) = BrivoRix.Module1.ballhandler)
-                          Assert.True(gc.pxp.Text.Contains(BrivoRix.Module1.ballhandler))
+                          Dim r = Enumerable.Range(0, 12).Single(Function(i) CStr(team(1, i).Value) = BrivoRix.GameState.ballhandler)
+                          Assert.True(gc.pxp.Text.Contains(BrivoRix.GameState.ballhandler))
                           Assert.Equal(1, CInt(stats(4, r).Value))
                           Assert.Equal(1, Box(gc)(0))
                       End Sub)
@@ -164,10 +164,10 @@ Public Class GameTests
     Sub ThePeriodEndsAtTheBuzzerAndTheNextStartsWithTheTipLoser()
         Play("05:00", Sub(gc)
                           RollTo(gc, "end of period 1")
-                          Assert.Equal(BrivoRix.Module1.vscore + BrivoRix.Module1.hscore, BrivoRix.Module1.vQ1score + BrivoRix.Module1.hQ1score)
+                          Assert.Equal(BrivoRix.GameState.vscore + BrivoRix.GameState.hscore, BrivoRix.GameState.vQ1score + BrivoRix.GameState.hQ1score)
                           gc.ROLLBUTTON.PerformClick()
                           Assert.Equal({"2", "05:00", "0", "", "0", ""}, {gc.quarterboard.Text, gc.Clock.Text, gc.vfoulsboard.Text, gc.vbonusboard.Text, gc.hfoulsboard.Text, gc.hbonusboard.Text})
-                          Assert.NotEqual(BrivoRix.Module1.vtipwin, gc.vballboard.Visible)
+                          Assert.NotEqual(BrivoRix.GameState.vtipwin, gc.vballboard.Visible)
                           Assert.True(gc.pxp.Text.StartsWith("Period 2 begins"))
                       End Sub)
     End Sub
@@ -181,11 +181,11 @@ Public Class GameTests
         Play("05:00", Sub(gc)
                           Dim q = 0, t = 0
                           RollUntil(gc, Function()
-                                            If BrivoRix.Module1.quarter = q Then Assert.True(BrivoRix.Module1.time <= t, "the clock rose from " & t & " to " & BrivoRix.Module1.time)
-                                            If Not (BrivoRix.Module1.Tipstart Or BrivoRix.Module1.shotresult Or BrivoRix.Module1.startnewperiod Or BrivoRix.Module1.firstof2FT Or BrivoRix.Module1.secondof2FT Or BrivoRix.Module1.firstof3FT Or BrivoRix.Module1.secondof3FT Or BrivoRix.Module1.and1shot) _
-                                                And BrivoRix.Module1.time > 1 Then BrivoRix.Module1.time = 1
-                                            q = BrivoRix.Module1.quarter
-                                            t = BrivoRix.Module1.time
+                                            If BrivoRix.GameState.quarter = q Then Assert.True(BrivoRix.GameState.time <= t, "the clock rose from " & t & " to " & BrivoRix.GameState.time)
+                                            If Not (BrivoRix.GameState.Tipstart Or BrivoRix.GameState.shotresult Or BrivoRix.GameState.startnewperiod Or BrivoRix.GameState.firstof2FT Or BrivoRix.GameState.secondof2FT Or BrivoRix.GameState.firstof3FT Or BrivoRix.GameState.secondof3FT Or BrivoRix.GameState.and1shot) _
+                                                And BrivoRix.GameState.time > 1 Then BrivoRix.GameState.time = 1
+                                            q = BrivoRix.GameState.quarter
+                                            t = BrivoRix.GameState.time
                                             Return False
                                         End Function)
                           Dim buzzers = gc.pxpbox.Lines.Where(Function(l) l.Contains("end of period") Or l.Contains("FINAL")).ToArray()
@@ -200,12 +200,12 @@ Public Class GameTests
     Sub ATieAfterRegulationGoesToOvertimeWithANewTip()
         Play("05:00", Sub(gc)
                           RollTo(gc, "Period 4 begins")
-                          RollUntil(gc, Function() BrivoRix.Module1.time <= 0 AndAlso Not BrivoRix.Module1.shotresult AndAlso Not (BrivoRix.Module1.firstof2FT Or BrivoRix.Module1.secondof2FT Or BrivoRix.Module1.firstof3FT Or BrivoRix.Module1.secondof3FT Or BrivoRix.Module1.and1shot))
+                          RollUntil(gc, Function() BrivoRix.GameState.time <= 0 AndAlso Not BrivoRix.GameState.shotresult AndAlso Not (BrivoRix.GameState.firstof2FT Or BrivoRix.GameState.secondof2FT Or BrivoRix.GameState.firstof3FT Or BrivoRix.GameState.secondof3FT Or BrivoRix.GameState.and1shot))
                           ' The game is levelled through the form's own score, on its top scorer.
-                          Dim diff = BrivoRix.Module1.hscore - BrivoRix.Module1.vscore
-                          BrivoRix.Module1.vscore += diff
-                          BrivoRix.Module1.vpoints(0) += diff
-                          Dim tied = BrivoRix.Module1.hscore
+                          Dim diff = BrivoRix.GameState.hscore - BrivoRix.GameState.vscore
+                          BrivoRix.GameState.vscore += diff
+                          BrivoRix.GameState.vpoints(0) += diff
+                          Dim tied = BrivoRix.GameState.hscore
                           gc.ROLLBUTTON.PerformClick()
                           Assert.True(gc.pxp.Text.Contains("overtime"))
                           gc.ROLLBUTTON.PerformClick()
@@ -213,9 +213,9 @@ Public Class GameTests
                           gc.ROLLBUTTON.PerformClick()
                           Assert.True(gc.pxp.Text.Contains("go up for the tip"))
                           RollUntil(gc, Function() False)
-                          Assert.NotEqual(BrivoRix.Module1.vscore, BrivoRix.Module1.hscore)
-                          Assert.Equal({BrivoRix.Module1.vscore - tied, BrivoRix.Module1.hscore - tied}, {BrivoRix.Module1.vQOTscore, BrivoRix.Module1.hQOTscore})
-                          Assert.Equal(CStr(BrivoRix.Module1.vQOTscore), BrivoRix.Module1.vQOTscoreFINAL)
+                          Assert.NotEqual(BrivoRix.GameState.vscore, BrivoRix.GameState.hscore)
+                          Assert.Equal({BrivoRix.GameState.vscore - tied, BrivoRix.GameState.hscore - tied}, {BrivoRix.GameState.vQOTscore, BrivoRix.GameState.hQOTscore})
+                          Assert.Equal(CStr(BrivoRix.GameState.vQOTscore), BrivoRix.GameState.vQOTscoreFINAL)
                       End Sub)
     End Sub
 End Class

@@ -5,8 +5,8 @@ Public Class TeamSelectTests
         f.Show()
         If visitor IsNot Nothing Then Ui.ChooseFile(visitor) : f.Button1.PerformClick()
         If home IsNot Nothing Then Ui.ChooseFile(home) : f.Button2.PerformClick()
-        BrivoRix.Module1.vexecutesub = False
-        BrivoRix.Module1.hexecutesub = False
+        BrivoRix.GameState.vexecutesub = False
+        BrivoRix.GameState.hexecutesub = False
         Return f
     End Function
 

@@ -2,7 +2,7 @@
 ''' Module fields live for the whole run and are shared by every screen. Nothing here resets them
 ''' between games, so each game has to clear what it reuses.
 ''' </summary>
-Module Module1
+Module GameState
     ''' <summary>
     ''' One shared Random instance for all rolls. Random objects created in quick succession on .NET
     ''' Framework can get the same time-based seed and repeat the same sequence. Next(a, b) never
