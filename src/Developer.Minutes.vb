@@ -2,8 +2,8 @@ Partial Public Class Developer
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Re-evaluates row 7 whenever its minutes text changes. Editing GP7 alone does not rerun this,
-    ''' so the row updates on the next minutes change. tryDevelop runs before any visibility is set.
+    ''' Re-evaluates row 7 whenever its minutes text changes; GP7_TextChanged does the same for its
+    ''' games. tryDevelop runs after the visibility is set.
     ''' </summary>
     Private Sub MIN7_TextChanged(sender As Object, e As EventArgs) Handles MIN7.TextChanged
         ' Games must be more than three and minutes nonzero. The tests compare exact text, so only
