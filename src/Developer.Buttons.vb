@@ -14,7 +14,7 @@ Partial Public Class Developer
         saveButton.Visible = True
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles saveButton.Click
+    Private Sub saveButton_Click(sender As Object, e As EventArgs) Handles saveButton.Click
         Dim savefile As New SaveFileDialog()
         ' The team label's text is offered as the default file name.
         savefile.FileName = RoadBG.Text

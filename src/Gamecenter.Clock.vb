@@ -419,31 +419,31 @@ Partial Public Class Gamecenter
         ' just shown.
         Dim minvar As String = Microsoft.VisualBasic.Left(Clock.Text, 2)
 
-        ' Each minute value from 00 to 20 appears in exactly one branch, so Label9 always gets a
+        ' Each minute value from 00 to 20 appears in exactly one branch, so tiplabel always gets a
         ' tip. Seven tips rotate, each tied to three minute values, and the tip changes whenever
         ' the shown minute changes. A minute text outside 00 to 20 would leave the previous tip in
         ' place.
         If minvar = "11" Or minvar = "07" Or minvar = "14" Then
-            Label9.ForeColor = Color.White
-            Label9.Text = "TIP: To make a sub or swap two players' positions, double-click each of their names. Look for the SUB NOW icon to appear when you can sub."
+            tiplabel.ForeColor = Color.White
+            tiplabel.Text = "TIP: To make a sub or swap two players' positions, double-click each of their names. Look for the SUB NOW icon to appear when you can sub."
         ElseIf minvar = "12" Or minvar = "20" Or minvar = "15" Then
-            Label9.ForeColor = Color.Orange
-            Label9.Text = "TIP: To turn sound on or off, adjust coaches, or tweak autoplay settings, click the OPTIONS button at the top of the page."
+            tiplabel.ForeColor = Color.Orange
+            tiplabel.Text = "TIP: To turn sound on or off, adjust coaches, or tweak autoplay settings, click the OPTIONS button at the top of the page."
         ElseIf minvar = "09" Or minvar = "05" Or minvar = "17" Then
-            Label9.ForeColor = Color.LightCoral
-            Label9.Text = "TIP: When a player's minutes turn RED, that player's shot % will be halved until subbed or until the end of the quarter."
+            tiplabel.ForeColor = Color.LightCoral
+            tiplabel.Text = "TIP: When a player's minutes turn RED, that player's shot % will be halved until subbed or until the end of the quarter."
         ElseIf minvar = "04" Or minvar = "02" Or minvar = "18" Then
-            Label9.ForeColor = Color.Gold
-            Label9.Text = "TIP: When a player's point total turns GOLD (exceeding their PPG), that player's shot % will take a -10 penalty for the rest of the game."
+            tiplabel.ForeColor = Color.Gold
+            tiplabel.Text = "TIP: When a player's point total turns GOLD (exceeding their PPG), that player's shot % will take a -10 penalty for the rest of the game."
         ElseIf minvar = "08" Or minvar = "03" Or minvar = "10" Then
-            Label9.ForeColor = Color.Aqua
-            Label9.Text = "TIP: When a player's point total turns BLUE (doubling their PPG), that player has 'peaked'. Their shot % will be HALVED for the rest of the game."
+            tiplabel.ForeColor = Color.Aqua
+            tiplabel.Text = "TIP: When a player's point total turns BLUE (doubling their PPG), that player has 'peaked'. Their shot % will be HALVED for the rest of the game."
         ElseIf minvar = "00" Or minvar = "06" Or minvar = "16" Then
-            Label9.ForeColor = Color.Lime
-            Label9.Text = "TIP: Use the offensive playcall 'Last Shot 2' or 'Last Shot 3' in the final seconds to hold the ball and take the last shot of the period."
+            tiplabel.ForeColor = Color.Lime
+            tiplabel.Text = "TIP: Use the offensive playcall 'Last Shot 2' or 'Last Shot 3' in the final seconds to hold the ball and take the last shot of the period."
         ElseIf minvar = "19" Or minvar = "01" Or minvar = "13" Then
-            Label9.ForeColor = Color.Lavender
-            Label9.Text = "TIP: If a player plays 40 minutes (quarters game) or 35 minutes (halves game), their shooting penalty will be escalated to gold or aqua status."
+            tiplabel.ForeColor = Color.Lavender
+            tiplabel.Text = "TIP: If a player plays 40 minutes (quarters game) or 35 minutes (halves game), their shooting penalty will be escalated to gold or aqua status."
 
         End If
 

@@ -91,9 +91,9 @@ Partial Class Gamecenter
         Me.OptionsButton = New System.Windows.Forms.Button()
         Me.savestatsbutton = New System.Windows.Forms.Button()
         Me.returnbutton = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.morestatsbutton = New System.Windows.Forms.Button()
+        Me.backbutton = New System.Windows.Forms.Button()
+        Me.exitbutton = New System.Windows.Forms.Button()
         Me.gamesoundbutton = New System.Windows.Forms.Button()
         Me.pxp = New System.Windows.Forms.Label()
         Me.Visitorstats = New System.Windows.Forms.DataGridView()
@@ -116,7 +116,7 @@ Partial Class Gamecenter
         Me.voffense = New System.Windows.Forms.ComboBox()
         Me.hompanel = New System.Windows.Forms.Panel()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.Label9 = New System.Windows.Forms.Label()
+        Me.tiplabel = New System.Windows.Forms.Label()
         Me.hhistory = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -144,7 +144,7 @@ Partial Class Gamecenter
         Me.DataGridViewTextBoxColumn30 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Hhstatslink = New System.Windows.Forms.Label()
         Me.hGstatslink = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
+        Me.hsubnow = New System.Windows.Forms.Label()
         Me.hdefense = New System.Windows.Forms.ComboBox()
         Me.Hometeam = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn31 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -175,7 +175,7 @@ Partial Class Gamecenter
         Me.v20TO = New System.Windows.Forms.Button()
         Me.vHstatslink = New System.Windows.Forms.Label()
         Me.vGstatslink = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.vsubnow = New System.Windows.Forms.Label()
         Me.Vdefense = New System.Windows.Forms.ComboBox()
         Me.Visitorteam = New System.Windows.Forms.DataGridView()
         Me.POS = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -459,9 +459,9 @@ Partial Class Gamecenter
         Me.Panel1.Controls.Add(Me.OptionsButton)
         Me.Panel1.Controls.Add(Me.savestatsbutton)
         Me.Panel1.Controls.Add(Me.returnbutton)
-        Me.Panel1.Controls.Add(Me.Button4)
-        Me.Panel1.Controls.Add(Me.Button3)
-        Me.Panel1.Controls.Add(Me.Button2)
+        Me.Panel1.Controls.Add(Me.morestatsbutton)
+        Me.Panel1.Controls.Add(Me.backbutton)
+        Me.Panel1.Controls.Add(Me.exitbutton)
         Me.Panel1.Location = New System.Drawing.Point(0, -16)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(753, 147)
@@ -530,33 +530,33 @@ Partial Class Gamecenter
         Me.returnbutton.UseVisualStyleBackColor = True
         Me.returnbutton.Visible = False
         '
-        'Button4
+        'morestatsbutton
         '
-        Me.Button4.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button4.Location = New System.Drawing.Point(606, 42)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(92, 23)
-        Me.Button4.TabIndex = 2
-        Me.Button4.Text = "MORE STATS"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.morestatsbutton.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.morestatsbutton.Location = New System.Drawing.Point(606, 42)
+        Me.morestatsbutton.Name = "morestatsbutton"
+        Me.morestatsbutton.Size = New System.Drawing.Size(92, 23)
+        Me.morestatsbutton.TabIndex = 2
+        Me.morestatsbutton.Text = "MORE STATS"
+        Me.morestatsbutton.UseVisualStyleBackColor = True
         '
-        'Button3
+        'backbutton
         '
-        Me.Button3.Location = New System.Drawing.Point(606, 20)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(50, 23)
-        Me.Button3.TabIndex = 3
-        Me.Button3.Text = "BACK"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.backbutton.Location = New System.Drawing.Point(606, 20)
+        Me.backbutton.Name = "backbutton"
+        Me.backbutton.Size = New System.Drawing.Size(50, 23)
+        Me.backbutton.TabIndex = 3
+        Me.backbutton.Text = "BACK"
+        Me.backbutton.UseVisualStyleBackColor = True
         '
-        'Button2
+        'exitbutton
         '
-        Me.Button2.Location = New System.Drawing.Point(655, 20)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(43, 23)
-        Me.Button2.TabIndex = 4
-        Me.Button2.Text = "EXIT"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.exitbutton.Location = New System.Drawing.Point(655, 20)
+        Me.exitbutton.Name = "exitbutton"
+        Me.exitbutton.Size = New System.Drawing.Size(43, 23)
+        Me.exitbutton.TabIndex = 4
+        Me.exitbutton.Text = "EXIT"
+        Me.exitbutton.UseVisualStyleBackColor = True
         '
         'gamesoundbutton
         '
@@ -841,13 +841,13 @@ Partial Class Gamecenter
         'hompanel
         '
         Me.hompanel.Controls.Add(Me.Label8)
-        Me.hompanel.Controls.Add(Me.Label9)
+        Me.hompanel.Controls.Add(Me.tiplabel)
         Me.hompanel.Controls.Add(Me.hhistory)
         Me.hompanel.Controls.Add(Me.h20TO)
         Me.hompanel.Controls.Add(Me.Homestats)
         Me.hompanel.Controls.Add(Me.Hhstatslink)
         Me.hompanel.Controls.Add(Me.hGstatslink)
-        Me.hompanel.Controls.Add(Me.Label4)
+        Me.hompanel.Controls.Add(Me.hsubnow)
         Me.hompanel.Controls.Add(Me.hdefense)
         Me.hompanel.Controls.Add(Me.Hometeam)
         Me.hompanel.Controls.Add(Me.hoffense)
@@ -872,18 +872,18 @@ Partial Class Gamecenter
         Me.Label8.Text = "Label8"
         Me.Label8.Visible = False
         '
-        'Label9
+        'tiplabel
         '
-        Me.Label9.BackColor = System.Drawing.Color.Black
-        Me.Label9.ForeColor = System.Drawing.Color.Orange
-        Me.Label9.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.Label9.Location = New System.Drawing.Point(0, 228)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(707, 18)
-        Me.Label9.TabIndex = 103
-        Me.Label9.Text = "TIP: To turn sound on or off, adjust coaches, or tweak autoplay settings, click t" & _
+        Me.tiplabel.BackColor = System.Drawing.Color.Black
+        Me.tiplabel.ForeColor = System.Drawing.Color.Orange
+        Me.tiplabel.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.tiplabel.Location = New System.Drawing.Point(0, 228)
+        Me.tiplabel.Name = "tiplabel"
+        Me.tiplabel.Size = New System.Drawing.Size(707, 18)
+        Me.tiplabel.TabIndex = 103
+        Me.tiplabel.Text = "TIP: To turn sound on or off, adjust coaches, or tweak autoplay settings, click t" & _
             "he OPTIONS button at the top of the page."
-        Me.Label9.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.tiplabel.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'hhistory
         '
@@ -1266,18 +1266,18 @@ Partial Class Gamecenter
         Me.hGstatslink.Text = "XXXX GAME STATS"
         Me.hGstatslink.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label4
+        'hsubnow
         '
-        Me.Label4.BackColor = System.Drawing.Color.DimGray
-        Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label4.ForeColor = System.Drawing.Color.Turquoise
-        Me.Label4.Location = New System.Drawing.Point(542, 172)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(127, 20)
-        Me.Label4.TabIndex = 64
-        Me.Label4.Text = "SUB NOW"
-        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.hsubnow.BackColor = System.Drawing.Color.DimGray
+        Me.hsubnow.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.hsubnow.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.hsubnow.ForeColor = System.Drawing.Color.Turquoise
+        Me.hsubnow.Location = New System.Drawing.Point(542, 172)
+        Me.hsubnow.Name = "hsubnow"
+        Me.hsubnow.Size = New System.Drawing.Size(127, 20)
+        Me.hsubnow.TabIndex = 64
+        Me.hsubnow.Text = "SUB NOW"
+        Me.hsubnow.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'hdefense
         '
@@ -1450,7 +1450,7 @@ Partial Class Gamecenter
         Me.vispanel.Controls.Add(Me.v20TO)
         Me.vispanel.Controls.Add(Me.vHstatslink)
         Me.vispanel.Controls.Add(Me.vGstatslink)
-        Me.vispanel.Controls.Add(Me.Label1)
+        Me.vispanel.Controls.Add(Me.vsubnow)
         Me.vispanel.Controls.Add(Me.Vdefense)
         Me.vispanel.Controls.Add(Me.Visitorteam)
         Me.vispanel.Controls.Add(Me.voffense)
@@ -1665,18 +1665,18 @@ Partial Class Gamecenter
         Me.vGstatslink.Text = "XXXX GAME STATS"
         Me.vGstatslink.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label1
+        'vsubnow
         '
-        Me.Label1.BackColor = System.Drawing.Color.DimGray
-        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.ForeColor = System.Drawing.Color.Turquoise
-        Me.Label1.Location = New System.Drawing.Point(542, 157)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(127, 20)
-        Me.Label1.TabIndex = 51
-        Me.Label1.Text = "SUB NOW"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.vsubnow.BackColor = System.Drawing.Color.DimGray
+        Me.vsubnow.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.vsubnow.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.vsubnow.ForeColor = System.Drawing.Color.Turquoise
+        Me.vsubnow.Location = New System.Drawing.Point(542, 157)
+        Me.vsubnow.Name = "vsubnow"
+        Me.vsubnow.Size = New System.Drawing.Size(127, 20)
+        Me.vsubnow.TabIndex = 51
+        Me.vsubnow.Text = "SUB NOW"
+        Me.vsubnow.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Vdefense
         '

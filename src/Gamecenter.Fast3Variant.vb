@@ -1284,8 +1284,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB3()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
 
             ' Long two, not a three. The shooter is the player with a court position and the
             ' highest column 2 value, rated on history column 0. No defender is picked; defender
@@ -1553,8 +1553,8 @@ Partial Public Class Gamecenter
                         pxp.Text = ballhandler + " lobs the ball out, but it's over everyone! Out of bounds! That's a turnover!"
                 End Select
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 If vballboard.Visible = True Then
                     q = 0
                     shooter = ""
@@ -2178,8 +2178,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB3()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
 
             Case 78 To 80
                 Dim i As Integer = 0
@@ -2222,8 +2222,8 @@ Partial Public Class Gamecenter
                         pxp.Text = ballhandler + " lobs the ball out, but it's over everyone! Out of bounds! That's a turnover!"
                 End Select
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 If vballboard.Visible = True Then
                     q = 0
                     shooter = ""

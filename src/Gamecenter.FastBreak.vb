@@ -2792,7 +2792,7 @@ Partial Public Class Gamecenter
                 FCSBid = "steali"
                 FCSB()
 
-            ' Charge hand-off. Label1 and Label4 are shown only after FCSB returns.
+            ' Charge hand-off. vsubnow and hsubnow are shown only after FCSB returns.
             Case 54 To 59
                 time = time - 4
                 Dim Q As Integer = 0
@@ -2814,8 +2814,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
 
             ' Steals with 'steal' take 3 seconds, one less than the other hand-offs.
             Case 60 To 67
@@ -2905,8 +2905,8 @@ Partial Public Class Gamecenter
                         pxp.Text = ballhandler + " quickly passes the ball up, but it's over everyone! Out of bounds! That's a turnover!"
                 End Select
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 If vballboard.Visible = True Then
                     c = 0
                     shooter = ""

@@ -2635,7 +2635,7 @@ Partial Public Class Gamecenter
                 FCSBid = "steali"
                 FCSB()
             ' "charge" outcome with 2 seconds left. It is the only FCSB outcome that also shows
-            ' Label1 and Label4.
+            ' vsubnow and hsubnow.
             Case 54 To 59
                 Dim mintemp As Integer = 0
                 For mintemp = 0 To 11
@@ -2656,8 +2656,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
             ' "steal" outcomes run 3 seconds shorter and leave 3 on the clock, where the other
             ' FCSB outcomes leave 2.
             Case 60 To 67
@@ -2738,8 +2738,8 @@ Partial Public Class Gamecenter
                 End Select
                 ' The text is refreshed at once so it shows before the grids and clock update.
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 If vballboard.Visible = True Then
                     Temp = 0
                     shooter = ""

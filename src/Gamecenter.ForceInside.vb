@@ -3359,8 +3359,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
             Case 81 To 82 ' tfmsg
                 SoundIs = "whistle"
                 play_sound()
@@ -3374,8 +3374,8 @@ Partial Public Class Gamecenter
                     Case 8 To 9 : pxp.Text = ballhandler + " lobs the ball inside, but it's over everyone! Out of bounds! That's a turnover!"
                 End Select
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 ' The turnover is charged to the ball handler's row. The loop reuses shooter as
                 ' its stop flag and clears it afterward.
                 If vballboard.Visible = True Then
@@ -3576,8 +3576,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
             ' Only 100 and 101 mark this as a shooting foul; 102 to 111 go to FCSB as a plain
             ' foul. This sub only ever sets shooting_foul to True, never back to False.
             Case 100 To 111 ' foul

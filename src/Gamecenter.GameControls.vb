@@ -32,8 +32,8 @@ Partial Public Class Gamecenter
         If vCPUcoach = True Then cpucoach(voffense, Vdefense, vscore - hscore, Visitorteam, vPF)
         If hCPUcoach = True Then cpucoach(hoffense, hdefense, hscore - vscore, Hometeam, hPF)
         If startnewperiod = True Then
-            Label1.Visible = True
-            Label4.Visible = True
+            vsubnow.Visible = True
+            hsubnow.Visible = True
         End If
         timeoutbuttons()
     End Sub
@@ -68,7 +68,7 @@ Partial Public Class Gamecenter
         Dim wasaqua As Integer = colourcount(Color.Aqua)
         Dim wasout As Integer = fouledout()
         ROLLBUTTON_Click(Nothing, Nothing)
-        If gameisover() Or (CheckDead.Checked And Label1.Visible) Or (CheckQuarter.Checked And quarter <> wasquarter) _
+        If gameisover() Or (CheckDead.Checked And vsubnow.Visible) Or (CheckQuarter.Checked And quarter <> wasquarter) _
             Or (Check_Gold.Checked And colourcount(Color.Gold) > wasgold) Or (Check_Aqua.Checked And colourcount(Color.Aqua) > wasaqua) _
             Or (Check_Foul.Checked And fouledout() > wasout) Or (Check_Time.Checked And time <= 60) Then
             Autoplay.Checked = False
@@ -167,7 +167,7 @@ Partial Public Class Gamecenter
     ''' MORE STATS, the inverse of returnbutton_Click: stops autoplay and shows the box score panel
     ''' with the line score, team totals, largest leads, arena and attendance.
     ''' </summary>
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub morestatsbutton_Click(sender As Object, e As EventArgs) Handles morestatsbutton.Click
         Autoplay.Checked = False
         Timer1.Enabled = False
         If OptionsPanel.Visible = True Then OptionsButton_Click(Nothing, Nothing)
@@ -181,7 +181,7 @@ Partial Public Class Gamecenter
         ROLLBUTTON.Visible = False
         Autoplay.Visible = False
         OptionsButton.Visible = False
-        Button4.Visible = False
+        morestatsbutton.Visible = False
     End Sub
 
     ''' <summary>
@@ -248,11 +248,11 @@ Partial Public Class Gamecenter
 #Region "subs and coaches"
 
     Private Sub Visitorteam_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Visitorteam.CellDoubleClick
-        makesub(Visitorteam, Label1, visitorname, vPF, vsubA, vsubB, vexecutesub, e.RowIndex)
+        makesub(Visitorteam, vsubnow, visitorname, vPF, vsubA, vsubB, vexecutesub, e.RowIndex)
     End Sub
 
     Private Sub Hometeam_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Hometeam.CellDoubleClick
-        makesub(Hometeam, Label4, homename, hPF, hsubA, hsubB, hexecutesub, e.RowIndex)
+        makesub(Hometeam, hsubnow, homename, hPF, hsubA, hsubB, hexecutesub, e.RowIndex)
     End Sub
 
     ''' <summary>
@@ -378,7 +378,7 @@ Partial Public Class Gamecenter
 
 #Region "back and exit"
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub backbutton_Click(sender As Object, e As EventArgs) Handles backbutton.Click
         Dim teneniermain As Integer
         teneniermain = MsgBox("Are you sure you want to return to the main menu?", vbYesNo, "PELNORIX Pro Basketball")
         If teneniermain = MsgBoxResult.Yes Then
@@ -388,7 +388,7 @@ Partial Public Class Gamecenter
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub exitbutton_Click(sender As Object, e As EventArgs) Handles exitbutton.Click
         Dim teneniermain As Integer
         teneniermain = MsgBox("Are you sure you want to exit?", vbYesNo, "PELNORIX Pro Basketball")
         If teneniermain = MsgBoxResult.Yes Then

@@ -2134,8 +2134,8 @@ Partial Public Class Gamecenter
 
         clockadjust()
 
-        Label1.Visible = True
-        Label4.Visible = True
+        vsubnow.Visible = True
+        hsubnow.Visible = True
 
         ' The visitors had the ball, so the home player at row T takes the personal foul and the
         ' home team takes the team foul.
@@ -2194,8 +2194,8 @@ Partial Public Class Gamecenter
                     vFTshooter = shooter
                     hFTshooter = ""
                     firstof2FT = True
-                    Label1.Visible = True
-                    Label4.Visible = True
+                    vsubnow.Visible = True
+                    hsubnow.Visible = True
                     Exit Sub
                 End If
             Else
@@ -2204,8 +2204,8 @@ Partial Public Class Gamecenter
                 vFTshooter = shooter
                 hFTshooter = ""
                 firstof2FT = True
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 Exit Sub
             End If
 
@@ -2256,8 +2256,8 @@ Partial Public Class Gamecenter
                     hFTshooter = shooter
                     vFTshooter = ""
                     firstof2FT = True
-                    Label1.Visible = True
-                    Label4.Visible = True
+                    vsubnow.Visible = True
+                    hsubnow.Visible = True
                     Exit Sub
                 End If
             Else
@@ -2265,8 +2265,8 @@ Partial Public Class Gamecenter
                 hFTshooter = shooter
                 vFTshooter = ""
                 firstof2FT = True
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 Exit Sub
             End If
 

@@ -1264,10 +1264,10 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB3()
-                Label1.Visible = True
-                ' Label1 and Label4 are made visible only in the charge and out-of-bounds turnover
+                vsubnow.Visible = True
+                ' vsubnow and hsubnow are made visible only in the charge and out-of-bounds turnover
                 ' cases.
-                Label4.Visible = True
+                hsubnow.Visible = True
 
             ' Long two by the on-court player with the highest column 2. twopercentage comes from
             ' column 0 of the history grid, with the same out-of-position 20 and fatigue rules as
@@ -1527,8 +1527,8 @@ Partial Public Class Gamecenter
                 End Select
                 ' Refresh repaints the text at once, before the grid updates that follow.
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 Dim passraconteur As Integer = 0
                 If vballboard.Visible = True Then
                     MAXperson = 0
@@ -2150,8 +2150,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB3()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
             Case 78 To 80
                 time = time - 3
                 Dim passraconteur As Integer = 0
@@ -2190,8 +2190,8 @@ Partial Public Class Gamecenter
                         pxp.Text = ballhandler & " lobs the ball out, but it's over everyone! Out of bounds! That's a turnover!"
                 End Select
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 Dim passraconteur As Integer = 0
                 If vballboard.Visible = True Then
                     MAXperson = 0

@@ -247,8 +247,8 @@ Partial Public Class Gamecenter
                     End If
                     clearshot()
                     ballhandler = ""
-                    Label1.Visible = True
-                    Label4.Visible = True
+                    vsubnow.Visible = True
+                    hsubnow.Visible = True
                 End If
                 shooting_foul = False
 

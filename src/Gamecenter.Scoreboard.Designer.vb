@@ -23,9 +23,9 @@ Partial Class Gamecenter
     Friend WithEvents hscoreboard As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents pxp As System.Windows.Forms.Label
-    Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents morestatsbutton As System.Windows.Forms.Button
+    Friend WithEvents backbutton As System.Windows.Forms.Button
+    Friend WithEvents exitbutton As System.Windows.Forms.Button
     Friend WithEvents ROLLBUTTON As System.Windows.Forms.Button
     Friend WithEvents Visitorstats As System.Windows.Forms.DataGridView
     Friend WithEvents visabb1 As System.Windows.Forms.Label
@@ -37,7 +37,7 @@ Partial Class Gamecenter
     Friend WithEvents hompanel As System.Windows.Forms.Panel
     Friend WithEvents vispanel As System.Windows.Forms.Panel
     Friend WithEvents Visitorteam As System.Windows.Forms.DataGridView
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents vsubnow As System.Windows.Forms.Label
     Friend WithEvents Vdefense As System.Windows.Forms.ComboBox
     Friend WithEvents vHstatslink As System.Windows.Forms.Label
     Friend WithEvents vGstatslink As System.Windows.Forms.Label
@@ -45,7 +45,7 @@ Partial Class Gamecenter
     Friend WithEvents Homestats As System.Windows.Forms.DataGridView
     Friend WithEvents Hhstatslink As System.Windows.Forms.Label
     Friend WithEvents hGstatslink As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents hsubnow As System.Windows.Forms.Label
     Friend WithEvents hdefense As System.Windows.Forms.ComboBox
     Friend WithEvents Hometeam As System.Windows.Forms.DataGridView
     Friend WithEvents hoffense As System.Windows.Forms.ComboBox

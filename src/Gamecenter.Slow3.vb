@@ -2439,8 +2439,8 @@ Partial Public Class Gamecenter
                 ' Refresh shows the turnover text at once, while this routine still holds the UI
                 ' thread.
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 If vballboard.Visible = True Then
                     playercount = 0
                     shooter = ""

@@ -2997,8 +2997,8 @@ Partial Public Class Gamecenter
                 ' Refresh draws the turnover text at once, since the method keeps working
                 ' afterwards.
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 If vballboard.Visible Then
                     a = 0
                     shooter = ""

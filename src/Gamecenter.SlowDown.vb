@@ -3211,9 +3211,9 @@ Partial Public Class Gamecenter
                 ' Refreshed at once, so the turnover text shows before the stat and clock updates
                 ' that follow.
                 pxp.Refresh()
-                ' Label1 and Label4 are shown here and after a charge.
-                Label1.Visible = True
-                Label4.Visible = True
+                ' vsubnow and hsubnow are shown here and after a charge.
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 If vballboard.Visible = True Then
                     i = 0
                     shooter = ""
@@ -3434,8 +3434,8 @@ Partial Public Class Gamecenter
                 FCSBid = "charge"
                 FCSB()
                 ' The labels are shown after FCSB returns.
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
             Case 100 To 111
                 ' Only 100 and 101 set shooting_foul; 102-111 call the same "foul" without it. At
                 ' level 1 and up, a roll of 100 with hdefense at index 1 may already have been

@@ -3532,8 +3532,8 @@ Partial Public Class Gamecenter
                         pxp.Text = ballhandler & " lobs the ball up, but it's over everyone! Out of bounds! That's a turnover!"
                 End Select
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
 
                 ' The turnover is credited to the ballhandler's row. shooter is only a loop flag
                 ' here and is cleared right after.
@@ -3743,8 +3743,8 @@ Partial Public Class Gamecenter
                 clockadjust()
                 FCSBid = "charge"
                 FCSB()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
 
             ' 100 is reachable from a normal roll; 101-110 only from the reroll above. 111 never
             ' occurs, since the reroll tops out at 110.

@@ -3525,8 +3525,8 @@ Partial Public Class Gamecenter
 
                 End Select
                 pxp.Refresh()
-                Label1.Visible = True
-                Label4.Visible = True
+                vsubnow.Visible = True
+                hsubnow.Visible = True
                 '..........now let's charge the turnover to the ballhandler
 
 

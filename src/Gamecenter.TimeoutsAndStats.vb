@@ -7,7 +7,7 @@ Partial Public Class Gamecenter
     ''' </summary>
     Private Sub returnbutton_Click(sender As System.Object, e As System.EventArgs) Handles returnbutton.Click
         exportButton.Visible = False
-        Button4.Visible = True
+        morestatsbutton.Visible = True
         OptionsButton.Visible = True
         statpanel.Visible = False
         returnbutton.Visible = False
@@ -27,8 +27,8 @@ Partial Public Class Gamecenter
 
 
     Private Sub vfullTO_Click(sender As System.Object, e As System.EventArgs) Handles vfullTO.Click
-        Label1.Text = "SUB NOW."
-        Label4.Text = "SUB NOW."
+        vsubnow.Text = "SUB NOW."
+        hsubnow.Text = "SUB NOW."
         ' A timeout stops Timer1 only while CheckDead is checked. ROLLBUTTON is then enabled so
         ' play resumes by hand.
         If CheckDead.Checked = True Then
@@ -57,8 +57,8 @@ Partial Public Class Gamecenter
         pxp.Text = "The " & vraw(0) & " have called a full timeout."
         ballhandler = ""
         pxp.Refresh()
-        Label1.Visible = True
-        Label4.Visible = True
+        vsubnow.Visible = True
+        hsubnow.Visible = True
         ' The spacer keeps the play text in one column: the score, its dash and the spacer always
         ' total nine characters. For example, 98-102 gives score_length "98102" (5 characters), so
         ' 3 spaces and "98-102   ". If both scores are one digit, the length is 2 and the spacer
@@ -89,8 +89,8 @@ Partial Public Class Gamecenter
     ''' board.
     ''' </summary>
     Private Sub hfullTO_Click(sender As System.Object, e As System.EventArgs) Handles hfullTO.Click
-        Label1.Text = "SUB NOW."
-        Label4.Text = "SUB NOW."
+        vsubnow.Text = "SUB NOW."
+        hsubnow.Text = "SUB NOW."
         If CheckDead.Checked = True Then
             Timer1.Enabled = False
             ROLLBUTTON.Enabled = True
@@ -111,8 +111,8 @@ Partial Public Class Gamecenter
         pxp.Text = "The " & hraw(0) & " have called a full timeout."
         ballhandler = ""
         pxp.Refresh()
-        Label1.Visible = True
-        Label4.Visible = True
+        vsubnow.Visible = True
+        hsubnow.Visible = True
         score_length = vscore & hscore
         If score_length.Length = 2 Then
             pxpbox_spacer = "      "
@@ -386,8 +386,8 @@ Partial Public Class Gamecenter
     End Sub
 
     Private Sub v20TO_Click(sender As System.Object, e As System.EventArgs) Handles v20TO.Click
-        Label1.Text = "SUB NOW."
-        Label4.Text = "SUB NOW."
+        vsubnow.Text = "SUB NOW."
+        hsubnow.Text = "SUB NOW."
         If CheckDead.Checked = True Then
             Timer1.Enabled = False
             ROLLBUTTON.Enabled = True
@@ -411,8 +411,8 @@ Partial Public Class Gamecenter
         pxp.Text = "The " & vraw(0) & " have called a 20-second timeout. [Only one sub per team allowed]"
         ballhandler = ""
         pxp.Refresh()
-        Label1.Visible = True
-        Label4.Visible = True
+        vsubnow.Visible = True
+        hsubnow.Visible = True
         ' Set only by 20-second timeouts, matching the one-sub-per-team rule stated in the
         ' message.
         active20 = True
@@ -439,8 +439,8 @@ Partial Public Class Gamecenter
     ''' board.
     ''' </summary>
     Private Sub h20TO_Click(sender As System.Object, e As System.EventArgs) Handles h20TO.Click
-        Label1.Text = "SUB NOW."
-        Label4.Text = "SUB NOW."
+        vsubnow.Text = "SUB NOW."
+        hsubnow.Text = "SUB NOW."
         If CheckDead.Checked = True Then
             Timer1.Enabled = False
             ROLLBUTTON.Enabled = True
@@ -462,8 +462,8 @@ Partial Public Class Gamecenter
         pxp.Text = "The " & hraw(0) & " have called a 20-second timeout. [Only one sub per team allowed]"
         ballhandler = ""
         pxp.Refresh()
-        Label1.Visible = True
-        Label4.Visible = True
+        vsubnow.Visible = True
+        hsubnow.Visible = True
         active20 = True
 
         score_length = vscore & hscore

@@ -6,7 +6,7 @@ Partial Public Class Trader
     ''' written to the visitor roster here; it is only restyled below. B_linenumber must be a valid
     ''' home row index, or the first cell write throws.
     ''' </summary>
-    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles B_PASTE.Click
+    Private Sub B_PASTE_Click(sender As Object, e As EventArgs) Handles B_PASTE.Click
 
         ' Answering No, or closing the box, leaves every cell, flag and button unchanged. Only a
         ' Yes reaches the overwrite.

@@ -132,7 +132,7 @@ Partial Public Class TeamSelect
         My.Settings.InitialHCoach = hcoachbutton.Text
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub backbutton_Click(sender As Object, e As EventArgs) Handles backbutton.Click
         If MsgBox("Are you sure you want to return to the main menu?", vbYesNo, "PELNORIX Pro Basketball") = MsgBoxResult.Yes Then
             Intro.Show()
             Dispose()
@@ -140,7 +140,7 @@ Partial Public Class TeamSelect
     End Sub
 
     ' Application.Exit lets the program end through its start, which saves My.Settings.
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub exitbutton_Click(sender As Object, e As EventArgs) Handles exitbutton.Click
         If MsgBox("Are you sure you want to exit?", vbYesNo, "PELNORIX Pro Basketball") = MsgBoxResult.Yes Then
             Application.Exit()
         End If

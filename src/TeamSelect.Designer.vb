@@ -22,20 +22,20 @@ Partial Class TeamSelect
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents visitorname As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents selectvisitorbutton As System.Windows.Forms.Button
     Friend WithEvents Visitorteam As System.Windows.Forms.DataGridView
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents vrawtext As System.Windows.Forms.Label
     Friend WithEvents vaccent As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents selecthomebutton As System.Windows.Forms.Button
     Friend WithEvents homename As System.Windows.Forms.Label
     Friend WithEvents haccent As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents hrawtext As System.Windows.Forms.Label
     Friend WithEvents Advance As System.Windows.Forms.Button
     Friend WithEvents soundbutton As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents backbutton As System.Windows.Forms.Button
+    Friend WithEvents exitbutton As System.Windows.Forms.Button
     Friend WithEvents hcoachbutton As System.Windows.Forms.Button
     Friend WithEvents vcoachbutton As System.Windows.Forms.Button
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -40,7 +40,7 @@ Partial Class TeamSelect
         Dim DataGridViewCellStyle32 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(TeamSelect))
         Me.visitorname = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.selectvisitorbutton = New System.Windows.Forms.Button()
         Me.Visitorteam = New System.Windows.Forms.DataGridView()
         Me.PLNAME = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.POS = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -59,16 +59,16 @@ Partial Class TeamSelect
         Me.WT = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.vrawtext = New System.Windows.Forms.Label()
         Me.vaccent = New System.Windows.Forms.Label()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.selecthomebutton = New System.Windows.Forms.Button()
         Me.homename = New System.Windows.Forms.Label()
         Me.haccent = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.hrawtext = New System.Windows.Forms.Label()
         Me.Advance = New System.Windows.Forms.Button()
         Me.soundbutton = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
+        Me.backbutton = New System.Windows.Forms.Button()
+        Me.exitbutton = New System.Windows.Forms.Button()
         Me.hcoachbutton = New System.Windows.Forms.Button()
         Me.vcoachbutton = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -128,15 +128,15 @@ Partial Class TeamSelect
         Me.visitorname.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.visitorname.Visible = False
         '
-        'Button1
+        'selectvisitorbutton
         '
-        Me.Button1.BackColor = System.Drawing.Color.Transparent
-        Me.Button1.Location = New System.Drawing.Point(74, 3)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(128, 25)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "SELECT VISITOR"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.selectvisitorbutton.BackColor = System.Drawing.Color.Transparent
+        Me.selectvisitorbutton.Location = New System.Drawing.Point(74, 3)
+        Me.selectvisitorbutton.Name = "selectvisitorbutton"
+        Me.selectvisitorbutton.Size = New System.Drawing.Size(128, 25)
+        Me.selectvisitorbutton.TabIndex = 1
+        Me.selectvisitorbutton.Text = "SELECT VISITOR"
+        Me.selectvisitorbutton.UseVisualStyleBackColor = False
         '
         'Visitorteam
         '
@@ -340,15 +340,15 @@ Partial Class TeamSelect
         '
         Me.OpenFileDialog2.FileName = "OpenFileDialog2"
         '
-        'Label2
+        'vrawtext
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(12, 9)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(39, 13)
-        Me.Label2.TabIndex = 3
-        Me.Label2.Text = "Label2"
-        Me.Label2.Visible = False
+        Me.vrawtext.AutoSize = True
+        Me.vrawtext.Location = New System.Drawing.Point(12, 9)
+        Me.vrawtext.Name = "vrawtext"
+        Me.vrawtext.Size = New System.Drawing.Size(39, 13)
+        Me.vrawtext.TabIndex = 3
+        Me.vrawtext.Text = "vrawtext"
+        Me.vrawtext.Visible = False
         '
         'vaccent
         '
@@ -362,16 +362,16 @@ Partial Class TeamSelect
         Me.vaccent.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.vaccent.Visible = False
         '
-        'Button2
+        'selecthomebutton
         '
-        Me.Button2.BackColor = System.Drawing.Color.Transparent
-        Me.Button2.Location = New System.Drawing.Point(74, 227)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(128, 25)
-        Me.Button2.TabIndex = 6
-        Me.Button2.Text = "SELECT HOME"
-        Me.Button2.UseVisualStyleBackColor = False
-        Me.Button2.Visible = False
+        Me.selecthomebutton.BackColor = System.Drawing.Color.Transparent
+        Me.selecthomebutton.Location = New System.Drawing.Point(74, 227)
+        Me.selecthomebutton.Name = "selecthomebutton"
+        Me.selecthomebutton.Size = New System.Drawing.Size(128, 25)
+        Me.selecthomebutton.TabIndex = 6
+        Me.selecthomebutton.Text = "SELECT HOME"
+        Me.selecthomebutton.UseVisualStyleBackColor = False
+        Me.selecthomebutton.Visible = False
         '
         'homename
         '
@@ -398,15 +398,15 @@ Partial Class TeamSelect
         Me.haccent.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.haccent.Visible = False
         '
-        'Label1
+        'hrawtext
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(12, 203)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(39, 13)
-        Me.Label1.TabIndex = 9
-        Me.Label1.Text = "Label1"
-        Me.Label1.Visible = False
+        Me.hrawtext.AutoSize = True
+        Me.hrawtext.Location = New System.Drawing.Point(12, 203)
+        Me.hrawtext.Name = "hrawtext"
+        Me.hrawtext.Size = New System.Drawing.Size(39, 13)
+        Me.hrawtext.TabIndex = 9
+        Me.hrawtext.Text = "hrawtext"
+        Me.hrawtext.Visible = False
         '
         'Advance
         '
@@ -427,23 +427,23 @@ Partial Class TeamSelect
         Me.soundbutton.Text = "SOUND ON"
         Me.soundbutton.UseVisualStyleBackColor = True
         '
-        'Button3
+        'backbutton
         '
-        Me.Button3.Location = New System.Drawing.Point(600, 395)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(96, 25)
-        Me.Button3.TabIndex = 12
-        Me.Button3.Text = "BACK"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.backbutton.Location = New System.Drawing.Point(600, 395)
+        Me.backbutton.Name = "backbutton"
+        Me.backbutton.Size = New System.Drawing.Size(96, 25)
+        Me.backbutton.TabIndex = 12
+        Me.backbutton.Text = "BACK"
+        Me.backbutton.UseVisualStyleBackColor = True
         '
-        'Button4
+        'exitbutton
         '
-        Me.Button4.Location = New System.Drawing.Point(600, 419)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(96, 25)
-        Me.Button4.TabIndex = 13
-        Me.Button4.Text = "EXIT"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.exitbutton.Location = New System.Drawing.Point(600, 419)
+        Me.exitbutton.Name = "exitbutton"
+        Me.exitbutton.Size = New System.Drawing.Size(96, 25)
+        Me.exitbutton.TabIndex = 13
+        Me.exitbutton.Text = "EXIT"
+        Me.exitbutton.UseVisualStyleBackColor = True
         '
         'hcoachbutton
         '
@@ -951,16 +951,16 @@ Partial Class TeamSelect
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.vcoachbutton)
         Me.Controls.Add(Me.hcoachbutton)
-        Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.exitbutton)
+        Me.Controls.Add(Me.backbutton)
         Me.Controls.Add(Me.soundbutton)
         Me.Controls.Add(Me.Advance)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.hrawtext)
+        Me.Controls.Add(Me.selecthomebutton)
         Me.Controls.Add(Me.haccent)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.vrawtext)
         Me.Controls.Add(Me.Visitorteam)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.selectvisitorbutton)
         Me.Controls.Add(Me.visitorname)
         Me.Controls.Add(Me.vaccent)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

@@ -7,7 +7,7 @@ Partial Public Class TeamSelect
     ''' hraw(19-21) are RGB triples, hraw(22-153) are twelve 11-field player blocks, hraw(154-158)
     ''' are the starters' row indices and hraw(160-195) are twelve 3-field player extras.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub selecthomebutton_Click(sender As Object, e As EventArgs) Handles selecthomebutton.Click
 
         Dim contents As String = ""
 
@@ -45,9 +45,9 @@ Partial Public Class TeamSelect
                         ' later index shifts.
                         contents = contents & file.ReadLine
                     Loop
-                    ' Label1 shows the whole joined text as read, before the salary cap below is
+                    ' hrawtext shows the whole joined text as read, before the salary cap below is
                     ' applied.
-                    Label1.Text = contents
+                    hrawtext.Text = contents
                     file.Close() 'close the file
                 Else
                     MsgBox("File Does Not Exist") 'in case the file really does not exist

@@ -8,7 +8,7 @@ Partial Public Class TeamSelect
     ''' cancelled or the extension does not match exactly. A file with too few fields, non-numeric
     ''' colours or row numbers, or colours outside 0 to 255 is not loaded either.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub selectvisitorbutton_Click(sender As Object, e As EventArgs) Handles selectvisitorbutton.Click
         Dim vd As String = ""
         OpenFileDialog1.Title = "Please Select a Team"
         ' Clearing FileName before ShowDialog means a cancelled dialog leaves it "".
@@ -43,9 +43,9 @@ Partial Public Class TeamSelect
                         ' later index moves.
                         vd = vd + objReader.ReadLine
                     Loop
-                    ' Label2 shows the whole file as one joined line of text, exactly as it will
+                    ' vrawtext shows the whole file as one joined line of text, exactly as it will
                     ' be split.
-                    Label2.Text = vd
+                    vrawtext.Text = vd
                     objReader.Close()
                 Else
                     MsgBox("File Does Not Exist")
@@ -68,7 +68,7 @@ Partial Public Class TeamSelect
                 ' These controls are shown before any field is parsed.
                 Visitorteam.Visible = True
                 vcoachbutton.Visible = True
-                Button2.Visible = True
+                selecthomebutton.Visible = True
                 vScratch.Visible = True
                 vsubA = 12
                 ' The text is split on every comma with no quoting. A team or player name

@@ -37,16 +37,16 @@ Partial Class Trader
     Friend WithEvents APG As DataGridViewTextBoxColumn
     Friend WithEvents HT As DataGridViewTextBoxColumn
     Friend WithEvents WT As DataGridViewTextBoxColumn
-    Friend WithEvents Button1 As Button
+    Friend WithEvents A_SELECT As Button
     Friend WithEvents visitorname As Label
     Friend WithEvents homename As Label
     Friend WithEvents Label3 As Label
     Friend WithEvents Label4 As Label
-    Friend WithEvents Button4 As Button
-    Friend WithEvents Button3 As Button
-    Friend WithEvents Label1 As Label
-    Friend WithEvents Button2 As Button
-    Friend WithEvents Label2 As Label
+    Friend WithEvents EXITBUTTON As Button
+    Friend WithEvents BACKBUTTON As Button
+    Friend WithEvents B_RAWTEXT As Label
+    Friend WithEvents B_SELECT As Button
+    Friend WithEvents A_RAWTEXT As Label
     Friend WithEvents vaccent As Label
     Friend WithEvents OpenFileDialog2 As OpenFileDialog
     Friend WithEvents OpenFileDialog1 As OpenFileDialog
@@ -67,8 +67,8 @@ Partial Class Trader
     Friend WithEvents DataGridViewTextBoxColumn13 As DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn12 As DataGridViewTextBoxColumn
     Friend WithEvents Hometeam As DataGridView
-    Friend WithEvents Button5 As Button
-    Friend WithEvents Button6 As Button
+    Friend WithEvents A_SAVE As Button
+    Friend WithEvents B_SAVE As Button
     Friend WithEvents A_Copy As Button
     Friend WithEvents A_PASTE As Button
     Friend WithEvents B_PASTE As Button

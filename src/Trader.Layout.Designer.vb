@@ -55,16 +55,16 @@ Partial Class Trader
         Me.APG = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.HT = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.WT = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.A_SELECT = New System.Windows.Forms.Button()
         Me.visitorname = New System.Windows.Forms.Label()
         Me.homename = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.Button4 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.EXITBUTTON = New System.Windows.Forms.Button()
+        Me.BACKBUTTON = New System.Windows.Forms.Button()
+        Me.B_RAWTEXT = New System.Windows.Forms.Label()
+        Me.B_SELECT = New System.Windows.Forms.Button()
+        Me.A_RAWTEXT = New System.Windows.Forms.Label()
         Me.vaccent = New System.Windows.Forms.Label()
         Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
@@ -85,8 +85,8 @@ Partial Class Trader
         Me.DataGridViewTextBoxColumn13 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Hometeam = New System.Windows.Forms.DataGridView()
-        Me.Button5 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
+        Me.A_SAVE = New System.Windows.Forms.Button()
+        Me.B_SAVE = New System.Windows.Forms.Button()
         Me.A_Copy = New System.Windows.Forms.Button()
         Me.A_PASTE = New System.Windows.Forms.Button()
         Me.B_PASTE = New System.Windows.Forms.Button()
@@ -296,15 +296,15 @@ Partial Class Trader
         Me.WT.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.WT.Width = 30
         '
-        'Button1
+        'A_SELECT
         '
-        Me.Button1.BackColor = System.Drawing.Color.Transparent
-        Me.Button1.Location = New System.Drawing.Point(2, 2)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(128, 25)
-        Me.Button1.TabIndex = 39
-        Me.Button1.Text = "SELECT TEAM A"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.A_SELECT.BackColor = System.Drawing.Color.Transparent
+        Me.A_SELECT.Location = New System.Drawing.Point(2, 2)
+        Me.A_SELECT.Name = "A_SELECT"
+        Me.A_SELECT.Size = New System.Drawing.Size(128, 25)
+        Me.A_SELECT.TabIndex = 39
+        Me.A_SELECT.Text = "SELECT TEAM A"
+        Me.A_SELECT.UseVisualStyleBackColor = False
         '
         'visitorname
         '
@@ -358,54 +358,54 @@ Partial Class Trader
     "he other team. (All-Star teams)" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Button4
+        'EXITBUTTON
         '
-        Me.Button4.Location = New System.Drawing.Point(599, 417)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(57, 25)
-        Me.Button4.TabIndex = 50
-        Me.Button4.Text = "EXIT"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.EXITBUTTON.Location = New System.Drawing.Point(599, 417)
+        Me.EXITBUTTON.Name = "EXITBUTTON"
+        Me.EXITBUTTON.Size = New System.Drawing.Size(57, 25)
+        Me.EXITBUTTON.TabIndex = 50
+        Me.EXITBUTTON.Text = "EXIT"
+        Me.EXITBUTTON.UseVisualStyleBackColor = True
         '
-        'Button3
+        'BACKBUTTON
         '
-        Me.Button3.Location = New System.Drawing.Point(599, 393)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(57, 25)
-        Me.Button3.TabIndex = 49
-        Me.Button3.Text = "BACK"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.BACKBUTTON.Location = New System.Drawing.Point(599, 393)
+        Me.BACKBUTTON.Name = "BACKBUTTON"
+        Me.BACKBUTTON.Size = New System.Drawing.Size(57, 25)
+        Me.BACKBUTTON.TabIndex = 49
+        Me.BACKBUTTON.Text = "BACK"
+        Me.BACKBUTTON.UseVisualStyleBackColor = True
         '
-        'Label1
+        'B_RAWTEXT
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(532, 423)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(39, 13)
-        Me.Label1.TabIndex = 46
-        Me.Label1.Text = "Label1"
-        Me.Label1.Visible = False
+        Me.B_RAWTEXT.AutoSize = True
+        Me.B_RAWTEXT.Location = New System.Drawing.Point(532, 423)
+        Me.B_RAWTEXT.Name = "B_RAWTEXT"
+        Me.B_RAWTEXT.Size = New System.Drawing.Size(39, 13)
+        Me.B_RAWTEXT.TabIndex = 46
+        Me.B_RAWTEXT.Text = "B_RAWTEXT"
+        Me.B_RAWTEXT.Visible = False
         '
-        'Button2
+        'B_SELECT
         '
-        Me.Button2.BackColor = System.Drawing.Color.Transparent
-        Me.Button2.Location = New System.Drawing.Point(2, 226)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(128, 25)
-        Me.Button2.TabIndex = 44
-        Me.Button2.Text = "SELECT TEAM B"
-        Me.Button2.UseVisualStyleBackColor = False
-        Me.Button2.Visible = False
+        Me.B_SELECT.BackColor = System.Drawing.Color.Transparent
+        Me.B_SELECT.Location = New System.Drawing.Point(2, 226)
+        Me.B_SELECT.Name = "B_SELECT"
+        Me.B_SELECT.Size = New System.Drawing.Size(128, 25)
+        Me.B_SELECT.TabIndex = 44
+        Me.B_SELECT.Text = "SELECT TEAM B"
+        Me.B_SELECT.UseVisualStyleBackColor = False
+        Me.B_SELECT.Visible = False
         '
-        'Label2
+        'A_RAWTEXT
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(532, 399)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(39, 13)
-        Me.Label2.TabIndex = 41
-        Me.Label2.Text = "Label2"
-        Me.Label2.Visible = False
+        Me.A_RAWTEXT.AutoSize = True
+        Me.A_RAWTEXT.Location = New System.Drawing.Point(532, 399)
+        Me.A_RAWTEXT.Name = "A_RAWTEXT"
+        Me.A_RAWTEXT.Size = New System.Drawing.Size(39, 13)
+        Me.A_RAWTEXT.TabIndex = 41
+        Me.A_RAWTEXT.Text = "A_RAWTEXT"
+        Me.A_RAWTEXT.Visible = False
         '
         'vaccent
         '
@@ -633,27 +633,27 @@ Partial Class Trader
         Me.Hometeam.TabIndex = 72
         Me.Hometeam.Visible = False
         '
-        'Button5
+        'A_SAVE
         '
-        Me.Button5.BackColor = System.Drawing.Color.Transparent
-        Me.Button5.Enabled = False
-        Me.Button5.Location = New System.Drawing.Point(521, 2)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(128, 25)
-        Me.Button5.TabIndex = 73
-        Me.Button5.Text = "SAVE TEAM A"
-        Me.Button5.UseVisualStyleBackColor = False
+        Me.A_SAVE.BackColor = System.Drawing.Color.Transparent
+        Me.A_SAVE.Enabled = False
+        Me.A_SAVE.Location = New System.Drawing.Point(521, 2)
+        Me.A_SAVE.Name = "A_SAVE"
+        Me.A_SAVE.Size = New System.Drawing.Size(128, 25)
+        Me.A_SAVE.TabIndex = 73
+        Me.A_SAVE.Text = "SAVE TEAM A"
+        Me.A_SAVE.UseVisualStyleBackColor = False
         '
-        'Button6
+        'B_SAVE
         '
-        Me.Button6.BackColor = System.Drawing.Color.Transparent
-        Me.Button6.Enabled = False
-        Me.Button6.Location = New System.Drawing.Point(521, 226)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(128, 25)
-        Me.Button6.TabIndex = 74
-        Me.Button6.Text = "SAVE TEAM B"
-        Me.Button6.UseVisualStyleBackColor = False
+        Me.B_SAVE.BackColor = System.Drawing.Color.Transparent
+        Me.B_SAVE.Enabled = False
+        Me.B_SAVE.Location = New System.Drawing.Point(521, 226)
+        Me.B_SAVE.Name = "B_SAVE"
+        Me.B_SAVE.Size = New System.Drawing.Size(128, 25)
+        Me.B_SAVE.TabIndex = 74
+        Me.B_SAVE.Text = "SAVE TEAM B"
+        Me.B_SAVE.UseVisualStyleBackColor = False
         '
         'A_Copy
         '
@@ -796,20 +796,20 @@ Partial Class Trader
         Me.Controls.Add(Me.B_COPY)
         Me.Controls.Add(Me.A_PASTE)
         Me.Controls.Add(Me.A_Copy)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.B_SAVE)
+        Me.Controls.Add(Me.A_SAVE)
         Me.Controls.Add(Me.Hometeam)
         Me.Controls.Add(Me.Visitorteam)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.A_SELECT)
         Me.Controls.Add(Me.visitorname)
         Me.Controls.Add(Me.homename)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.EXITBUTTON)
+        Me.Controls.Add(Me.BACKBUTTON)
+        Me.Controls.Add(Me.B_RAWTEXT)
+        Me.Controls.Add(Me.B_SELECT)
+        Me.Controls.Add(Me.A_RAWTEXT)
         Me.Controls.Add(Me.vaccent)
         Me.Controls.Add(Me.haccent)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None

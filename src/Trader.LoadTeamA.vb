@@ -5,10 +5,10 @@ Partial Public Class Trader
     ''' <summary>
     ''' Loads one team file into the visitor grid. Cancelling the dialog, picking a missing file, or
     ''' picking a file whose extension is not exactly ".pelnorix" ends the method with the screen
-    ''' unchanged, including any team already shown. Button5 is enabled only when every step below
+    ''' unchanged, including any team already shown. A_SAVE is enabled only when every step below
     ''' completes without an exception.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub A_SELECT_Click(sender As Object, e As EventArgs) Handles A_SELECT.Click
         Dim oread As String
         ' Starts empty because each line read from the file is appended to it.
         oread = ""
@@ -64,8 +64,8 @@ elsetruebranch:
                 ' every later index shifts.
                 oread = oread & iofile.ReadLine
             End While
-            ' Label2 shows the whole joined text, every field included.
-            Label2.Text = oread
+            ' A_RAWTEXT shows the whole joined text, every field included.
+            A_RAWTEXT.Text = oread
             iofile.Close()
         Else
             MsgBox("File Does Not Exist")
@@ -84,9 +84,9 @@ elsetruebranch:
         ' Clearing comes first so a second load replaces the team instead of appending more rows.
         ' From here on the old rows are gone.
         Visitorteam.Rows.Clear()
-        ' Grid and Button2 are shown as soon as loading starts, before any field is parsed.
+        ' Grid and B_SELECT are shown as soon as loading starts, before any field is parsed.
         Visitorteam.Visible = True
-        Button2.Visible = True
+        B_SELECT.Visible = True
 
         vsubA = 12
 
@@ -913,7 +913,7 @@ elsetruebranch:
 
         ' Enabled only on this path, so the next step opens up only after a load reaches here. A
         ' later failed load does not disable it again.
-        Button5.Enabled = True
+        A_SAVE.Enabled = True
 
         ' Skips the label used by the rejection paths; both paths end at Exit Sub.
         GoTo elsetruebranchend

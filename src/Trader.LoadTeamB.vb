@@ -7,7 +7,7 @@ Partial Public Class Trader
     ''' per player capped at 20 and the five starting positions marked. Nothing changes if the
     ''' dialog is cancelled, the path does not exist, or the file is short or malformed.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub B_SELECT_Click(sender As Object, e As EventArgs) Handles B_SELECT.Click
 
         Dim AllText As String = ""
         OpenFileDialog2.Title = "Please Select a Team"
@@ -44,7 +44,7 @@ Partial Public Class Trader
                         AllText = AllText & readFile.ReadLine
                     End While
                     ' The label shows the raw joined text exactly as read, before any capping.
-                    Label1.Text = AllText
+                    B_RAWTEXT.Text = AllText
                     ' After this the file is no longer open; every later step works only on
                     ' AllText and hraw.
                     readFile.Close()
@@ -874,8 +874,8 @@ Partial Public Class Trader
                 ' "C" is written last, so it replaces any earlier label that named the same row.
                 Hometeam(2, CInt(hraw(158))).Value = "C"
                 homename.Visible = True
-                ' Button6 is enabled only when every step above has finished.
-                Button6.Enabled = True
+                ' B_SAVE is enabled only when every step above has finished.
+                B_SAVE.Enabled = True
             End If
         End If
     End Sub

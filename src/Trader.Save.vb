@@ -2,15 +2,15 @@ Imports System.IO
 Partial Public Class Trader
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+    Private Sub A_SAVE_Click(sender As Object, e As EventArgs) Handles A_SAVE.Click
         SaveTeam(vraw, Visitorteam, My.Settings.TraderAInitialSave)
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+    Private Sub B_SAVE_Click(sender As Object, e As EventArgs) Handles B_SAVE.Click
         SaveTeam(hraw, Hometeam, My.Settings.TraderBInitialSave)
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub BACKBUTTON_Click(sender As Object, e As EventArgs) Handles BACKBUTTON.Click
         If MsgBox("Are you sure you want to return to the main menu?", vbYesNo, "PELNORIX Pro Basketball") = MsgBoxResult.Yes Then
             Intro.Show()
             Dispose()
@@ -18,7 +18,7 @@ Partial Public Class Trader
     End Sub
 
     ' Application.Exit lets the program end through its start, which saves My.Settings.
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub EXITBUTTON_Click(sender As Object, e As EventArgs) Handles EXITBUTTON.Click
         If MsgBox("Are you sure you want to exit?", vbYesNo, "PELNORIX Pro Basketball") = MsgBoxResult.Yes Then
             Application.Exit()
         End If

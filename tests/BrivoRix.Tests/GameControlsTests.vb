@@ -7,9 +7,9 @@ Public Class GameControlsTests
         Dim t As New TeamSelect()
         t.Show()
         Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix"))
-        t.Button1.PerformClick()
+        t.selectvisitorbutton.PerformClick()
         Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Foxes.pelnorix"))
-        t.Button2.PerformClick()
+        t.selecthomebutton.PerformClick()
         t.formattype.SelectedIndex = 0
         t.periodclocktype.SelectedItem = "05:00"
         t.foulouttype.SelectedIndex = 1
@@ -64,7 +64,7 @@ Public Class GameControlsTests
                    While g.Timer1.Enabled And Now < until
                        Application.DoEvents()
                    End While
-                   Assert.Equal({False, True, True, False}, {g.Timer1.Enabled, g.Label1.Visible, g.ROLLBUTTON.Enabled, g.Autoplay.Checked})
+                   Assert.Equal({False, True, True, False}, {g.Timer1.Enabled, g.vsubnow.Visible, g.ROLLBUTTON.Enabled, g.Autoplay.Checked})
                    g.Autoplay.Checked = True
                    Assert.Equal({True, False}, {g.Timer1.Enabled, g.ROLLBUTTON.Enabled})
                    Assert.Equal(140, g.Timer1.Interval)
@@ -120,7 +120,7 @@ Public Class GameControlsTests
                    Dim g = Started()
                    RollUntil(g, Function() BrivoRix.GameState.quarter = 2 And BrivoRix.GameState.vscore > 0)
                    For Each final In {False, True}
-                       g.Button4.PerformClick()
+                       g.morestatsbutton.PerformClick()
                        Assert.True(g.statpanel.Visible And g.returnbutton.Visible And g.savestatsbutton.Visible And g.exportButton.Visible And Not g.ROLLBUTTON.Visible)
                        For Each t As String() In {New String() {BrivoRix.GameState.vraw(1), g.vscoreboard.Text, "1"}, New String() {BrivoRix.GameState.hraw(1), g.hscoreboard.Text, "2"}}
                            Dim q = LineScore(g, t(0))
@@ -132,7 +132,7 @@ Public Class GameControlsTests
                            Next
                        Next
                        g.returnbutton.PerformClick()
-                       Assert.True(g.ROLLBUTTON.Visible And g.Button4.Visible And Not g.statpanel.Visible)
+                       Assert.True(g.ROLLBUTTON.Visible And g.morestatsbutton.Visible And Not g.statpanel.Visible)
                        RollUntil(g, Function() False, 5000)
                    Next
                    g.Dispose()
@@ -145,11 +145,11 @@ Public Class GameControlsTests
                    Dim g = Started()
                    Dim grid = g.Visitorteam
                    Dim bench = Enumerable.Range(0, 12).First(Function(r) CStr(grid(3, r).Value) = "" And Len(CStr(grid(1, r).Value)) >= 3)
-                   RollUntil(g, Function() Not g.Label1.Visible)
+                   RollUntil(g, Function() Not g.vsubnow.Visible)
                    Ui.Answer("OK") : DoubleClick(grid, bench)
                    Ui.Answer("OK") : DoubleClick(grid, 0)
                    Assert.Equal({"", "PG"}, {"" & grid(3, bench).Value, "" & grid(3, 0).Value})
-                   RollUntil(g, Function() g.Label1.Visible)
+                   RollUntil(g, Function() g.vsubnow.Visible)
                    DoubleClick(grid, bench)
                    DoubleClick(grid, 0)
                    Assert.Equal({"PG", ""}, {"" & grid(3, bench).Value, "" & grid(3, 0).Value})
@@ -195,10 +195,10 @@ Public Class GameControlsTests
     Sub BackAndExitAskAndNoKeepsTheScreen()
         Ui.Run(Sub()
                    Dim g = Started()
-                   Ui.Answer("No") : g.Button3.PerformClick()
-                   Ui.Answer("No") : g.Button2.PerformClick()
+                   Ui.Answer("No") : g.backbutton.PerformClick()
+                   Ui.Answer("No") : g.exitbutton.PerformClick()
                    Assert.True(g.Visible And Not g.IsDisposed)
-                   Ui.Answer("Yes") : g.Button3.PerformClick()
+                   Ui.Answer("Yes") : g.backbutton.PerformClick()
                    Assert.True(g.IsDisposed And BrivoRix.My.MyProject.Forms.Intro.Visible)
                    BrivoRix.My.MyProject.Forms.Intro.Close()
                End Sub)

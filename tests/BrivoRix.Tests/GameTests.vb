@@ -7,9 +7,9 @@ Public Class GameTests
         Dim ts As New TeamSelect()
         ts.Show()
         Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Gulls.pelnorix"))
-        ts.Button1.PerformClick()
+        ts.selectvisitorbutton.PerformClick()
         Ui.ChooseFile(Path.Combine(Ui.TeamsFolder, "Foxes.pelnorix"))
-        ts.Button2.PerformClick()
+        ts.selecthomebutton.PerformClick()
         ts.formattype.SelectedIndex = 0
         ts.periodclocktype.SelectedItem = clock
         ts.shotclocktype.SelectedIndex = 1

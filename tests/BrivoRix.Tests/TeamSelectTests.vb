@@ -3,8 +3,8 @@ Public Class TeamSelectTests
     Private Function Shown(Optional visitor As String = Nothing, Optional home As String = Nothing) As TeamSelect
         Dim f As New TeamSelect()
         f.Show()
-        If visitor IsNot Nothing Then Ui.ChooseFile(visitor) : f.Button1.PerformClick()
-        If home IsNot Nothing Then Ui.ChooseFile(home) : f.Button2.PerformClick()
+        If visitor IsNot Nothing Then Ui.ChooseFile(visitor) : f.selectvisitorbutton.PerformClick()
+        If home IsNot Nothing Then Ui.ChooseFile(home) : f.selecthomebutton.PerformClick()
         BrivoRix.GameState.vexecutesub = False
         BrivoRix.GameState.hexecutesub = False
         Return f
@@ -35,8 +35,8 @@ Public Class TeamSelectTests
     Sub CancelledLoadChangesNothing()
         Ui.Run(Sub()
                    Dim f = Shown(Gulls, Foxes)
-                   Ui.ChooseFile(Nothing) : f.Button1.PerformClick()
-                   Ui.ChooseFile(Nothing) : f.Button2.PerformClick()
+                   Ui.ChooseFile(Nothing) : f.selectvisitorbutton.PerformClick()
+                   Ui.ChooseFile(Nothing) : f.selecthomebutton.PerformClick()
                    Assert.Equal({"Harbor City Gulls", "Ridgeport Foxes"}, {f.visitorname.Text, f.homename.Text})
                    Assert.Equal({12, 12}, {f.Visitorteam.Rows.Count, f.Hometeam.Rows.Count})
                    f.Close()
@@ -101,10 +101,10 @@ Public Class TeamSelectTests
     Sub BackAndExitAskAndNoKeepsTheScreen()
         Ui.Run(Sub()
                    Dim f = Shown()
-                   Ui.Answer("No") : f.Button4.PerformClick()
-                   Ui.Answer("No") : f.Button3.PerformClick()
+                   Ui.Answer("No") : f.exitbutton.PerformClick()
+                   Ui.Answer("No") : f.backbutton.PerformClick()
                    Assert.True(f.Visible)
-                   Ui.Answer("Yes") : f.Button3.PerformClick()
+                   Ui.Answer("Yes") : f.backbutton.PerformClick()
                    Assert.True(f.IsDisposed)
                    Assert.True(BrivoRix.My.MyProject.Forms.Intro.Visible)
                    BrivoRix.My.MyProject.Forms.Intro.Close()
