@@ -139,6 +139,34 @@ Public Class GameControlsTests
                End Sub)
     End Sub
 
+    ''' <summary>SAVE STATS and EXPORT write their files, and say so when a file can't be written.</summary>
+    <Fact>
+    Sub SaveStatsAndExportWriteTheFileOrSayTheyCannot()
+        Ui.Run(Sub()
+                   Dim g = Started()
+                   RollUntil(g, Function() BrivoRix.GameState.vscore > 0)
+                   g.morestatsbutton.PerformClick()
+                   Dim txt = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt"), csv = Path.ChangeExtension(txt, ".csv")
+                   Ui.ChooseFile(txt)
+                   g.savestatsbutton.PerformClick()
+                   Ui.ChooseFile(csv)
+                   g.exportButton.PerformClick()
+                   Assert.Equal("Game Notes: None", File.ReadAllLines(txt)(0))
+                   Assert.Equal(26, File.ReadAllLines(csv).Length)
+                   Dim captions As New List(Of String)
+                   For Each b In {g.savestatsbutton, g.exportButton}
+                       Ui.ChooseFile("/proc/brivorix.txt")
+                       Ui.WhenDialog(Sub(d) Ui.WhenDialog(Sub(m)
+                                                              captions.Add(m.Text)
+                                                              Ui.Find(Of Button)(m, Function(ok) ok.Text = "OK").PerformClick()
+                                                          End Sub))
+                       b.PerformClick()
+                   Next
+                   Assert.Equal({"Save Game Stats", "Export Player Stats"}, captions)
+                   g.Dispose()
+               End Sub)
+    End Sub
+
     <Fact>
     Sub SubstitutionAtADeadBallAndNoneWhileTheBallIsLive()
         Ui.Run(Sub()
