@@ -1872,11 +1872,6 @@ Partial Public Class Gamecenter
                 Next
                 time = 2
                 clockadjust()
-                ' Forcing Diceroll2 to -1 overrides the caller's roll. The shot is then good
-                ' unless rate + level modifier + press3modifer + 10 is below -1. With
-                ' press3modifer 0, a halved rate of 10 at level -30 gives -10 and misses, while a
-                ' rate of 20 at level 0 always makes.
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)
@@ -1905,7 +1900,7 @@ Partial Public Class Gamecenter
                     checkrebound()
                     shotresult = True
                 End If
-            ' Open three by the PG, with the same forced roll as 60-61.
+            ' Open three by the PG, with the same open-look roll as 60-61.
             Case 62
                 If vballboard.Visible = True Then
                     q = 0
@@ -1989,7 +1984,6 @@ Partial Public Class Gamecenter
                 Next
                 time = 2
                 clockadjust()
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)
@@ -2021,7 +2015,7 @@ Partial Public Class Gamecenter
                     checkrebound()
                     shotresult = True
                 End If
-            ' Open three by the SG, with the same forced roll as 60-61; only a C listed at SG
+            ' Open three by the SG, with the same open-look roll as 60-61; only a C listed at SG
             ' drops to 20.
             Case 63
                 If vballboard.Visible = True Then
@@ -2107,7 +2101,6 @@ Partial Public Class Gamecenter
                 Next
                 time = 2
                 clockadjust()
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)

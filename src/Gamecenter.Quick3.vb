@@ -1844,12 +1844,6 @@ Partial Public Class Gamecenter
                     passraconteur = passraconteur + 1
                 Loop
                 clockadjust()
-                ' Diceroll2 is forced to -1, so the shot misses only when threepercentge +
-                ' levelshotmodifier + press3modifer + 10 is below -1. Example with press3modifer
-                ' at 0: a rating halved to 5 at level -30 gives 5 - 30 + 10 = -15 and misses. A
-                ' rating of 35 at level 0 gives 45 and always goes in. Diceroll2 keeps -1 after
-                ' this call.
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
 
@@ -1962,8 +1956,6 @@ Partial Public Class Gamecenter
                     passraconteur = passraconteur + 1
                 Loop
                 clockadjust()
-                ' Forced to -1 as in 60-61, so the shot goes in unless the sum falls below -1.
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
 
@@ -2077,7 +2069,6 @@ Partial Public Class Gamecenter
                     passraconteur = passraconteur + 1
                 Loop
                 clockadjust()
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
 

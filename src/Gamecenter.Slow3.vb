@@ -2000,12 +2000,8 @@ Partial Public Class Gamecenter
                     playercount2 += 1
                 Loop
                 clockadjust()
-                ' Diceroll2 is forced to -1, so the shot goes in whenever threepercentge +
-                ' levelshotmodifier + press3modifer + 10 is -1 or more. Example: 30 at level 0
-                ' with press3modifer 0 gives 40, a sure make. The -1 stays in Diceroll2 after
-                ' return. At levels -20 to -1 this case is never reached, because 60-67 is always
+                ' At levels -20 to -1 this case is never reached, because 60-67 is always
                 ' remapped above.
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)
@@ -2033,7 +2029,7 @@ Partial Public Class Gamecenter
                 extratimeremoved = 2
                 checkrebound()
                 shotresult = True
-            ' Open PG three with Diceroll2 forced to -1 below.
+            ' Open PG three with the open-look roll.
             Case 62
                 '9 -2 ccee
                 If vballboard.Visible = True Then
@@ -2116,9 +2112,6 @@ Partial Public Class Gamecenter
                     playercount2 += 1
                 Loop
                 clockadjust()
-                ' Forced roll as in 60-61: the shot goes in unless the open total is below -1, and
-                ' the -1 stays in Diceroll2 after return.
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)
@@ -2147,7 +2140,7 @@ Partial Public Class Gamecenter
                 extratimeremoved = 2
                 checkrebound()
                 shotresult = True
-            ' Open SG three with Diceroll2 forced to -1 below.
+            ' Open SG three with the open-look roll.
             Case 63
                 '10 -2 ccee
                 If vballboard.Visible = True Then
@@ -2230,8 +2223,6 @@ Partial Public Class Gamecenter
                     playercount2 += 1
                 Loop
                 clockadjust()
-                ' Forced roll as in 60-61: the shot goes in unless the open total is below -1.
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)

@@ -2434,7 +2434,6 @@ Partial Public Class Gamecenter
                 End While
                 time = 2
                 clockadjust()
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then 'made basket is in play
                     'GOOD!
                     SoundIs = "make"
@@ -2577,7 +2576,6 @@ Partial Public Class Gamecenter
                 End While
                 time = 2
                 clockadjust()
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then 'made basket is in play
                     'GOOD!
                     SoundIs = "make"
@@ -2719,7 +2717,6 @@ Partial Public Class Gamecenter
                 End While
                 time = 2
                 clockadjust()
-                Diceroll2 = -1
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then 'made basket is in play
                     'GOOD!
                     SoundIs = "make"

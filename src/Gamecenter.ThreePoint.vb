@@ -2806,8 +2806,7 @@ Partial Public Class Gamecenter
                     x = 0
                     shooter = ""
                     Do Until x >= 12
-                        ' "Falls" cases use the same best-shooter search as 45-50. Only the forced
-                        ' Diceroll2 below differs.
+                        ' "Falls" cases use the same best-shooter search as 45-50.
                         If Visitorteam.Item(3, x).Value <> "" _
                         And vhistory.Item(1, x).Value > THECURRENTHIGHTHREE Then
 
@@ -2928,11 +2927,6 @@ Partial Public Class Gamecenter
                 '--------------------------------------------------------------------------------------------------------------------
                 '.....X  MAKES A SHOT
                 '--------------------------------------------------------------------------------------------------------------------
-                Diceroll2 = -1
-                ' Diceroll2 was forced to -1 just above, so this shot falls whenever the sum is -1
-                ' or more. It can still miss when the sum is lower. An out-of-position 20 that is
-                ' halved to 10, at level -30 with press3modifer 0, gives 10 - 30 + 10 = -10, and
-                ' -1 is above that.
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)
@@ -3091,10 +3085,6 @@ Partial Public Class Gamecenter
                 '--------------------------------------------------------------------------------------------------------------------
                 '.....X  MAKES A SHOT
                 '--------------------------------------------------------------------------------------------------------------------
-                Diceroll2 = -1
-                ' Diceroll2 is forced to -1 just above. The open PG make therefore depends only on
-                ' the sum reaching -1; with a rating of 30 at level -30 and press3modifer 0 the
-                ' sum is 10, so it falls.
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)
@@ -3252,9 +3242,6 @@ Partial Public Class Gamecenter
                 '--------------------------------------------------------------------------------------------------------------------
                 '.....X  MAKES A SHOT
                 '--------------------------------------------------------------------------------------------------------------------
-                Diceroll2 = -1
-                ' Diceroll2 is forced to -1 just above, so this falls unless threepercentge +
-                ' levelshotmodifier + press3modifer + 10 is below -1.
                 If Diceroll2 <= threepercentge + levelshotmodifier + press3modifer + 10 Then
                     SoundIs = "make"
                     pxprandom = Dice.Next(1, 4)

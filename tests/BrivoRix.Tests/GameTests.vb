@@ -76,6 +76,61 @@ Public Class GameTests
                End Sub)
     End Sub
 
+    ''' <summary>Hands out the rolls queued in it first, then random ones.</summary>
+    Private Class LoadedDice
+        Inherits Random
+        Public ReadOnly Rolls As New Queue(Of Integer)
+        Public Overrides Function [Next](minValue As Integer, maxValue As Integer) As Integer
+            If Rolls.Count > 0 Then Return Rolls.Dequeue()
+            Return MyBase.Next(minValue, maxValue)
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' The three-point plays with a clock that calls each: 3-point, Quick 3 and Slow Three, the
+    ''' hurried three of a 3-point offence with 10 seconds left, and Last Shot 3.
+    ''' </summary>
+    Private ReadOnly ThreePlays As (play As String, secs As Integer)() = {("3-point Offense (:15)", 100), ("Quick 3 Offense (:10)", 100), ("Slow Three (:20)", 100), ("3-point Offense (:15)", 10), ("Last Shot 3", 20)}
+
+    ''' <summary>Runs body in a new 12:00 game for each three-point play, with the dice loaded.</summary>
+    Private Sub ForEachThreePlay(body As Action(Of Gamecenter, LoadedDice, String, Integer))
+        Dim dice As New LoadedDice()
+        BrivoRix.GameState.Dice = dice
+        Try
+            For Each p In ThreePlays
+                Play("12:00", Sub(gc) body(gc, dice, p.play, p.secs))
+            Next
+        Finally
+            BrivoRix.GameState.Dice = New Random()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Rolls to the start of a possession and plays it with this offence on both sides, this many
+    ''' seconds left, and band and shot as the outcome roll and the shot roll. Returns whether the
+    ''' visitors had the ball.
+    ''' </summary>
+    Private Function PlayBand(gc As Gamecenter, dice As LoadedDice, play As String, secs As Integer, band As Integer, shot As Integer) As Boolean
+        Do
+            RollUntil(gc, Function() BrivoRix.GameState.time > 0 And Not (BrivoRix.GameState.Tipstart Or BrivoRix.GameState.shotresult Or BrivoRix.GameState.startnewperiod Or BrivoRix.GameState.firstof2FT Or BrivoRix.GameState.secondof2FT Or BrivoRix.GameState.firstof3FT Or BrivoRix.GameState.secondof3FT Or BrivoRix.GameState.and1shot))
+            Assert.True(gc.ROLLBUTTON.Enabled, "the game ended")
+            If gc.voffense.Items.Contains(play) Then Exit Do
+            ' A possession that starts with 24 seconds or less offers the last-shot plays.
+            BrivoRix.GameState.time = 24
+            gc.ROLLBUTTON.PerformClick()
+        Loop
+        BrivoRix.GameState.time = secs
+        gc.voffense.SelectedItem = play
+        gc.hoffense.SelectedItem = play
+        gc.Vdefense.SelectedIndex = 0
+        gc.hdefense.SelectedIndex = 0
+        dice.Rolls.Enqueue(band)
+        dice.Rolls.Enqueue(shot)
+        Dim vis = gc.vballboard.Visible
+        gc.ROLLBUTTON.PerformClick()
+        Return vis
+    End Function
+
     <Fact>
     Sub RollPlaysAWholeGameAndTheBoxScoresAddUp()
         Play("12:00", Sub(gc)
@@ -218,4 +273,20 @@ Public Class GameTests
                           Assert.Equal(CStr(BrivoRix.GameState.vQOTscore), BrivoRix.GameState.vQOTscoreFINAL)
                       End Sub)
     End Sub
+    ''' <summary>
+    ''' The open threes (outcome 60-61, the point guard's 62 and the shooting guard's 63) of each
+    ''' three-point play fall on the shooter's chance: a shot roll of 100 misses.
+    ''' </summary>
+    <Fact>
+    Sub AnOpenThreeMissesWhenTheShotRollIsAboveTheShootersChance()
+        ForEachThreePlay(Sub(gc, dice, play, secs)
+                             For Each band In {60, 62, 63}
+                                 PlayBand(gc, dice, play, secs, band, 100)
+                                 Dim score = BrivoRix.GameState.vscore + BrivoRix.GameState.hscore
+                                 gc.ROLLBUTTON.PerformClick()
+                                 Assert.True(score = BrivoRix.GameState.vscore + BrivoRix.GameState.hscore, play & ", " & band & ": " & gc.pxp.Text)
+                             Next
+                         End Sub)
+    End Sub
+
 End Class
