@@ -1411,8 +1411,7 @@ Partial Public Class Gamecenter
                     checkrebound()
                     shotresult = True
                 End If
-            ' Same as 35-37, except candidates are tested on history column 1 while fob records
-            ' the column 2 value of the pick.
+            ' Same as 35-37, except the shooter is the player with the highest history column 1.
             Case 38 To 41
 
                 Dim fob As Decimal = 0
@@ -1435,7 +1434,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Visitorstats(10, q).Value) > CInt(Visitorteam(2, q).Value) Then
                                 twopercentage = twopercentage - 10
                             End If
-                            fob = Visitorteam(2, q).Value
+                            fob = vhistory(1, q).Value
                         End If
                         q = q + 1
                     End While
@@ -1459,7 +1458,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Homestats(10, q).Value) > CInt(Hometeam(2, q).Value) Then
                                 twopercentage = twopercentage - 10
                             End If
-                            fob = Hometeam(2, q).Value
+                            fob = hhistory(1, q).Value
                         End If
                         q = q + 1
                     End While

@@ -1390,9 +1390,8 @@ Partial Public Class Gamecenter
                     checkrebound()
                     shotresult = True
                 End If
-            ' Long two as in 35-37, but candidates are compared on column 1 of the history grid
-            ' while highest is set from column 2 of the team grid. The pick therefore depends on
-            ' how those two scales relate.
+            ' Long two as in 35-37, but the shooter is the player with the highest column 1 of the
+            ' history grid.
             Case 38 To 41
                 Dim highest As Decimal = 0
                 highest = 0
@@ -1411,7 +1410,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Visitorstats.Item(10, MAXperson).Value) > CInt(Visitorteam.Item(2, MAXperson).Value) Then
                                 twopercentage = twopercentage - 10
                             End If
-                            highest = Visitorteam.Item(2, MAXperson).Value
+                            highest = vhistory.Item(1, MAXperson).Value
                         End If
                         MAXperson = MAXperson + 1
                     Loop
@@ -1421,8 +1420,7 @@ Partial Public Class Gamecenter
                     MAXperson = 0
                     shooter = ""
                     Do Until MAXperson = 12
-                        ' Home mirror: compared on hhistory column 1, while highest takes Hometeam
-                        ' column 2.
+                        ' Home mirror: compared on hhistory column 1.
                         If Hometeam.Item(3, MAXperson).Value <> "" And hhistory.Item(1, MAXperson).Value > highest Then
                             shooter = Hometeam.Item(1, MAXperson).Value
                             twopercentage = CInt(hhistory.Item(0, MAXperson).Value)
@@ -1434,7 +1432,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Homestats.Item(10, MAXperson).Value) > CInt(Hometeam.Item(2, MAXperson).Value) Then
                                 twopercentage = twopercentage - 10
                             End If
-                            highest = Hometeam.Item(2, MAXperson).Value
+                            highest = hhistory.Item(1, MAXperson).Value
                         End If
                         MAXperson = MAXperson + 1
                     Loop

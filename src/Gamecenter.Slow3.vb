@@ -1564,7 +1564,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Visitorstats.Rows(playercount).Cells(10).Value) > CInt(Visitorteam.Rows(playercount).Cells(2).Value) Then
                                 twopercentage = twopercentage - 10
                             End If
-                            FOUNDITWITHC = Visitorteam.Rows(playercount).Cells(2).Value
+                            FOUNDITWITHC = vhistory.Rows(playercount).Cells(1).Value
                         End If
                         playercount += 1
                     Loop
@@ -1585,7 +1585,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Homestats.Rows(playercount).Cells(10).Value) > CInt(Hometeam.Rows(playercount).Cells(2).Value) Then
                                 twopercentage = twopercentage - 10
                             End If
-                            FOUNDITWITHC = Hometeam.Rows(playercount).Cells(2).Value
+                            FOUNDITWITHC = hhistory.Rows(playercount).Cells(1).Value
                         End If
                         playercount += 1
                     Loop

@@ -1882,7 +1882,7 @@ Partial Public Class Gamecenter
                                 twopercentage = twopercentage - 10
 
                             End If
-                            scor = Visitorteam(2, a).Value
+                            scor = vhistory(1, a).Value
 
 
                         End If
@@ -1908,7 +1908,7 @@ Partial Public Class Gamecenter
                                 twopercentage = twopercentage - 10
 
                             End If
-                            scor = Hometeam(2, a).Value
+                            scor = hhistory(1, a).Value
 
 
                         End If

@@ -2210,9 +2210,8 @@ Partial Public Class Gamecenter
                     shooter = ""
 
                     Do Until x = 12
-                        ' The pick compares history column 1 with THECURRENTHIHPGUY. What is
-                        ' stored for the next comparison, though, is column 2 of the team grid,
-                        ' and twopercentage comes from history column 0.
+                        ' The pick is the player with the highest history column 1, and
+                        ' twopercentage comes from history column 0.
                         If Visitorteam.Item(3, x).Value <> "" _
                         And vhistory.Item(1, x).Value > THECURRENTHIHPGUY Then
 
@@ -2233,7 +2232,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Visitorstats.Item(10, x).Value) > CInt(Visitorteam.Item(2, x).Value) Then
                                 twopercentage = twopercentage - 10  'sharp drop off in the percentages as soon as he scores over his ppm
                             End If
-                            THECURRENTHIHPGUY = Visitorteam.Item(2, x).Value
+                            THECURRENTHIHPGUY = vhistory.Item(1, x).Value
 
                             x = x + 1
                         Else
@@ -2268,7 +2267,7 @@ Partial Public Class Gamecenter
                             ElseIf CInt(Homestats.Item(10, x).Value) > CInt(Hometeam.Item(2, x).Value) Then
                                 twopercentage = twopercentage - 10  'sharp drop off in the percentages as soon as he scores over his ppm
                             End If
-                            THECURRENTHIHPGUY = Hometeam.Item(2, x).Value
+                            THECURRENTHIHPGUY = hhistory.Item(1, x).Value
 
                             x = x + 1
                         Else

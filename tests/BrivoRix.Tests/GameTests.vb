@@ -289,4 +289,18 @@ Public Class GameTests
                          End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The long two (outcome 38) of each three-point play goes to the player on the floor with the
+    ''' best three-point rating (history column 1).
+    ''' </summary>
+    <Fact>
+    Sub TheLongTwoGoesToTheBestThreePointShooterOnTheFloor()
+        ForEachThreePlay(Sub(gc, dice, play, secs)
+                             Dim vis = PlayBand(gc, dice, play, secs, 38, 100)
+                             Dim team = If(vis, gc.Visitorteam, gc.Hometeam)
+                             Dim hist = If(vis, gc.vhistory, gc.hhistory)
+                             Dim best = Enumerable.Range(0, 12).Where(Function(r) CStr(team(3, r).Value) <> "").OrderByDescending(Function(r) CDec(hist(1, r).Value)).First()
+                             Assert.True(CStr(team(1, best).Value) = BrivoRix.GameState.shooter, play & ": " & gc.pxp.Text)
+                         End Sub)
+    End Sub
 End Class
