@@ -324,16 +324,16 @@ Partial Public Class Gamecenter
                     levelshotmodifier = 0
                 Case 1
                     levelshotmodifier = 0
-                    ' Same precedence as the visitor side: the hdefense test only gates the listed
+                    ' Same precedence as the visitor side: the Vdefense test only gates the listed
                     ' values, not the bands.
-                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If Dice2 <= 50 Then
                             Diceroll = 60
                         End If
                     End If
                 Case 2
                     levelshotmodifier = 10
-                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If Dice2 <= 75 Then '75
                             Diceroll = 60
                         End If
@@ -352,7 +352,7 @@ Partial Public Class Gamecenter
                     End If
                 Case 3 To 30
                     levelshotmodifier = 20
-                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If Dice2 <= 90 Then
                             Diceroll = 60
                         End If
@@ -2298,7 +2298,7 @@ Partial Public Class Gamecenter
                 Fouler = ""
                 shooter = ""
                 defender = ""
-            ' Foul passed to FCSB3 as "fouli", while 99-111 uses "foul". The hdefense-gated remap
+            ' Foul passed to FCSB3 as "fouli", while 99-111 uses "foul". The defence-gated remap
             ' can also move a roll of 88 away from this case.
             Case 84 To 89
                 Dim i As Integer = 0

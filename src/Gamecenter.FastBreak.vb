@@ -388,14 +388,14 @@ Partial Public Class Gamecenter
                     levelshotmodifier = 0
                 Case 1
                     levelshotmodifier = 0
-                    If Diceroll >= 60 And Diceroll <= 80 Or Diceroll >= 49 And Diceroll <= 50 Or Diceroll >= 52 And Diceroll <= 53 Or Diceroll >= 46 And Diceroll <= 47 Or Diceroll >= 43 And Diceroll <= 44 Or Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 40 And Diceroll <= 41 Or Diceroll >= 84 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If Diceroll >= 60 And Diceroll <= 80 Or Diceroll >= 49 And Diceroll <= 50 Or Diceroll >= 52 And Diceroll <= 53 Or Diceroll >= 46 And Diceroll <= 47 Or Diceroll >= 43 And Diceroll <= 44 Or Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 40 And Diceroll <= 41 Or Diceroll >= 84 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If ross <= 50 Then
                             Diceroll = 51
                         End If
                     End If
                 Case 2
                     levelshotmodifier = 10
-                    If Diceroll >= 60 And Diceroll <= 80 Or Diceroll >= 49 And Diceroll <= 50 Or Diceroll >= 52 And Diceroll <= 53 Or Diceroll >= 46 And Diceroll <= 47 Or Diceroll >= 43 And Diceroll <= 44 Or Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 40 And Diceroll <= 41 Or Diceroll >= 84 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If Diceroll >= 60 And Diceroll <= 80 Or Diceroll >= 49 And Diceroll <= 50 Or Diceroll >= 52 And Diceroll <= 53 Or Diceroll >= 46 And Diceroll <= 47 Or Diceroll >= 43 And Diceroll <= 44 Or Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 40 And Diceroll <= 41 Or Diceroll >= 84 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If ross <= 75 Then
                             Diceroll = 51
                         End If
@@ -424,7 +424,7 @@ Partial Public Class Gamecenter
                     End If
                 Case 3 To 30
                     levelshotmodifier = 20
-                    If Diceroll >= 60 And Diceroll <= 80 Or Diceroll >= 49 And Diceroll <= 50 Or Diceroll >= 52 And Diceroll <= 53 Or Diceroll >= 46 And Diceroll <= 47 Or Diceroll >= 43 And Diceroll <= 44 Or Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 40 And Diceroll <= 41 Or Diceroll >= 84 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If Diceroll >= 60 And Diceroll <= 80 Or Diceroll >= 49 And Diceroll <= 50 Or Diceroll >= 52 And Diceroll <= 53 Or Diceroll >= 46 And Diceroll <= 47 Or Diceroll >= 43 And Diceroll <= 44 Or Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 40 And Diceroll <= 41 Or Diceroll >= 84 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If ross <= 90 Then
                             Diceroll = 51
                         End If

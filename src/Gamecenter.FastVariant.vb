@@ -185,8 +185,7 @@ Partial Public Class Gamecenter
                     levelshotmodifier = 0
                     ' The qualifying rolls are 36-37, 40-41, 43-44, 46-47, 49-50, 52-53, 60-80,
                     ' 84-86 and 93-98. When the hdefense combo has index 1 selected, the
-                    ' repeated-digit rolls 11, 22 ... 99 and also 100 qualify as well. This
-                    ' condition reads hdefense in both the visitor and home branches.
+                    ' repeated-digit rolls 11, 22 ... 99 and also 100 qualify as well.
                     If (Diceroll >= 60 And Diceroll <= 80) Or (Diceroll >= 49 And Diceroll <= 50) Or (Diceroll >= 52 And Diceroll <= 53) Or (Diceroll >= 46 And Diceroll <= 47) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 40 And Diceroll <= 41) Or (Diceroll >= 84 And Diceroll <= 86) Or (Diceroll >= 93 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If levelshot <= 50 Then
                             Diceroll = 51
@@ -391,15 +390,15 @@ Partial Public Class Gamecenter
                     levelshotmodifier = 0
                 Case 1
                     levelshotmodifier = 0
-                    ' This reads hdefense, the same control the visitor branch reads.
-                    If (Diceroll >= 60 And Diceroll <= 80) Or (Diceroll >= 49 And Diceroll <= 50) Or (Diceroll >= 52 And Diceroll <= 53) Or (Diceroll >= 46 And Diceroll <= 47) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 40 And Diceroll <= 41) Or (Diceroll >= 84 And Diceroll <= 86) Or (Diceroll >= 93 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    ' This reads Vdefense, the defence of the visitors.
+                    If (Diceroll >= 60 And Diceroll <= 80) Or (Diceroll >= 49 And Diceroll <= 50) Or (Diceroll >= 52 And Diceroll <= 53) Or (Diceroll >= 46 And Diceroll <= 47) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 40 And Diceroll <= 41) Or (Diceroll >= 84 And Diceroll <= 86) Or (Diceroll >= 93 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If levelshot <= 50 Then
                             Diceroll = 51
                         End If
                     End If
                 Case 2
                     levelshotmodifier = 10
-                    If (Diceroll >= 60 And Diceroll <= 80) Or (Diceroll >= 49 And Diceroll <= 50) Or (Diceroll >= 52 And Diceroll <= 53) Or (Diceroll >= 46 And Diceroll <= 47) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 40 And Diceroll <= 41) Or (Diceroll >= 84 And Diceroll <= 86) Or (Diceroll >= 93 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 60 And Diceroll <= 80) Or (Diceroll >= 49 And Diceroll <= 50) Or (Diceroll >= 52 And Diceroll <= 53) Or (Diceroll >= 46 And Diceroll <= 47) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 40 And Diceroll <= 41) Or (Diceroll >= 84 And Diceroll <= 86) Or (Diceroll >= 93 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If levelshot <= 75 Then
                             Diceroll = 51
                         End If
@@ -428,7 +427,7 @@ Partial Public Class Gamecenter
                     End If
                 Case 3 To 30
                     levelshotmodifier = 20
-                    If (Diceroll >= 60 And Diceroll <= 80) Or (Diceroll >= 49 And Diceroll <= 50) Or (Diceroll >= 52 And Diceroll <= 53) Or (Diceroll >= 46 And Diceroll <= 47) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 40 And Diceroll <= 41) Or (Diceroll >= 84 And Diceroll <= 86) Or (Diceroll >= 93 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 60 And Diceroll <= 80) Or (Diceroll >= 49 And Diceroll <= 50) Or (Diceroll >= 52 And Diceroll <= 53) Or (Diceroll >= 46 And Diceroll <= 47) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 40 And Diceroll <= 41) Or (Diceroll >= 84 And Diceroll <= 86) Or (Diceroll >= 93 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         ' Home levels 3 to 30 convert on levelshot 90 or below.
                         If levelshot <= 90 Then
                             Diceroll = 51

@@ -327,16 +327,15 @@ Partial Public Class Gamecenter
                     levelshotmodifier = 0
                 Case 1
                     levelshotmodifier = 0
-                    ' Same gate as the visitor level 1 rule, including the hdefense selector on
-                    ' index 1.
-                    If (Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 58 And Diceroll <= 59 Or Diceroll >= 66 And Diceroll <= 67 Or Diceroll >= 70 And Diceroll <= 71 Or Diceroll >= 81 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) AndAlso Bonusdice <= 50 Then
+                    ' Same gate as the visitor level 1 rule, with the Vdefense selector on index 1.
+                    If (Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 58 And Diceroll <= 59 Or Diceroll >= 66 And Diceroll <= 67 Or Diceroll >= 70 And Diceroll <= 71 Or Diceroll >= 81 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) AndAlso Bonusdice <= 50 Then
                         Diceroll = 57 'dunk
                     End If
                 Case 2
                     levelshotmodifier = 10
                     ' Same level 2 cutoffs as the visitor side: 75 for dunk rolls and 50 for
                     ' contested rolls.
-                    If Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 58 And Diceroll <= 59 Or Diceroll >= 66 And Diceroll <= 67 Or Diceroll >= 70 And Diceroll <= 71 Or Diceroll >= 81 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 58 And Diceroll <= 59 Or Diceroll >= 66 And Diceroll <= 67 Or Diceroll >= 70 And Diceroll <= 71 Or Diceroll >= 81 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If Bonusdice <= 75 Then
                             Diceroll = 57 'dunk
                         End If
@@ -354,7 +353,7 @@ Partial Public Class Gamecenter
                 Case 3 To 30
                     levelshotmodifier = 20
                     ' Same level 3 to 30 cutoffs as the visitor side: 90 on every band.
-                    If Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 58 And Diceroll <= 59 Or Diceroll >= 66 And Diceroll <= 67 Or Diceroll >= 70 And Diceroll <= 71 Or Diceroll >= 81 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If Diceroll >= 36 And Diceroll <= 37 Or Diceroll >= 58 And Diceroll <= 59 Or Diceroll >= 66 And Diceroll <= 67 Or Diceroll >= 70 And Diceroll <= 71 Or Diceroll >= 81 And Diceroll <= 86 Or Diceroll >= 93 And Diceroll <= 98 Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If Bonusdice <= 90 Then
                             Diceroll = 57 'dunk
                         End If

@@ -319,14 +319,14 @@ Partial Public Class Gamecenter
                     levelshotmodifier = 0
                 Case 1
                     levelshotmodifier = 0
-                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If dorebnd <= 50 Then
                             Diceroll = 60
                         End If
                     End If
                 Case 2
                     levelshotmodifier = 10
-                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If dorebnd <= 75 Then
                             Diceroll = 60
                         End If
@@ -345,7 +345,7 @@ Partial Public Class Gamecenter
                     End If
                 Case 3 To 30
                     levelshotmodifier = 20
-                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 42 And Diceroll <= 50) Or (Diceroll >= 64 And Diceroll <= 71) Or (Diceroll >= 78 And Diceroll <= 83) Or (Diceroll >= 90 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If dorebnd <= 90 Then
                             Diceroll = 60
                         End If

@@ -319,14 +319,14 @@ Partial Public Class Gamecenter
                 Case 1
                     levelshotmodifier = 0
                     'turn off alleyoops 
-                    If Diceroll >= 42 And Diceroll <= 44 Or Diceroll >= 68 And Diceroll <= 83 Or Diceroll >= 93 And Diceroll <= 98 Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If Diceroll >= 42 And Diceroll <= 44 Or Diceroll >= 68 And Diceroll <= 83 Or Diceroll >= 93 And Diceroll <= 98 Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If mister3x <= 50 Then
                             Diceroll = 46
                         End If
                     End If
                 Case 2
                     levelshotmodifier = 10
-                    If Diceroll >= 42 And Diceroll <= 44 Or Diceroll >= 68 And Diceroll <= 83 Or Diceroll >= 93 And Diceroll <= 98 Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If Diceroll >= 42 And Diceroll <= 44 Or Diceroll >= 68 And Diceroll <= 83 Or Diceroll >= 93 And Diceroll <= 98 Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If mister3x <= 75 Then
                             Diceroll = 46
                         End If
@@ -346,7 +346,7 @@ Partial Public Class Gamecenter
                 Case 3 To 30
                     levelshotmodifier = 20
                     'turn off alleyoops 
-                    If Diceroll >= 42 And Diceroll <= 44 Or Diceroll >= 68 And Diceroll <= 83 Or Diceroll >= 93 And Diceroll <= 98 Or hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
+                    If Diceroll >= 42 And Diceroll <= 44 Or Diceroll >= 68 And Diceroll <= 83 Or Diceroll >= 93 And Diceroll <= 98 Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100) Then
                         If mister3x <= 90 Then
                             Diceroll = 46
                         End If

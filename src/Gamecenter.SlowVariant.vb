@@ -330,14 +330,14 @@ Partial Public Class Gamecenter
                     levelshotmodifier = 0
                 Case 1
                     levelshotmodifier = 0
-                    If (Diceroll >= 81 And Diceroll <= 86) Or (Diceroll >= 76 And Diceroll <= 77) Or (Diceroll >= 70 And Diceroll <= 71) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 93 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 81 And Diceroll <= 86) Or (Diceroll >= 76 And Diceroll <= 77) Or (Diceroll >= 70 And Diceroll <= 71) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 93 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If OP <= 50 Then
                             Diceroll = 69
                         End If
                     End If
                 Case 2
                     levelshotmodifier = 10
-                    If (Diceroll >= 81 And Diceroll <= 86) Or (Diceroll >= 76 And Diceroll <= 77) Or (Diceroll >= 70 And Diceroll <= 71) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 93 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 81 And Diceroll <= 86) Or (Diceroll >= 76 And Diceroll <= 77) Or (Diceroll >= 70 And Diceroll <= 71) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 93 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If OP <= 75 Then
                             Diceroll = 69
                         End If
@@ -364,7 +364,7 @@ Partial Public Class Gamecenter
                     End If
                 Case 3 To 30
                     levelshotmodifier = 20
-                    If (Diceroll >= 81 And Diceroll <= 86) Or (Diceroll >= 76 And Diceroll <= 77) Or (Diceroll >= 70 And Diceroll <= 71) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 93 And Diceroll <= 98) Or (hdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
+                    If (Diceroll >= 81 And Diceroll <= 86) Or (Diceroll >= 76 And Diceroll <= 77) Or (Diceroll >= 70 And Diceroll <= 71) Or (Diceroll >= 43 And Diceroll <= 44) Or (Diceroll >= 36 And Diceroll <= 37) Or (Diceroll >= 93 And Diceroll <= 98) Or (Vdefense.SelectedIndex = 1 And (Diceroll = 11 Or Diceroll = 22 Or Diceroll = 33 Or Diceroll = 44 Or Diceroll = 55 Or Diceroll = 66 Or Diceroll = 77 Or Diceroll = 88 Or Diceroll = 99 Or Diceroll = 100)) Then
                         If OP <= 90 Then
                             Diceroll = 69
                         End If

@@ -513,7 +513,7 @@ Partial Public Class Gamecenter
                     If Diceroll >= 42 And Diceroll <= 44 _
                     Or Diceroll >= 68 And Diceroll <= 83 _
                     Or Diceroll >= 93 And Diceroll <= 98 _
-                    Or hdefense.SelectedIndex = 1 And (Diceroll = 11 _
+                    Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 _
                     Or Diceroll = 22 Or Diceroll = 33 _
                     Or Diceroll = 44 Or Diceroll = 55 _
                     Or Diceroll = 66 Or Diceroll = 77 _
@@ -539,7 +539,7 @@ Partial Public Class Gamecenter
                     If Diceroll >= 42 And Diceroll <= 44 _
                     Or Diceroll >= 68 And Diceroll <= 83 _
                     Or Diceroll >= 93 And Diceroll <= 98 _
-                    Or hdefense.SelectedIndex = 1 And (Diceroll = 11 _
+                    Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 _
                     Or Diceroll = 22 Or Diceroll = 33 _
                     Or Diceroll = 44 Or Diceroll = 55 _
                     Or Diceroll = 66 Or Diceroll = 77 _
@@ -588,7 +588,7 @@ Partial Public Class Gamecenter
                     If Diceroll >= 42 And Diceroll <= 44 _
                     Or Diceroll >= 68 And Diceroll <= 83 _
                     Or Diceroll >= 93 And Diceroll <= 98 _
-                    Or hdefense.SelectedIndex = 1 And (Diceroll = 11 _
+                    Or Vdefense.SelectedIndex = 1 And (Diceroll = 11 _
                     Or Diceroll = 22 Or Diceroll = 33 _
                     Or Diceroll = 44 Or Diceroll = 55 _
                     Or Diceroll = 66 Or Diceroll = 77 _
