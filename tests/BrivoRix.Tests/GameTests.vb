@@ -273,6 +273,7 @@ Public Class GameTests
                           Assert.Equal(CStr(BrivoRix.GameState.vQOTscore), BrivoRix.GameState.vQOTscoreFINAL)
                       End Sub)
     End Sub
+
     ''' <summary>
     ''' The open threes (outcome 60-61, the point guard's 62 and the shooting guard's 63) of each
     ''' three-point play fall on the shooter's chance: a shot roll of 100 misses.
